@@ -1,0 +1,50 @@
+Partial Class ctlFiltre
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents rbCevapBayraksiz As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCevapBayrakli As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCevapYanlis As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCevapDogru As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCevaplanmayanlar As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCevaplananlar As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCevapHepsi As System.Windows.Forms.RadioButton
+    Friend WithEvents picCevapDurumu As System.Windows.Forms.PictureBox
+    Friend WithEvents lbfCevapDurumu As System.Windows.Forms.Label
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents listeFiltre As System.Windows.Forms.ListBox
+    Friend WithEvents comboOzel As System.Windows.Forms.ComboBox
+    Friend WithEvents comboGenel As System.Windows.Forms.ComboBox
+    Friend WithEvents picEtiketFiltre As System.Windows.Forms.PictureBox
+    Friend WithEvents lbfEtiket As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents chkC2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkC1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents chkY2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkY1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents chkO2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkO1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents chkB2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkB1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents picZorlukTipi As System.Windows.Forms.PictureBox
+    Friend WithEvents lbfTipZorluk As System.Windows.Forms.Label
+    Friend WithEvents chkZorluk5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkZorluk1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkZorluk4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkZorluk2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkZorluk3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents picSinifTipi As System.Windows.Forms.PictureBox
+    Friend WithEvents lbfTipSinif As System.Windows.Forms.Label
+    Friend WithEvents chkSinif13 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSinif1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSinif12 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSinif2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSinif11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSinif3 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmEkleSoru
+    Inherits System.Windows.Forms.Form
+
+End Class

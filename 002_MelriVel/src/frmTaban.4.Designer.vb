@@ -1,0 +1,54 @@
+Partial Class frmTaban
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnCubukSoruCogalt As System.Windows.Forms.ToolStripButton
+    Friend WithEvents umTumSorular As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularYeniKitap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorulariSil As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularıEtiketle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularıIsaretle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularınOzellikleri As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirAltKonu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirSınıf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirIpucu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirZorluk As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirPuan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirGeriBildirim As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTümSorularaEtiketEkle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EkleEtiketGenel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EkleEtiketOzel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTümSoruladanEtiketKaldır As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KaldirEtiketGenel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KaldirEtiketOzel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TumEtiketleriKaldir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTümSorularaIsaretEkle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EkleTopluBocek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EkleTopluKlasor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EkleTopluYildiz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EkleTopluKalp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTümSorulardanIsaretKaldır As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KaldirTopluBocek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KaldirTopluKlasor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KaldirTopluYildiz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KaldirTopluKalp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TumIsaretKaldir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularıGönder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularKitaba As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularSepete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTumSorularHedefe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mKomutlarGit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKomutlarSayfaTazele As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukGuncelleme As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mKitapGuncellemeYukle2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapGuncellemeOluştur2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents tsMGözükSınıfTipi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsMGözükGuncellemeTipi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mDeğiştirGuncellemeNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents umKonu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapEtiketi As System.Windows.Forms.ToolStripMenuItem
+End Class

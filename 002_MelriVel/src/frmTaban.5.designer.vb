@@ -1,0 +1,51 @@
+Partial Class frmTaban
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mKitapEtiketiOzel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapEtiketiGenel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mTestSonuclariniIncele As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarSoruSepeti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarKitapSeç As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu2SeçiliKonudanSürüklemeHedefi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukTestKaydetIceriye2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukTestKaydetDisariya2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukKitapGetir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukKitapOluştur As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukKitapEtiketi As System.Windows.Forms.ToolStripButton
+    Friend WithEvents UstSuruklemeHedefi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapAl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapVer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnCubukTestAnaliz As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukKitapKaydet As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mKitapTara As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukKitapTara As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukTestKaydet As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btnCubukTestKaydetIceriye As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukTestKaydetDisariya As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTestEkle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tmrilkSifre As System.Windows.Forms.Timer
+    Friend WithEvents btnCubukGuncelle1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents menuGuncelleme As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mKitapPaket As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapPaketEkle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapPaketOlustur As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mGuncelleme As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mGuncellemeYazaraSoruGonder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapGüncelleme As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnCubukYazar As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents menuYazar As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mYazarKullancilarinSorulariniIndir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mYazarGuncellemePaketiOlustur As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKitapYazar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukTestGetir As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mTestAcIceriden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTestAcDisaridan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTestAcIceriden1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTestAcDisaridan1 As System.Windows.Forms.ToolStripMenuItem
+End Class

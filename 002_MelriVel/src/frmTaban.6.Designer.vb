@@ -1,0 +1,52 @@
+Partial Class frmTaban
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents umSunucu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSunucuAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSunucuTestSec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSunucuTestDuraklat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mSunucuTestBaşlat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSunucuKapat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukSunucuTestSec As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mTestAcIceriden2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTestAcDisaridan2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukSunucuTestBaslat As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukSunucuTestiDuraklat As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukSunucuTestiBitir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mAyarlarAraçÇubukları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents umGörünüm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarGörünüm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarDil As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dil_Türkçe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dil_English As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mKomutlarTabla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnFocus As System.Windows.Forms.Button
+    Friend WithEvents AracCubugu As System.Windows.Forms.ToolStrip
+    Friend WithEvents AltlikAracCubugu As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents panBosluk As System.Windows.Forms.Panel
+    Friend WithEvents panBosluk2 As System.Windows.Forms.Panel
+    Friend WithEvents bÜstSimge As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bRenkYazi As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bAltSimge As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bAltıÇizili As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bRenkVurgu As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bresimDuzenle As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bMadde As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bItalik As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bKalın As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bresimDosyadan As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bresimCek As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bresimMasa As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bHizaSola As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bHizaOrtaya As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bHizaSaga As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bKes As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bKopyala As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bYapistir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bÜstüÇizili As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mKomutlarYarim As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSunucuTestiBitir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukSunucuTestDagit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mSunucuTestDagit As System.Windows.Forms.ToolStripMenuItem
+End Class

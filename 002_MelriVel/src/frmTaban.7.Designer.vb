@@ -1,0 +1,56 @@
+Partial Class frmTaban
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnCubukSunucuAc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mTestAcIceriden3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mTestAcDisaridan3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnTekrarÇöz As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ÇözTümTesti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÇözBayraklıları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÇözBayraksızları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÇözDoğruları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÇözYanlışları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnincele As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents inceleTümTesti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inceleDoğruları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inceleYanlışları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inceleBayraklıları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inceleBayraksızları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inceleCevaplananları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents inceleCevaplanmayanları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukCevapKaydet As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCubukCevapYazdir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents wmPlayer As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents btnCubukSunucuSerbestBırak As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DurumCubugu As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblGrup As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LblYaprak As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblSoruSayisi As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblAcikKitap As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblCozulen As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblCozulmeyen As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblDogru As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblYanlis As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents dedede As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsSure As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblNet As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblToplamPuan As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mAyarlarSunucu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents btnCubukSunucuRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bFormulEkleOnline As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btnCubukSite As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btnCubukAnasayfayaGit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukSiteyeKitapEkle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCubukSiteyeTestEkle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuYardimVideo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnCubukPaySoruBankaları As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tler As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SitelerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineGraph As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmTaban
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents bOnlineGeoGebra As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineLiveGeometry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgramlarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatOpenEuclide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatGeoGebra As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mMatCinderalla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatGeoNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatGraphingCalculator3D As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatGraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatDrGeo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatDeadLine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatCar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineNetcalc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineDesmos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineGraphbastian As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineEminkura As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineWolframalpha As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatFxViewer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatGraphmat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatK3DSurf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMathomir2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatTabulae As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bMatSMathStudio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatKseg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatMicrosoftMathematics As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bMatCaRMetal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblBirinci As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblBaglantiDurumu As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mAyarlarŞifreler As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarAçılışŞifresi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarŞifreSoruBankası As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarŞifreTest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarGüncelleme As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mAyarlarSıfırla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bFormulEkleMat As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bOnlineAutocadws As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineCacoo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineLovelycharts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineFlamingtext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineDiagromo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineCreately As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineWebactivitydiagrams As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bOnlineLucidchart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+End Class
