@@ -75,32 +75,32 @@ Public Class ClassGorunum
         ' disables their menu items itself. Otherwise each bar is applied from its own slot. Every
         ' call here passes False, so applying loaded settings never writes them back.
         If GKitap(28).Sayi <> 0 Then
-            Ayarla(enumKitap.EkranTamEkranKullan, False) 'Tam Ekranı Devreye Sokuyor!
+            Ayarla(enumKitap.GosterCubukTamEkran, False) 'Tam Ekranı Devreye Sokuyor!
         Else
-            Ayarla(enumKitap.EkranDurumCubugu, False)
-            Ayarla(enumKitap.EkranAracCubugu, False)
+            Ayarla(enumKitap.GosterCubukDurum, False)
+            Ayarla(enumKitap.GosterCubukArac, False)
         End If
 
-        Ayarla(enumKitap.ArayuzCubukBoyutu, False)
+        Ayarla(enumKitap.AyarlaCubukBoyutu, False)
 
-        GosterEleman(enumKitap.ŞekerOnemli, False) 'Önemli Soru
-        GosterEleman(enumKitap.ŞekerYazdir, False) 'Yazdır
-        GosterEleman(enumKitap.ŞekerKlasörüm, False) 'Klasörüm
-        GosterEleman(enumKitap.ŞekerCozuldu, False) 'Sorular Kalp İşareti
-        GosterEleman(enumKitap.ŞekerIpucuKitap, False) 'İpucu
-        GosterEleman(enumKitap.ŞekerSınıf, False) 'Sınıf Tipi
-        GosterEleman(enumKitap.ŞekerGuncellemeTipi, False) 'Güncelleme
-        GosterEleman(enumKitap.ŞekerZorluk, False) 'Zorluk
-        GosterEleman(enumKitap.ŞekerTasima, False) 'Taşıma
-        GosterEleman(enumKitap.ŞekerDogruCevap, False) 'Doğru Cevap
-        GosterEleman(enumKitap.ŞekerPuanKitap, False) 'Puan
+        GosterEleman(enumKitap.GosterOnemli, False) 'Önemli Soru
+        GosterEleman(enumKitap.GosterYazdir, False) 'Yazdır
+        GosterEleman(enumKitap.GosterKlasorum, False) 'Klasörüm
+        GosterEleman(enumKitap.GosterCozuldu, False) 'Sorular Kalp İşareti
+        GosterEleman(enumKitap.GosterIpucuKitap, False) 'İpucu
+        GosterEleman(enumKitap.GosterSinif, False) 'Sınıf Tipi
+        GosterEleman(enumKitap.GosterGuncelleme, False) 'Güncelleme
+        GosterEleman(enumKitap.GosterZorluk, False) 'Zorluk
+        GosterEleman(enumKitap.GosterTasima, False) 'Taşıma
+        GosterEleman(enumKitap.GosterDogruCevap, False) 'Doğru Cevap
+        GosterEleman(enumKitap.GosterPuanKitap, False) 'Puan
         GosterSagTikMenuleri(True)
 
-        Ayarla(enumKitap.RenkArkaPlan, False)
-        Ayarla(enumKitap.RenkYazi, False)
+        Ayarla(enumKitap.AyarlaRenkArkaPlan, False)
+        Ayarla(enumKitap.AyarlaRenkYazi, False)
         AyarlaYaziTipi()
-        AyarlaStr(enumKitap.Dil, False)
-        Ayarla(enumKitap.SepetTuruKitap, False)
+        AyarlaStr(enumKitap.YaziDil, False)
+        Ayarla(enumKitap.sayiSuruklemeTipi, False)
     End Sub
 
     ''' <summary>
@@ -109,21 +109,21 @@ Public Class ClassGorunum
     ''' </summary>
     Public Property RenkArkaPlan As Long
         Get
-            Return GKitap(enumKitap.RenkArkaPlan).Sayi
+            Return GKitap(enumKitap.AyarlaRenkArkaPlan).Sayi
         End Get
         Set(ByVal value As Long)
-            GKitap(enumKitap.RenkArkaPlan).Sayi = value
-            Ayarla(enumKitap.RenkArkaPlan, True)
+            GKitap(enumKitap.AyarlaRenkArkaPlan).Sayi = value
+            Ayarla(enumKitap.AyarlaRenkArkaPlan, True)
         End Set
     End Property
 
     Public Property RenkYazi As Long
         Get
-            Return GKitap(enumKitap.RenkYazi).Sayi
+            Return GKitap(enumKitap.AyarlaRenkYazi).Sayi
         End Get
         Set(ByVal value As Long)
-            GKitap(enumKitap.RenkYazi).Sayi = value
-            Ayarla(enumKitap.RenkYazi, True)
+            GKitap(enumKitap.AyarlaRenkYazi).Sayi = value
+            Ayarla(enumKitap.AyarlaRenkYazi, True)
         End Set
     End Property
 
@@ -133,61 +133,61 @@ Public Class ClassGorunum
     ''' </summary>
     Public Property CubukBoyutu As Byte
         Get
-            Return GKitap(enumKitap.ArayuzCubukBoyutu).Sayi
+            Return GKitap(enumKitap.AyarlaCubukBoyutu).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ArayuzCubukBoyutu).Sayi = value
-            Ayarla(enumKitap.ArayuzCubukBoyutu, True)
+            GKitap(enumKitap.AyarlaCubukBoyutu).Sayi = value
+            Ayarla(enumKitap.AyarlaCubukBoyutu, True)
         End Set
     End Property
 
     Public Property CubukDurum As Byte
         Get
-            Return GKitap(enumKitap.EkranDurumCubugu).Sayi
+            Return GKitap(enumKitap.GosterCubukDurum).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.EkranDurumCubugu).Sayi = value
-            Ayarla(enumKitap.EkranDurumCubugu, True)
+            GKitap(enumKitap.GosterCubukDurum).Sayi = value
+            Ayarla(enumKitap.GosterCubukDurum, True)
         End Set
     End Property
 
     Public Property CubukArac As Byte
         Get
-            Return GKitap(enumKitap.EkranAracCubugu).Sayi
+            Return GKitap(enumKitap.GosterCubukArac).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.EkranAracCubugu).Sayi = value
-            Ayarla(enumKitap.EkranAracCubugu, True)
+            GKitap(enumKitap.GosterCubukArac).Sayi = value
+            Ayarla(enumKitap.GosterCubukArac, True)
         End Set
     End Property
 
     Public Property CubukTamEkran As Byte
         Get
-            Return GKitap(enumKitap.EkranTamEkranKullan).Sayi
+            Return GKitap(enumKitap.GosterCubukTamEkran).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.EkranTamEkranKullan).Sayi = value
-            Ayarla(enumKitap.EkranTamEkranKullan, True)
+            GKitap(enumKitap.GosterCubukTamEkran).Sayi = value
+            Ayarla(enumKitap.GosterCubukTamEkran, True)
         End Set
     End Property
 
     Public Property KitapŞifreleriniKaydet As Byte
         Get
-            Return GKitap(enumKitap.KitapŞifreleriniKaydet).Sayi
+            Return GKitap(enumKitap.KitapSifreleriniKaydet).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.KitapŞifreleriniKaydet).Sayi = value
-            GosterEleman(enumKitap.KitapŞifreleriniKaydet, True)
+            GKitap(enumKitap.KitapSifreleriniKaydet).Sayi = value
+            GosterEleman(enumKitap.KitapSifreleriniKaydet, True)
         End Set
     End Property
 
     Public Property SorularınHepsiKalınHarf As Byte
         Get
-            Return GKitap(enumKitap.SorulariKalinHarfKullan).Sayi
+            Return GKitap(enumKitap.SorularinHepsiKalinHarf).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.SorulariKalinHarfKullan).Sayi = value
-            GosterEleman(enumKitap.SorulariKalinHarfKullan, True)
+            GKitap(enumKitap.SorularinHepsiKalinHarf).Sayi = value
+            GosterEleman(enumKitap.SorularinHepsiKalinHarf, True)
             ' The page is refreshed so the questions are redrawn with or without bold.
             Bebek.SayfaTazele()
         End Set
@@ -195,188 +195,188 @@ Public Class ClassGorunum
 
     Public Property Cozuldu As Byte
         Get
-            Return GKitap(enumKitap.ŞekerCozuldu).Sayi
+            Return GKitap(enumKitap.GosterCozuldu).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerCozuldu).Sayi = value
-            GosterEleman(enumKitap.ŞekerCozuldu, True)
+            GKitap(enumKitap.GosterCozuldu).Sayi = value
+            GosterEleman(enumKitap.GosterCozuldu, True)
         End Set
     End Property
 
     Public Property Onemli As Byte
         Get
-            Return GKitap(enumKitap.ŞekerOnemli).Sayi
+            Return GKitap(enumKitap.GosterOnemli).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerOnemli).Sayi = value
-            GosterEleman(enumKitap.ŞekerOnemli, True)
+            GKitap(enumKitap.GosterOnemli).Sayi = value
+            GosterEleman(enumKitap.GosterOnemli, True)
         End Set
     End Property
     Public Property Klasorum As Byte
         Get
-            Return GKitap(enumKitap.ŞekerKlasörüm).Sayi
+            Return GKitap(enumKitap.GosterKlasorum).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerKlasörüm).Sayi = value
-            GosterEleman(enumKitap.ŞekerKlasörüm, True)
+            GKitap(enumKitap.GosterKlasorum).Sayi = value
+            GosterEleman(enumKitap.GosterKlasorum, True)
         End Set
     End Property
 
     Public Property Yazdir As Byte
         Get
-            Return GKitap(enumKitap.ŞekerYazdir).Sayi
+            Return GKitap(enumKitap.GosterYazdir).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerYazdir).Sayi = value
-            GosterEleman(enumKitap.ŞekerYazdir, True)
+            GKitap(enumKitap.GosterYazdir).Sayi = value
+            GosterEleman(enumKitap.GosterYazdir, True)
         End Set
     End Property
 
     Public Property Zorluk As Byte
         Get
-            Return GKitap(enumKitap.ŞekerZorluk).Sayi
+            Return GKitap(enumKitap.GosterZorluk).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerZorluk).Sayi = value
-            GosterEleman(enumKitap.ŞekerZorluk, True)
+            GKitap(enumKitap.GosterZorluk).Sayi = value
+            GosterEleman(enumKitap.GosterZorluk, True)
         End Set
     End Property
 
     Public Property Sınıf As Byte
         Get
-            Return GKitap(enumKitap.ŞekerSınıf).Sayi
+            Return GKitap(enumKitap.GosterSinif).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerSınıf).Sayi = value
-            GosterEleman(enumKitap.ŞekerSınıf, True)
+            GKitap(enumKitap.GosterSinif).Sayi = value
+            GosterEleman(enumKitap.GosterSinif, True)
         End Set
     End Property
 
     Public Property Güncelleme As Byte
         Get
-            Return GKitap(enumKitap.ŞekerGuncellemeTipi).Sayi
+            Return GKitap(enumKitap.GosterGuncelleme).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerGuncellemeTipi).Sayi = value
-            GosterEleman(enumKitap.ŞekerGuncellemeTipi, True)
+            GKitap(enumKitap.GosterGuncelleme).Sayi = value
+            GosterEleman(enumKitap.GosterGuncelleme, True)
         End Set
     End Property
 
     Public Property DogruCevap As Byte
         Get
-            Return GKitap(enumKitap.ŞekerDogruCevap).Sayi
+            Return GKitap(enumKitap.GosterDogruCevap).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerDogruCevap).Sayi = value
-            GosterEleman(enumKitap.ŞekerDogruCevap, True)
+            GKitap(enumKitap.GosterDogruCevap).Sayi = value
+            GosterEleman(enumKitap.GosterDogruCevap, True)
         End Set
     End Property
 
     Public Property Tasima As Byte
         Get
-            Return GKitap(enumKitap.ŞekerTasima).Sayi
+            Return GKitap(enumKitap.GosterTasima).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerTasima).Sayi = value
-            GosterEleman(enumKitap.ŞekerTasima, True)
+            GKitap(enumKitap.GosterTasima).Sayi = value
+            GosterEleman(enumKitap.GosterTasima, True)
         End Set
     End Property
     Public Property IpucuKitap As Byte
         Get
-            Return GKitap(enumKitap.ŞekerIpucuKitap).Sayi
+            Return GKitap(enumKitap.GosterIpucuKitap).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerIpucuKitap).Sayi = value
-            GosterEleman(enumKitap.ŞekerIpucuKitap, True)
+            GKitap(enumKitap.GosterIpucuKitap).Sayi = value
+            GosterEleman(enumKitap.GosterIpucuKitap, True)
         End Set
     End Property
 
     Public Property PuanKitap As Byte
         Get
-            Return GKitap(enumKitap.ŞekerPuanKitap).Sayi
+            Return GKitap(enumKitap.GosterPuanKitap).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.ŞekerPuanKitap).Sayi = value
-            GosterEleman(enumKitap.ŞekerPuanKitap, True)
+            GKitap(enumKitap.GosterPuanKitap).Sayi = value
+            GosterEleman(enumKitap.GosterPuanKitap, True)
         End Set
     End Property
 
     Public Property VarsayilanEtiketTipi As String
         Get
-            Return GKitap(enumKitap.VarsayilanEtiketTipi).Metin
+            Return GKitap(enumKitap.YaziVarsayilanEtiketTipi).Metin
         End Get
         Set(ByVal value As String)
-            GKitap(enumKitap.VarsayilanEtiketTipi).Metin = value
-            AyarlaStr(enumKitap.VarsayilanEtiketTipi, True)
+            GKitap(enumKitap.YaziVarsayilanEtiketTipi).Metin = value
+            AyarlaStr(enumKitap.YaziVarsayilanEtiketTipi, True)
         End Set
     End Property
 
     Public Property FontAdı As String
         Get
-            Return GKitap(enumKitap.FontAdı).Metin
+            Return GKitap(enumKitap.YaziFontAdi).Metin
         End Get
         Set(ByVal value As String)
-            GKitap(enumKitap.FontAdı).Metin = value
-            AyarlaStr(enumKitap.FontAdı, True)
+            GKitap(enumKitap.YaziFontAdi).Metin = value
+            AyarlaStr(enumKitap.YaziFontAdi, True)
         End Set
     End Property
     Public Property Dil As String
         Get
-            Return GKitap(enumKitap.Dil).Metin
+            Return GKitap(enumKitap.YaziDil).Metin
         End Get
         Set(ByVal value As String)
-            GKitap(enumKitap.Dil).Metin = value
-            AyarlaStr(enumKitap.Dil, True)
+            GKitap(enumKitap.YaziDil).Metin = value
+            AyarlaStr(enumKitap.YaziDil, True)
         End Set
     End Property
 
     Public Property VarsayilanCevapTipi As Byte
         Get
-            Return GKitap(enumKitap.VarsayilanCevapTipi).Sayi
+            Return GKitap(enumKitap.sayiVarsayilanCevapTipi).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.VarsayilanCevapTipi).Sayi = value
-            Ayarla(enumKitap.VarsayilanCevapTipi, True)
+            GKitap(enumKitap.sayiVarsayilanCevapTipi).Sayi = value
+            Ayarla(enumKitap.sayiVarsayilanCevapTipi, True)
         End Set
     End Property
 
     Public Property VarsayilanZorlukTipi As Byte
         Get
-            Return GKitap(enumKitap.VarsayilanZorlukTipi).Sayi
+            Return GKitap(enumKitap.sayiVarsayilanZorlukTipi).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.VarsayilanZorlukTipi).Sayi = value
-            Ayarla(enumKitap.VarsayilanZorlukTipi, True)
+            GKitap(enumKitap.sayiVarsayilanZorlukTipi).Sayi = value
+            Ayarla(enumKitap.sayiVarsayilanZorlukTipi, True)
         End Set
     End Property
 
     Public Property VarsayilanPuanTipi As Byte
         Get
-            Return GKitap(enumKitap.VarsayilanPuanTipi).Sayi
+            Return GKitap(enumKitap.sayiVarsayilanPuanTipi).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.VarsayilanPuanTipi).Sayi = value
-            Ayarla(enumKitap.VarsayilanPuanTipi, True)
+            GKitap(enumKitap.sayiVarsayilanPuanTipi).Sayi = value
+            Ayarla(enumKitap.sayiVarsayilanPuanTipi, True)
         End Set
     End Property
 
     Public Property FontBoyutu As Integer
         Get
-            Return GKitap(enumKitap.FontBoyutu).Sayi
+            Return GKitap(enumKitap.sayiFontBoyutu).Sayi
         End Get
         Set(ByVal value As Integer)
-            GKitap(enumKitap.FontBoyutu).Sayi = value
-            Ayarla(enumKitap.FontBoyutu, True)
+            GKitap(enumKitap.sayiFontBoyutu).Sayi = value
+            Ayarla(enumKitap.sayiFontBoyutu, True)
         End Set
     End Property 'Font Boyutu
 
     Public Property VarsayilanSinifTipi As Byte
         Get
-            Return GKitap(enumKitap.VarsayilanSinifTipi).Sayi
+            Return GKitap(enumKitap.sayiVarsayilanSinifTipi).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKitap(enumKitap.VarsayilanSinifTipi).Sayi = value
-            Ayarla(enumKitap.VarsayilanSinifTipi, True)
+            GKitap(enumKitap.sayiVarsayilanSinifTipi).Sayi = value
+            Ayarla(enumKitap.sayiVarsayilanSinifTipi, True)
         End Set
     End Property
 
@@ -385,10 +385,10 @@ Public Class ClassGorunum
     ''' </summary>
     Public Property WebAna As String
         Get
-            Return GKitap(enumKitap.WebAna).Metin
+            Return GKitap(enumKitap.YaziWebAna).Metin
         End Get
         Set(ByVal value As String)
-            GKitap(enumKitap.WebAna).Metin = value
+            GKitap(enumKitap.YaziWebAna).Metin = value
         End Set
     End Property
 
@@ -398,62 +398,62 @@ Public Class ClassGorunum
             ' Each case that updates the UI mirrors the flag on its menu check and on both
             ' question views. The book password, bold and correct-answer cases only compute the
             ' flag for saving.
-            Case enumKitap.ŞekerPuanKitap
+            Case enumKitap.GosterPuanKitap
                 'Puan Şekeri
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükButonVarsayilanPuan.Checked = Durum
                 SimgeGosterPuan(Durum)
 
-            Case enumKitap.KitapŞifreleriniKaydet
+            Case enumKitap.KitapSifreleriniKaydet
                 'Kitap Şifreleri
                 Durum = GKitap(GelenNesne).Sayi <> 0
-            Case enumKitap.SorulariKalinHarfKullan
+            Case enumKitap.SorularinHepsiKalinHarf
                 'Sorular Kalın Harf
                 Durum = GKitap(GelenNesne).Sayi <> 0
-            Case enumKitap.ŞekerCozuldu
+            Case enumKitap.GosterCozuldu
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükButonCozuldu.Checked = Durum
                 SimgeGosterCozuldu(Durum)
-            Case enumKitap.ŞekerOnemli
+            Case enumKitap.GosterOnemli
                 'Önemli Soru
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükButonOnemli.Checked = Durum
                 SimgeGosterOnemli(Durum)
-            Case enumKitap.ŞekerKlasörüm
+            Case enumKitap.GosterKlasorum
                 'Klasörüm
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükButonKlasorum.Checked = Durum
                 SimgeGosterKlasorum(Durum)
-            Case enumKitap.ŞekerYazdir
+            Case enumKitap.GosterYazdir
                 'Şeker Yazdır
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükButonYazdir.Checked = Durum
                 SimgeGosterYazdir(Durum)
-            Case enumKitap.ŞekerZorluk
+            Case enumKitap.GosterZorluk
                 'Şeker Zorluk Seviyesi
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükZorlukTipi.Checked = Durum
                 SimgeGosterZorluk(Durum)
-            Case enumKitap.ŞekerSınıf
+            Case enumKitap.GosterSinif
                 'Sınıf Tipi
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükSınıfTipi.Checked = Durum
                 SimgeGosterSınıf(Durum)
 
-            Case enumKitap.ŞekerGuncellemeTipi
+            Case enumKitap.GosterGuncelleme
                 'Güncelleme
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükGuncellemeTipi.Checked = Durum
                 SimgeGosterGüncelleme(Durum)
-            Case enumKitap.ŞekerDogruCevap
+            Case enumKitap.GosterDogruCevap
                 'Doğru Yanlıs
                 Durum = GKitap(GelenNesne).Sayi <> 0
-            Case enumKitap.ŞekerTasima
+            Case enumKitap.GosterTasima
                 'Şeker Taşıma
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükTaşıma.Checked = Durum
                 SimgeGosterTasima(Durum)
-            Case enumKitap.ŞekerIpucuKitap
+            Case enumKitap.GosterIpucuKitap
                 'İpucu
                 Durum = GKitap(GelenNesne).Sayi <> 0
                 frmTaban.tsMGözükButonIpucu.Checked = Durum
@@ -470,30 +470,30 @@ Public Class ClassGorunum
     Public Sub Ayarla(ByVal GelenNesne As Integer, Optional ByVal Kaydolsun As Boolean = False)
         Dim Durum As Double
         Select Case GelenNesne
-            Case enumKitap.VarsayilanCevapTipi
+            Case enumKitap.sayiVarsayilanCevapTipi
                 'Varsayılan Cevap Tipi
                 Durum = GKitap(GelenNesne).Sayi
-            Case enumKitap.VarsayilanPuanTipi
+            Case enumKitap.sayiVarsayilanPuanTipi
                 'Varsayılan Puan Tipi
                 Durum = GKitap(GelenNesne).Sayi
-            Case enumKitap.VarsayilanSinifTipi
+            Case enumKitap.sayiVarsayilanSinifTipi
                 'Varsayılan Sınıf Tipi
                 Durum = GKitap(GelenNesne).Sayi
-            Case enumKitap.VarsayilanZorlukTipi
+            Case enumKitap.sayiVarsayilanZorlukTipi
                 'Varsayılan Zorluk Tipi
                 Durum = GKitap(GelenNesne).Sayi
-            Case enumKitap.ArayuzCubukBoyutu
+            Case enumKitap.AyarlaCubukBoyutu
                 'Arayüz Çubuk Boyutu
                 Durum = GKitap(GelenNesne).Sayi
                 AyarlaCubukBoyutu(Durum <> 0)
 
-            Case enumKitap.EkranDurumCubugu
+            Case enumKitap.GosterCubukDurum
                 'Durum Çubuğu
                 Durum = GKitap(GelenNesne).Sayi
                 frmTaban.tsMCubukDurum.Checked = Durum <> 0
                 frmTaban.DurumCubugu.Visible = Durum <> 0
 
-            Case enumKitap.EkranAracCubugu
+            Case enumKitap.GosterCubukArac
                 'Araç Çubuğu
                 Durum = GKitap(GelenNesne).Sayi
                 frmTaban.tsMaracCubugu.Checked = Durum <> 0
@@ -509,7 +509,7 @@ Public Class ClassGorunum
                     End If
                 End If
 
-            Case enumKitap.EkranTamEkranKullan
+            Case enumKitap.GosterCubukTamEkran
                 'Tam Ekran
                 Durum = GKitap(GelenNesne).Sayi
                 frmTaban.tsMCubukTamEkran.Checked = Durum <> 0
@@ -551,22 +551,22 @@ Public Class ClassGorunum
 
                 End If
 
-            Case enumKitap.RenkArkaPlan
+            Case enumKitap.AyarlaRenkArkaPlan
                 'Arka Plan Rengi
                 Durum = GKitap(GelenNesne).Sayi
                 ayarlaRenkArkaPlan(Durum)
 
-            Case enumKitap.RenkYazi
+            Case enumKitap.AyarlaRenkYazi
                 'Yazı Rengi
                 Durum = GKitap(GelenNesne).Sayi
                 ayarlaRenkYazi(Durum)
 
-            Case enumKitap.FontBoyutu
+            Case enumKitap.sayiFontBoyutu
                 'Font Boyutu
                 Durum = GKitap(GelenNesne).Sayi
                 AyarlaYaziTipi()
 
-            Case enumKitap.RenkYaziGoster
+            Case enumKitap.DialogAcYaziRenkSecici
                 'Yazı Rengi Seçtirme
                 frmTaban.ColorDialog1.AllowFullOpen = True
                 frmTaban.ColorDialog1.FullOpen = True
@@ -577,7 +577,7 @@ Public Class ClassGorunum
                     ' The slot is switched to RenkYazi so the save at the end records the chosen
                     ' colour under the real colour slot. The inner Ayarla call applies it without
                     ' saving, leaving one save for this outer call.
-                    GelenNesne = enumKitap.RenkYazi
+                    GelenNesne = enumKitap.AyarlaRenkYazi
                     B.RenkYazı = frmTaban.ColorDialog1.Color
                     Durum = B.RenkYazı.ToArgb
                     GKitap(GelenNesne).Sayi = B.RenkYazı.ToArgb
@@ -588,7 +588,7 @@ Public Class ClassGorunum
                     Exit Sub
                 End If
 
-            Case enumKitap.RenkArkaPlanGoster
+            Case enumKitap.DialogAcArkaPlanRenkSecici
                 'Arka Plan Rengi Seçtirme
                 frmTaban.ColorDialog1.AllowFullOpen = True
                 frmTaban.ColorDialog1.FullOpen = True
@@ -598,7 +598,7 @@ Public Class ClassGorunum
                 If frmTaban.ColorDialog1.ShowDialog = DialogResult.OK Then
                     ' As with the text colour, the value is filed under RenkArkaPlan and applied
                     ' once without saving.
-                    GelenNesne = enumKitap.RenkArkaPlan
+                    GelenNesne = enumKitap.AyarlaRenkArkaPlan
                     B.RenkArkaPlan = frmTaban.ColorDialog1.Color
                     Durum = B.RenkArkaPlan.ToArgb
                     GKitap(GelenNesne).Sayi = Durum
@@ -607,7 +607,7 @@ Public Class ClassGorunum
                     Exit Sub
                 End If
 
-            Case enumKitap.SepetTuruKitap
+            Case enumKitap.sayiSuruklemeTipi
                 'Default Sepete
                 Durum = GKitap(GelenNesne).Sayi
                 ' 0 selects the question basket and any other value the book choice; the two menu
@@ -631,16 +631,16 @@ Public Class ClassGorunum
     Public Sub AyarlaStr(ByVal GelenNesne As Integer, Optional ByVal Kaydolsun As Boolean = False)
         Dim Durum As String = ""
         Select Case GelenNesne
-            Case enumKitap.VarsayilanEtiketTipi
+            Case enumKitap.YaziVarsayilanEtiketTipi
                 'Varsayılan Etiket Tipi
                 Durum = GKitap(GelenNesne).Metin
-            Case enumKitap.Dil
+            Case enumKitap.YaziDil
                 'Dil Ataması
                 Durum = GKitap(GelenNesne).Metin
                 ' The language is switched at once, including when settings are applied at
                 ' startup.
                 DilDeğiştir(GKitap(GelenNesne).Metin)
-            Case enumKitap.FontAdı
+            Case enumKitap.YaziFontAdi
                 Durum = GKitap(GelenNesne).Metin
                 AyarlaYaziTipi()
             Case Else
@@ -665,8 +665,8 @@ Public Class ClassGorunum
     Public Function GetirYazıTipi() As Font
         Dim FontDegerleri As StandartFontTipi
 
-        FontDegerleri.FontAdı = GKitap(enumKitap.FontAdı).Metin
-        FontDegerleri.FontSize = GKitap(enumKitap.FontBoyutu).Sayi
+        FontDegerleri.FontAdı = GKitap(enumKitap.YaziFontAdi).Metin
+        FontDegerleri.FontSize = GKitap(enumKitap.sayiFontBoyutu).Sayi
 
         ' The size must be greater than zero or the Font constructor throws ArgumentException. An
         ' unknown family name falls back to a default family instead of throwing.
@@ -678,8 +678,8 @@ Public Class ClassGorunum
     Public Sub KaydetYazıTipi()
         ' Saves what B.Font holds, not the slots, and does so without checking B.ProgramYüklendi.
         ' CInt rounds half to even, so 10.5 is saved as 10 and 11.5 as 12.
-        AyarVeritabanınaKaydet("Kitap", enumKitap.FontAdı, 0, B.Font.Name, True)
-        AyarVeritabanınaKaydet("Kitap", enumKitap.FontBoyutu, CInt(B.Font.Size), "", True)
+        AyarVeritabanınaKaydet("Kitap", enumKitap.YaziFontAdi, 0, B.Font.Name, True)
+        AyarVeritabanınaKaydet("Kitap", enumKitap.sayiFontBoyutu, CInt(B.Font.Size), "", True)
     End Sub
 
     Public Sub YazıBüyüt()

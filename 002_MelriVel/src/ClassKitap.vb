@@ -338,17 +338,17 @@ Public Class ClassKitap
             If DbVeritabanındanTabloYükle("Kimlik") Then
                 db.Satır = db.ds.Tables("Kimlik").Rows(0)
 
-                For a = enumKimlik.Kimlik_VeritabanıVersiyonu To enumKimlik.Kimlik_FtpDefault
+                For a = enumKimlik.Versiyon To enumKimlik.FtpDefault
                     SutunAdı = CType(a, enumKimlik).ToString
                     GKimlik(a).Sayi = IIf(IsDBNull(db.Satır(SutunAdı)), "", db.Satır(SutunAdı))
                 Next a
 
-                For a = enumKimlik.Kimlik_Kitap To enumKimlik.Kimlik_FtpSifre
+                For a = enumKimlik.Kitap To enumKimlik.FtpSifre
                     SutunAdı = CType(a, enumKimlik).ToString
                     GKimlik(a).Metin = IIf(IsDBNull(db.Satır(SutunAdı)), "", db.Satır(SutunAdı))
                 Next a
 
-                For a = enumKimlik.Kimlik_PicEtiket To enumKimlik.Kimlik_PicEtiket
+                For a = enumKimlik.PicEtiket To enumKimlik.PicEtiket
                     SutunAdı = CType(a, enumKimlik).ToString
                     GKimlik(a).Obje = IIf(IsDBNull(db.Satır(SutunAdı)), "", db.Satır(SutunAdı))
                 Next a
@@ -361,12 +361,12 @@ Public Class ClassKitap
     End Function
     Public Property VeritabanıVersiyonu() As Byte
         Get
-            VeritabanıVersiyonu = GKimlik(enumKimlik.Kimlik_VeritabanıVersiyonu).Sayi
+            VeritabanıVersiyonu = GKimlik(enumKimlik.Versiyon).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKimlik(enumKimlik.Kimlik_VeritabanıVersiyonu).Sayi = value
+            GKimlik(enumKimlik.Versiyon).Sayi = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_VeritabanıVersiyonu, value, "")
+                KitapKimlikVeritabanınaKaydet(enumKimlik.Versiyon, value, "")
             End If
         End Set
     End Property
@@ -387,56 +387,56 @@ Public Class ClassKitap
     End Function
     Public Property Kimlik_Kitap() As String
         Get
-            Kimlik_Kitap = GKimlik(enumKimlik.Kimlik_Kitap).Metin
+            Kimlik_Kitap = GKimlik(enumKimlik.Kitap).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_Kitap).Metin = value
+            GKimlik(enumKimlik.Kitap).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_Kitap, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.Kitap, 0, value)
             End If
         End Set
     End Property
     Public Property Kimlik_Guncelleme() As String
         Get
-            Kimlik_Guncelleme = GKimlik(enumKimlik.Kimlik_GuncellemeTarihi).Metin
+            Kimlik_Guncelleme = GKimlik(enumKimlik.Guncelleme).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_GuncellemeTarihi).Metin = value
+            GKimlik(enumKimlik.Guncelleme).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_GuncellemeTarihi, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.Guncelleme, 0, value)
             End If
         End Set
     End Property
     Public Property Kimlik_Olusturan() As String
         Get
-            Kimlik_Olusturan = GKimlik(enumKimlik.Kimlik_Olusturan).Metin
+            Kimlik_Olusturan = GKimlik(enumKimlik.Olusturan).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_Olusturan).Metin = value
+            GKimlik(enumKimlik.Olusturan).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_Olusturan, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.Olusturan, 0, value)
             End If
         End Set
     End Property
     Public Property Kimlik_OlusturanLink() As String
         Get
-            Kimlik_OlusturanLink = GKimlik(enumKimlik.Kimlik_OlusturanLink).Metin
+            Kimlik_OlusturanLink = GKimlik(enumKimlik.OlusturanLink).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_OlusturanLink).Metin = value
+            GKimlik(enumKimlik.OlusturanLink).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_OlusturanLink, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.OlusturanLink, 0, value)
             End If
         End Set
     End Property
     Public Property FtpKullanici() As String
         Get
-            FtpKullanici = GKimlik(enumKimlik.Kimlik_FtpKullanici).Metin
+            FtpKullanici = GKimlik(enumKimlik.FtpKullanici).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_FtpKullanici).Metin = value
+            GKimlik(enumKimlik.FtpKullanici).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_FtpKullanici, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.FtpKullanici, 0, value)
             End If
         End Set
     End Property
@@ -444,23 +444,23 @@ Public Class ClassKitap
 
     Public Property FtpKlasör() As String
         Get
-            FtpKlasör = GKimlik(enumKimlik.Kimlik_FtpKlasör).Metin
+            FtpKlasör = GKimlik(enumKimlik.FtpKlasor).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_FtpKlasör).Metin = value
+            GKimlik(enumKimlik.FtpKlasor).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_FtpKlasör, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.FtpKlasor, 0, value)
             End If
         End Set
     End Property
     Public Property FtpSifre() As String
         Get
-            FtpSifre = GKimlik(enumKimlik.Kimlik_FtpSifre).Metin
+            FtpSifre = GKimlik(enumKimlik.FtpSifre).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_FtpSifre).Metin = value
+            GKimlik(enumKimlik.FtpSifre).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_FtpSifre, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.FtpSifre, 0, value)
             End If
         End Set
     End Property
@@ -468,96 +468,96 @@ Public Class ClassKitap
    
     Public Property FtpDefault() As Byte
         Get
-            Return GKimlik(enumKimlik.Kimlik_FtpDefault).Sayi
+            Return GKimlik(enumKimlik.FtpDefault).Sayi
         End Get
         Set(ByVal value As Byte)
-            GKimlik(enumKimlik.Kimlik_FtpDefault).Sayi = value
+            GKimlik(enumKimlik.FtpDefault).Sayi = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_FtpDefault, value, "")
+                KitapKimlikVeritabanınaKaydet(enumKimlik.FtpDefault, value, "")
             End If
         End Set
     End Property
 
     Public Property Kimlik_Aciklama() As String
         Get
-            Kimlik_Aciklama = GKimlik(enumKimlik.Kimlik_Aciklama).Metin
+            Kimlik_Aciklama = GKimlik(enumKimlik.Aciklama).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_Aciklama).Metin = value
+            GKimlik(enumKimlik.Aciklama).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_Aciklama, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.Aciklama, 0, value)
             End If
         End Set
     End Property
 
     Public Property Kimlik_SifreDegistirme() As String
         Get
-            Kimlik_SifreDegistirme = GKimlik(enumKimlik.Kimlik_SifreDegistirme).Metin
+            Kimlik_SifreDegistirme = GKimlik(enumKimlik.SifreDegistirme).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_SifreDegistirme).Metin = value
+            GKimlik(enumKimlik.SifreDegistirme).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_SifreDegistirme, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.SifreDegistirme, 0, value)
             End If
         End Set
     End Property
     
     Public Property Kimlik_SifreOkuma() As String
         Get
-            Kimlik_SifreOkuma = GKimlik(enumKimlik.Kimlik_SifreOkuma).Metin
+            Kimlik_SifreOkuma = GKimlik(enumKimlik.SifreOkuma).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_SifreOkuma).Metin = value
+            GKimlik(enumKimlik.SifreOkuma).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_SifreOkuma, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.SifreOkuma, 0, value)
             End If
         End Set
     End Property
     Public ReadOnly Property Kimlik_PicEtiket()
         Get
-            Kimlik_PicEtiket = GKimlik(enumKimlik.Kimlik_PicEtiket).Obje
+            Kimlik_PicEtiket = GKimlik(enumKimlik.PicEtiket).Obje
         End Get
     End Property
     Public WriteOnly Property Kimlik_PicEtiketYukle()
         Set(ByVal value)
             If B.ProgramYüklendi Then
-                ResmiVeritabanınaKaydet("Kitap", 2, enumKimlik.Kimlik_PicEtiket)
+                ResmiVeritabanınaKaydet("Kitap", 2, enumKimlik.PicEtiket)
             End If
         End Set
     End Property
 
     Public Property Update() As Long
         Get
-            Update = GKimlik(enumKimlik.Kimlik_Update).Sayi
+            Update = GKimlik(enumKimlik.KimlikUpdate).Sayi
         End Get
         Set(ByVal value As Long)
-            GKimlik(enumKimlik.Kimlik_Update).Sayi = value
+            GKimlik(enumKimlik.KimlikUpdate).Sayi = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_Update, value, "")
+                KitapKimlikVeritabanınaKaydet(enumKimlik.KimlikUpdate, value, "")
             End If
         End Set
     End Property
 
     Public Property Kimlik_EklenenGuncellemeler() As String
         Get
-            Kimlik_EklenenGuncellemeler = GKimlik(enumKimlik.Kimlik_EklenenGüncellemeler).Metin
+            Kimlik_EklenenGuncellemeler = GKimlik(enumKimlik.EklenenGuncellemeler).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_EklenenGüncellemeler).Metin = value
+            GKimlik(enumKimlik.EklenenGuncellemeler).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_EklenenGüncellemeler, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.EklenenGuncellemeler, 0, value)
             End If
         End Set
     End Property
 
     Public Property KimlikNo() As String
         Get
-            KimlikNo = GKimlik(enumKimlik.Kimlik_KimlikNo).Metin
+            KimlikNo = GKimlik(enumKimlik.KimlikNo).Metin
         End Get
         Set(ByVal value As String)
-            GKimlik(enumKimlik.Kimlik_KimlikNo).Metin = value
+            GKimlik(enumKimlik.KimlikNo).Metin = value
             If B.ProgramYüklendi Then
-                KitapKimlikVeritabanınaKaydet(enumKimlik.Kimlik_KimlikNo, 0, value)
+                KitapKimlikVeritabanınaKaydet(enumKimlik.KimlikNo, 0, value)
             End If
         End Set
     End Property
@@ -594,16 +594,16 @@ Public Class ClassKitap
         End If
     End Sub
     Private Sub KitapBilgisiGir(ByVal Kitap As String)
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_GuncellemeTarihi, 0, Date.Today.ToShortDateString)
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_Kitap, 0, Genel.CumleDuzelt(Kitap))
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_KimlikNo, 0, Genel.CumleDuzelt(IdGetir()))
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Guncelleme, 0, Date.Today.ToShortDateString)
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kitap, 0, Genel.CumleDuzelt(Kitap))
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.KimlikNo, 0, Genel.CumleDuzelt(IdGetir()))
     End Sub
     Private Sub KitapBilgisiGirGüncellemeİçin(ByVal PaketNo As String)
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_GuncellemeTarihi, 0, Date.Today.ToShortDateString)
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_Kitap, 0, Genel.CumleDuzelt(Kimlik_Kitap))
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_KimlikNo, 0, Genel.CumleDuzelt(KimlikNo))
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_Olusturan, 0, Genel.CumleDuzelt(Kimlik_Olusturan))
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kimlik_Update, PaketNo, 0)
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Guncelleme, 0, Date.Today.ToShortDateString)
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Kitap, 0, Genel.CumleDuzelt(Kimlik_Kitap))
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.KimlikNo, 0, Genel.CumleDuzelt(KimlikNo))
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Olusturan, 0, Genel.CumleDuzelt(Kimlik_Olusturan))
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.KimlikUpdate, PaketNo, 0)
     End Sub
     Private Sub AltKonuOluştur(ByVal Altkonu As String)
         Altkonu = Genel.CumleDuzelt(Altkonu)

@@ -233,15 +233,15 @@ Public Class ClassYazdırma
 
     Public Property SorularGurupSayisi() As Byte
         Get
-            SorularGurupSayisi = GYazdır(enumYazdir.SorularGrupSayisi).Sayi
+            SorularGurupSayisi = GYazdır(enumYazdir.SorularGurupSayisi).Sayi
         End Get
         Set(ByVal value As Byte)
             ' A Byte cannot be negative, so only 0 is rejected. In that case neither the stored
             ' value nor the database changes.
             If value < 1 Then
             ElseIf value >= 1 Then
-                GYazdır(enumYazdir.SorularGrupSayisi).Sayi = value
-                AyarlaInt(enumYazdir.SorularGrupSayisi, True)
+                GYazdır(enumYazdir.SorularGurupSayisi).Sayi = value
+                AyarlaInt(enumYazdir.SorularGurupSayisi, True)
             End If
         End Set
     End Property
@@ -261,11 +261,11 @@ Public Class ClassYazdırma
 
     Public Property CevapAnahtarıGörünsün() As Byte
         Get
-            CevapAnahtarıGörünsün = GYazdır(enumYazdir.CevaplarAnahtariGoruns).Sayi
+            CevapAnahtarıGörünsün = GYazdır(enumYazdir.CevaplarAnahtarGorunsun).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.CevaplarAnahtariGoruns).Sayi = value
-            AyarlaInt(enumYazdir.CevaplarAnahtariGoruns, True)
+            GYazdır(enumYazdir.CevaplarAnahtarGorunsun).Sayi = value
+            AyarlaInt(enumYazdir.CevaplarAnahtarGorunsun, True)
         End Set
     End Property
 
@@ -284,31 +284,31 @@ Public Class ClassYazdırma
 
     Public Property CevaplarDoğrularGörünsün() As Byte
         Get
-            CevaplarDoğrularGörünsün = GYazdır(enumYazdir.CevaplarDogrularGoruns).Sayi
+            CevaplarDoğrularGörünsün = GYazdır(enumYazdir.CevaplarDogrularGorunsun).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.CevaplarDogrularGoruns).Sayi = value
-            AyarlaInt(enumYazdir.CevaplarDogrularGoruns, True)
+            GYazdır(enumYazdir.CevaplarDogrularGorunsun).Sayi = value
+            AyarlaInt(enumYazdir.CevaplarDogrularGorunsun, True)
         End Set
     End Property
 
     Public Property CevaplarıYazımŞekli() As Byte
         Get
-            CevaplarıYazımŞekli = GYazdır(enumYazdir.CevaplarinYazimSekli).Sayi
+            CevaplarıYazımŞekli = GYazdır(enumYazdir.CevaplariYazimSekli).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.CevaplarinYazimSekli).Sayi = value
-            AyarlaInt(enumYazdir.CevaplarinYazimSekli, True)
+            GYazdır(enumYazdir.CevaplariYazimSekli).Sayi = value
+            AyarlaInt(enumYazdir.CevaplariYazimSekli, True)
         End Set
     End Property
 
     Public Property LogoGörünsün() As Byte
         Get
-            LogoGörünsün = GYazdır(enumYazdir.LogoGoruns).Sayi
+            LogoGörünsün = GYazdır(enumYazdir.LogoGorunsun).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.LogoGoruns).Sayi = value
-            AyarlaInt(enumYazdir.LogoGoruns, True)
+            GYazdır(enumYazdir.LogoGorunsun).Sayi = value
+            AyarlaInt(enumYazdir.LogoGorunsun, True)
         End Set
     End Property
 
@@ -324,212 +324,212 @@ Public Class ClassYazdırma
 
     Public Property NumaraFontu() As Font
         Get
-            NumaraFontu = Genel.YazıTipi_CümleyiÇevir(GYazdır(enumYazdir.NumaraFontu).Metin)
+            NumaraFontu = Genel.YazıTipi_CümleyiÇevir(GYazdır(enumYazdir.BicimSoruNumarasiFontu).Metin)
         End Get
         Set(ByVal value As Font)
-            GYazdır(enumYazdir.NumaraFontu).Metin = Genel.YazıTipi_CümleyeÇevir(value)
-            AyarlaStr(enumYazdir.NumaraFontu, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiFontu).Metin = Genel.YazıTipi_CümleyeÇevir(value)
+            AyarlaStr(enumYazdir.BicimSoruNumarasiFontu, True)
         End Set
     End Property
 
     Public Property NumarasaStili() As Byte
         Get
-            NumarasaStili = GYazdır(enumYazdir.NumaraStili).Sayi
+            NumarasaStili = GYazdır(enumYazdir.BicimSoruNumarasiSitili).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.NumaraStili).Sayi = value
-            AyarlaInt(enumYazdir.NumaraStili, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiSitili).Sayi = value
+            AyarlaInt(enumYazdir.BicimSoruNumarasiSitili, True)
         End Set
     End Property
 
     Public Property NumaraKonumu() As String
         Get
-            NumaraKonumu = GYazdır(enumYazdir.NumaralarKonumu).Metin
+            NumaraKonumu = GYazdır(enumYazdir.BicimSoruNumarasiKonumu).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.NumaralarKonumu).Metin = value
-            AyarlaStr(enumYazdir.NumaralarKonumu, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiKonumu).Metin = value
+            AyarlaStr(enumYazdir.BicimSoruNumarasiKonumu, True)
         End Set
     End Property
 
     Public Property NumaraBaşlangıç() As Integer
         Get
-            NumaraBaşlangıç = GYazdır(enumYazdir.NumaraBaslangic).Sayi
+            NumaraBaşlangıç = GYazdır(enumYazdir.BicimSoruNumarasiBaslangic).Sayi
         End Get
         Set(ByVal value As Integer)
-            GYazdır(enumYazdir.NumaraBaslangic).Sayi = value
-            AyarlaInt(enumYazdir.NumaraBaslangic, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiBaslangic).Sayi = value
+            AyarlaInt(enumYazdir.BicimSoruNumarasiBaslangic, True)
         End Set
     End Property
 
     Public Property NumaraÖnEk() As String
         Get
-            NumaraÖnEk = GYazdır(enumYazdir.NumaraOnEk).Metin
+            NumaraÖnEk = GYazdır(enumYazdir.BicimSoruNumarasiOnEk).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.NumaraOnEk).Metin = value
-            AyarlaStr(enumYazdir.NumaraOnEk, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiOnEk).Metin = value
+            AyarlaStr(enumYazdir.BicimSoruNumarasiOnEk, True)
         End Set
     End Property
 
     Public Property NumaraSonEk() As String
         Get
-            NumaraSonEk = GYazdır(enumYazdir.NumaraSonEk).Metin
+            NumaraSonEk = GYazdır(enumYazdir.BicimSoruNumarasiSonEk).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.NumaraSonEk).Metin = value
-            AyarlaStr(enumYazdir.NumaraSonEk, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiSonEk).Metin = value
+            AyarlaStr(enumYazdir.BicimSoruNumarasiSonEk, True)
         End Set
     End Property
 
     Public Property NumaraGirintiYeri() As String
         Get
-            NumaraGirintiYeri = GYazdır(enumYazdir.NumaraGirintiYeri).Metin
+            NumaraGirintiYeri = GYazdır(enumYazdir.BicimSoruNumarasiGirintiYeri).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.NumaraGirintiYeri).Metin = value
-            AyarlaStr(enumYazdir.NumaraGirintiYeri, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiGirintiYeri).Metin = value
+            AyarlaStr(enumYazdir.BicimSoruNumarasiGirintiYeri, True)
         End Set
     End Property
 
 
     Public Property NumaraSekmeBoşluğu() As String
         Get
-            NumaraSekmeBoşluğu = GYazdır(enumYazdir.NumaraSekme).Metin
+            NumaraSekmeBoşluğu = GYazdır(enumYazdir.BicimSoruNumarasiSekmeBoslugu).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.NumaraSekme).Metin = value
-            AyarlaStr(enumYazdir.NumaraSekme, True)
+            GYazdır(enumYazdir.BicimSoruNumarasiSekmeBoslugu).Metin = value
+            AyarlaStr(enumYazdir.BicimSoruNumarasiSekmeBoslugu, True)
         End Set
     End Property
 
     Public Property MaddeFontu() As Font
         Get
-            MaddeFontu = Genel.YazıTipi_CümleyiÇevir(GYazdır(enumYazdir.MaddeFontu).Metin)
+            MaddeFontu = Genel.YazıTipi_CümleyiÇevir(GYazdır(enumYazdir.BicimMaddeFontu).Metin)
         End Get
         Set(ByVal value As Font)
-            GYazdır(enumYazdir.MaddeFontu).Metin = Genel.YazıTipi_CümleyeÇevir(value)
-            AyarlaStr(enumYazdir.MaddeFontu, True)
+            GYazdır(enumYazdir.BicimMaddeFontu).Metin = Genel.YazıTipi_CümleyeÇevir(value)
+            AyarlaStr(enumYazdir.BicimMaddeFontu, True)
         End Set
     End Property
 
     Public Property MaddeStili() As Byte
         Get
-            MaddeStili = GYazdır(enumYazdir.MaddeStili).Sayi
+            MaddeStili = GYazdır(enumYazdir.BicimMaddeSitili).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.MaddeStili).Sayi = value
-            AyarlaInt(enumYazdir.MaddeStili, True)
+            GYazdır(enumYazdir.BicimMaddeSitili).Sayi = value
+            AyarlaInt(enumYazdir.BicimMaddeSitili, True)
         End Set
     End Property
 
     Public Property MaddeKonumu() As String
         Get
-            MaddeKonumu = GYazdır(enumYazdir.MaddeKonumu).Metin
+            MaddeKonumu = GYazdır(enumYazdir.BicimMaddeKonumu).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.MaddeKonumu).Metin = value
-            AyarlaStr(enumYazdir.MaddeKonumu, True)
+            GYazdır(enumYazdir.BicimMaddeKonumu).Metin = value
+            AyarlaStr(enumYazdir.BicimMaddeKonumu, True)
         End Set
     End Property
 
     Public Property MaddeÖnEk() As String
         Get
-            MaddeÖnEk = GYazdır(enumYazdir.MaddeOnEk).Metin
+            MaddeÖnEk = GYazdır(enumYazdir.BicimMaddeOnEk).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.MaddeOnEk).Metin = value
-            AyarlaStr(enumYazdir.MaddeOnEk, True)
+            GYazdır(enumYazdir.BicimMaddeOnEk).Metin = value
+            AyarlaStr(enumYazdir.BicimMaddeOnEk, True)
         End Set
     End Property
 
     Public Property MaddeSonEk() As String
         Get
-            MaddeSonEk = GYazdır(enumYazdir.MaddeSonEk).Metin
+            MaddeSonEk = GYazdır(enumYazdir.BicimMaddeSonEk).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.MaddeSonEk).Metin = value
-            AyarlaStr(enumYazdir.MaddeSonEk, True)
+            GYazdır(enumYazdir.BicimMaddeSonEk).Metin = value
+            AyarlaStr(enumYazdir.BicimMaddeSonEk, True)
         End Set
     End Property
 
     Public Property MaddeGirintiYeri() As String
         Get
-            MaddeGirintiYeri = GYazdır(enumYazdir.MaddeGirintiYeri).Metin
+            MaddeGirintiYeri = GYazdır(enumYazdir.BicimMaddeGirintiYeri).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.MaddeGirintiYeri).Metin = value
-            AyarlaStr(enumYazdir.MaddeGirintiYeri, True)
+            GYazdır(enumYazdir.BicimMaddeGirintiYeri).Metin = value
+            AyarlaStr(enumYazdir.BicimMaddeGirintiYeri, True)
         End Set
     End Property
 
     Public Property MaddeSekmeBoşluğu() As String
         Get
-            MaddeSekmeBoşluğu = GYazdır(enumYazdir.MaddeSekme).Metin
+            MaddeSekmeBoşluğu = GYazdır(enumYazdir.BicimMaddeSekmeBoslugu).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.MaddeSekme).Metin = value
-            AyarlaStr(enumYazdir.MaddeSekme, True)
+            GYazdır(enumYazdir.BicimMaddeSekmeBoslugu).Metin = value
+            AyarlaStr(enumYazdir.BicimMaddeSekmeBoslugu, True)
         End Set
     End Property
 
     Public Property SorularHizası() As Byte
         Get
-            SorularHizası = GYazdır(enumYazdir.SorularHizasi).Sayi
+            SorularHizası = GYazdır(enumYazdir.BicimSorularHizasi).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.SorularHizasi).Sayi = value
-            AyarlaInt(enumYazdir.SorularHizasi, True)
+            GYazdır(enumYazdir.BicimSorularHizasi).Sayi = value
+            AyarlaInt(enumYazdir.BicimSorularHizasi, True)
         End Set
     End Property
 
     Public Property SayfaNoKonumu() As Byte
         Get
-            SayfaNoKonumu = GYazdır(enumYazdir.SayfaNumarasiKonumu).Sayi
+            SayfaNoKonumu = GYazdır(enumYazdir.SayfaNoKonumu).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.SayfaNumarasiKonumu).Sayi = value
-            AyarlaInt(enumYazdir.SayfaNumarasiKonumu, True)
+            GYazdır(enumYazdir.SayfaNoKonumu).Sayi = value
+            AyarlaInt(enumYazdir.SayfaNoKonumu, True)
         End Set
     End Property
 
     Public Property SayfaNoHizası() As Byte
         Get
-            SayfaNoHizası = GYazdır(enumYazdir.SayfaNumarasiHizasi).Sayi
+            SayfaNoHizası = GYazdır(enumYazdir.SayfaNoHizasi).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.SayfaNumarasiHizasi).Sayi = value
-            AyarlaInt(enumYazdir.SayfaNumarasiHizasi, True)
+            GYazdır(enumYazdir.SayfaNoHizasi).Sayi = value
+            AyarlaInt(enumYazdir.SayfaNoHizasi, True)
         End Set
     End Property
 
     Public Property SayfaNoGörünsün() As Byte
         Get
-            SayfaNoGörünsün = GYazdır(enumYazdir.SayfaNumarasiGoruns).Sayi
+            SayfaNoGörünsün = GYazdır(enumYazdir.SayfaNoGorunsun).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.SayfaNumarasiGoruns).Sayi = value
-            AyarlaInt(enumYazdir.SayfaNumarasiGoruns, True)
+            GYazdır(enumYazdir.SayfaNoGorunsun).Sayi = value
+            AyarlaInt(enumYazdir.SayfaNoGorunsun, True)
         End Set
     End Property
 
     Public Property SayfaNoBirinciSayfadaGorunmesin() As Byte
         Get
-            SayfaNoBirinciSayfadaGorunmesin = GYazdır(enumYazdir.SayfaNumarasiBirinciSayfadaGorunmesin).Sayi
+            SayfaNoBirinciSayfadaGorunmesin = GYazdır(enumYazdir.SayfaNoBirinciSayfadaGorunmesin).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.SayfaNumarasiBirinciSayfadaGorunmesin).Sayi = value
-            AyarlaInt(enumYazdir.SayfaNumarasiBirinciSayfadaGorunmesin, True)
+            GYazdır(enumYazdir.SayfaNoBirinciSayfadaGorunmesin).Sayi = value
+            AyarlaInt(enumYazdir.SayfaNoBirinciSayfadaGorunmesin, True)
         End Set
     End Property
 
     Public Property KağıtDurumu() As Byte
         Get
-            KağıtDurumu = GYazdır(enumYazdir.SayfaDurumu).Sayi
+            KağıtDurumu = GYazdır(enumYazdir.KagitDurumu).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.SayfaDurumu).Sayi = value
-            AyarlaInt(enumYazdir.SayfaDurumu, True)
+            GYazdır(enumYazdir.KagitDurumu).Sayi = value
+            AyarlaInt(enumYazdir.KagitDurumu, True)
         End Set
     End Property
 
@@ -540,61 +540,61 @@ Public Class ClassYazdırma
     ''' </summary>
     Public Property KağıtKenarBoşluğuSol() As String
         Get
-            KağıtKenarBoşluğuSol = GYazdır(enumYazdir.SayfaSolKenarBoslugu).Metin
+            KağıtKenarBoşluğuSol = GYazdır(enumYazdir.KagitBoslukSol).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.SayfaSolKenarBoslugu).Metin = value
-            AyarlaStr(enumYazdir.SayfaSolKenarBoslugu, True)
+            GYazdır(enumYazdir.KagitBoslukSol).Metin = value
+            AyarlaStr(enumYazdir.KagitBoslukSol, True)
         End Set
     End Property
 
     Public Property KağıtKenarBoşluğuSağ() As String
         Get
-            KağıtKenarBoşluğuSağ = GYazdır(enumYazdir.SayfaSagKenarBoslugu).Metin
+            KağıtKenarBoşluğuSağ = GYazdır(enumYazdir.KagitBoslukSag).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.SayfaSagKenarBoslugu).Metin = value
-            AyarlaStr(enumYazdir.SayfaSagKenarBoslugu, True)
+            GYazdır(enumYazdir.KagitBoslukSag).Metin = value
+            AyarlaStr(enumYazdir.KagitBoslukSag, True)
         End Set
     End Property
 
     Public Property KağıtKenarBoşluğuÜst() As String
         Get
-            KağıtKenarBoşluğuÜst = GYazdır(enumYazdir.SayfaUstKenarBosluk).Metin
+            KağıtKenarBoşluğuÜst = GYazdır(enumYazdir.KagitBoslukUst).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.SayfaUstKenarBosluk).Metin = value
-            AyarlaStr(enumYazdir.SayfaUstKenarBosluk, True)
+            GYazdır(enumYazdir.KagitBoslukUst).Metin = value
+            AyarlaStr(enumYazdir.KagitBoslukUst, True)
         End Set
     End Property
 
     Public Property KağıtKenarBoşluğuAlt() As String
         Get
-            KağıtKenarBoşluğuAlt = GYazdır(enumYazdir.SayfaAltKenarBoslugu).Metin
+            KağıtKenarBoşluğuAlt = GYazdır(enumYazdir.KagitBoslukAlt).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.SayfaAltKenarBoslugu).Metin = value
-            AyarlaStr(enumYazdir.SayfaAltKenarBoslugu, True)
+            GYazdır(enumYazdir.KagitBoslukAlt).Metin = value
+            AyarlaStr(enumYazdir.KagitBoslukAlt, True)
         End Set
     End Property
 
     Public Property KağıtParagrafAralığıÖnce() As Integer
         Get
-            KağıtParagrafAralığıÖnce = GYazdır(enumYazdir.ParagrafAraligiOnce).Sayi
+            KağıtParagrafAralığıÖnce = GYazdır(enumYazdir.KagitParagrafAraligiOnce).Sayi
         End Get
         Set(ByVal value As Integer)
-            GYazdır(enumYazdir.ParagrafAraligiOnce).Sayi = value
-            AyarlaInt(enumYazdir.ParagrafAraligiOnce, True)
+            GYazdır(enumYazdir.KagitParagrafAraligiOnce).Sayi = value
+            AyarlaInt(enumYazdir.KagitParagrafAraligiOnce, True)
         End Set
     End Property
 
     Public Property KağıtParagrafAralığıSonra() As Integer
         Get
-            KağıtParagrafAralığıSonra = GYazdır(enumYazdir.ParagrafAraligiSonra).Sayi
+            KağıtParagrafAralığıSonra = GYazdır(enumYazdir.KagitParagrafAraligiSonra).Sayi
         End Get
         Set(ByVal value As Integer)
-            GYazdır(enumYazdir.ParagrafAraligiSonra).Sayi = value
-            AyarlaInt(enumYazdir.ParagrafAraligiSonra, True)
+            GYazdır(enumYazdir.KagitParagrafAraligiSonra).Sayi = value
+            AyarlaInt(enumYazdir.KagitParagrafAraligiSonra, True)
         End Set
     End Property
 
@@ -610,11 +610,11 @@ Public Class ClassYazdırma
 
     Public Property ÜstYazıCümlesi() As String
         Get
-            ÜstYazıCümlesi = GYazdır(enumYazdir.UstYazi).Metin
+            ÜstYazıCümlesi = GYazdır(enumYazdir.UstYaziCumlesi).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.UstYazi).Metin = value
-            AyarlaStr(enumYazdir.UstYazi, True)
+            GYazdır(enumYazdir.UstYaziCumlesi).Metin = value
+            AyarlaStr(enumYazdir.UstYaziCumlesi, True)
         End Set
     End Property
 
@@ -660,11 +660,11 @@ Public Class ClassYazdırma
 
     Public Property AltYazıCümlesi() As String
         Get
-            AltYazıCümlesi = GYazdır(enumYazdir.AltYazi).Metin
+            AltYazıCümlesi = GYazdır(enumYazdir.AltYaziCumlesi).Metin
         End Get
         Set(ByVal value As String)
-            GYazdır(enumYazdir.AltYazi).Metin = value
-            AyarlaStr(enumYazdir.AltYazi, True)
+            GYazdır(enumYazdir.AltYaziCumlesi).Metin = value
+            AyarlaStr(enumYazdir.AltYaziCumlesi, True)
         End Set
     End Property
 
@@ -700,11 +700,11 @@ Public Class ClassYazdırma
 
     Public Property SoruPuanıGörünsün() As Byte
         Get
-            SoruPuanıGörünsün = GYazdır(enumYazdir.KitapSoruPuaniGoruns).Sayi
+            SoruPuanıGörünsün = GYazdır(enumYazdir.SoruPuaniGorunsun).Sayi
         End Get
         Set(ByVal value As Byte)
-            GYazdır(enumYazdir.KitapSoruPuaniGoruns).Sayi = value
-            AyarlaInt(enumYazdir.KitapSoruPuaniGoruns, True)
+            GYazdır(enumYazdir.SoruPuaniGorunsun).Sayi = value
+            AyarlaInt(enumYazdir.SoruPuaniGorunsun, True)
         End Set
     End Property
 
@@ -734,21 +734,21 @@ Public Class ClassYazdırma
     ''' </summary>
     Public Property SütunYazıRengi() As Color
         Get
-            SütunYazıRengi = Color.FromArgb(GYazdır(enumYazdir.SutunYazisiRengi).Sayi)
+            SütunYazıRengi = Color.FromArgb(GYazdır(enumYazdir.SutunYaziRengi).Sayi)
         End Get
         Set(ByVal value As Color)
-            GYazdır(enumYazdir.SutunYazisiRengi).Sayi = value.ToArgb
-            AyarlaInt(enumYazdir.SutunYazisiRengi, True)
+            GYazdır(enumYazdir.SutunYaziRengi).Sayi = value.ToArgb
+            AyarlaInt(enumYazdir.SutunYaziRengi, True)
         End Set
     End Property
 
     Public Property SütunArkaPlanRengi() As Color
         Get
-            SütunArkaPlanRengi = Color.FromArgb(GYazdır(enumYazdir.SutunArkaRengi).Sayi)
+            SütunArkaPlanRengi = Color.FromArgb(GYazdır(enumYazdir.SutunArkaPlanRengi).Sayi)
         End Get
         Set(ByVal value As Color)
-            GYazdır(enumYazdir.SutunArkaRengi).Sayi = value.ToArgb
-            AyarlaInt(enumYazdir.SutunArkaRengi, True)
+            GYazdır(enumYazdir.SutunArkaPlanRengi).Sayi = value.ToArgb
+            AyarlaInt(enumYazdir.SutunArkaPlanRengi, True)
         End Set
     End Property
     Public Property SütunYazısıHizası() As Byte
