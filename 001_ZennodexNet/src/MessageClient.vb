@@ -107,7 +107,7 @@ Public Class MessageClient
 
     Private Sub DosyaAdıVeBoyutunuAyıkla(ByVal GelenMesaj As String)
         Dim parçalar As String() = GelenMesaj.Split(New Char() {":"c})
-        If parçalar.Length = 2 AndAlso DosyaAdıGeçerli(parçalar(1)) Then
+        If parçalar.Length = 2 AndAlso MessageServer.DosyaAdıGeçerli(parçalar(1)) Then
             DosyaBoyutu = CLng(parçalar(0))
             DosyaAdı = parçalar(1)
             DosyaAdresi = GetTempDirectory() & "\" & DosyaAdı
@@ -120,11 +120,6 @@ Public Class MessageClient
         End If
     End Sub
 
-    Private Shared Function DosyaAdıGeçerli(ByVal ad As String) As Boolean
-        If String.IsNullOrEmpty(ad) OrElse ad = "." OrElse ad = ".." Then Return False
-        If ad.IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) >= 0 OrElse ad.Contains("\") Then Return False
-        Return System.IO.Path.GetFileName(ad) = ad
-    End Function
 #End Region
 
     Private Function CevapVer(ByVal Komut As String) As Boolean

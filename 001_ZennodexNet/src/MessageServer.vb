@@ -212,7 +212,7 @@ Public Class MessageServer
         Sıfırla()
     End Sub
 
-    Private Shared Function DosyaAdıGeçerli(ByVal ad As String) As Boolean
+    Friend Shared Function DosyaAdıGeçerli(ByVal ad As String) As Boolean
         If String.IsNullOrEmpty(ad) OrElse ad = "." OrElse ad = ".." Then Return False
         If ad.IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) >= 0 Then Return False
         ' A name that includes any directory part changes under GetFileName and is rejected.
@@ -398,7 +398,7 @@ Public Class MessageServer
         ' isDisposed keeps the clients and the listener from being closed twice.
         If Not (isDisposed) Then
             If disposing Then
-                For Each client As TcpClient In clients.Keys
+                For Each client As TcpClient In clients.Keys.ToArray()
                     client.GetStream().Close()
                     client.Close()
                 Next
