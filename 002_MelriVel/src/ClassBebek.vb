@@ -62,7 +62,7 @@ Public Class ClassBebek
         If B.ProgramYüklendi And Test.Açık = True Then
             ' Special scoring is saved for any answer shape other than 0, but the feedback message
             ' appears only when a question may be answered once and a feedback type is set.
-            If Form1.SoruTaslak1.TipCevapVerilen <> enmSoruTipi.Boş And Form1.SoruTaslak1.TipYeniCevapVerildi Then
+            If Form1.SoruTaslak1.TipCevapVerilen <> ClassCevap.TipVerilenŞık.Boş And Form1.SoruTaslak1.TipYeniCevapVerildi Then
                 If Form1.SoruTaslak1.TipCevapŞekli <> 0 Then
                     If (Not Test.SoruCevaplanmaCokKez) And (Test.GeriBildirimTipi <> 0) Then Form1.SoruTaslak1.GeriBildirimMesajiGoster()
                     Form1.SoruTaslak1.OzelPuanlamaVarsaKaydet()
@@ -194,7 +194,7 @@ Public Class ClassBebek
 
         Else
             If Form1.SoruTaslak1.KalıcıOlarakKaydedildi = False Then
-                Form1.SoruTaslak1.TipCevapVerilen = enmSoruTipi.Boş
+                Form1.SoruTaslak1.TipCevapVerilen = ClassCevap.TipVerilenŞık.Boş
             End If
         End If
     End Sub

@@ -1039,7 +1039,7 @@ Public Class ClassKitap
         KaydetmeAdresi = ""
         KaydetmeAdresi = DialogGösterKaydetme(Dil.KitabıKaydet, _
                                               Dil.KitapDosyaları, _
-                                              DosyaFiltreo.Kitap, KitapAdı)
+                                              enmDosyaTipi.Kitap, KitapAdı)
         If KaydetmeAdresi <> "" Then
             Try
                 If Kitap.Update = 1 Then

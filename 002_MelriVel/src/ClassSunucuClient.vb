@@ -3,7 +3,7 @@ Public Class ClassSunucuClient
     Public host As String = ""
     Public port As Int32 = SunucuPortu
 
-    Private WithEvents client As Zennodex.Net.MessageClient
+    Friend WithEvents client As Zennodex.Net.MessageClient
 
     Private Declare Function SendMessage _
   Lib "user32" Alias "SendMessageA" _

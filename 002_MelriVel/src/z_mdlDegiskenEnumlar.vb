@@ -196,3 +196,92 @@ Friend Enum enumYazdir
     SutunYazisiFontu = 74
     Logo = 80
 End Enum
+Module z_mdlDegiskenEnumlar
+    Friend Enum enmDosyaTipi
+        Kitap = 1
+        Test
+        TestAçık
+        Cevaplar
+        Güncelleme
+    End Enum
+    Friend Enum enmEklemeŞekli
+        Elle
+        Otomatik
+    End Enum
+End Module
+Public Enum enmProgram
+    Server
+    Client
+End Enum
+Public Enum enmDöndürme
+    YeniKitapOluştur
+    GöderSepete
+    GönderKitaba
+    GönderHedefKitapKonusuna
+    EtiketEkle
+    EtiketKaldır
+    KitapGüncellemePaketiOluştur
+    KitapGüncellemePaketiYukle
+End Enum
+Public Enum enmSeçenekSayısı As Byte
+    İki = 2
+    Üç
+    Dört
+    Beş
+    Altı
+    Yedi
+    Sekiz
+End Enum
+Public Enum enmOzellikDeğiştirme
+    Altkonu
+    GeriBildirim
+    Puan
+    Sınıf
+    Zorluk
+    ipucu
+    GuncellemeNo
+End Enum
+Public Enum enmTabGöster
+    Gösterme
+    Şifre
+    Güncelleme
+    Sıfırla
+End Enum
+Public Enum enmKonuTıklandı
+    KonuyuAç
+    TümKitabıGönder
+    TekSoruyuGönderSağTıkMenüsünden
+End Enum
+' Kitap kimliğindeki FtpDefault: 0 yok, 1 varsayılan sunucu, 2 kitap sahibinin sunucusu.
+Public Enum enmFtp
+    info
+    Melrivel_Default
+    Kitap_Sahibinin_FTP
+End Enum
+Public Enum enmMesajKodları
+    KitaptaFTPBilgisiYok = 2
+End Enum
+' Gorunum.KitapŞifreleriniKaydet değerleri.
+Public Enum enmSifreTips
+    Hiçbirzaman
+End Enum
+' Yazdırılan: 0/1 kitap, 2/3 test (sorular/cevaplar), 4 öğrenci cevapları.
+Public Enum enmTıklananMenü
+    Cevaplar = 4
+End Enum
+Public Enum Dosya
+    Dosya_Bulunamıyor
+    Dosya_Zaten_Mevcut
+    Dosyaya_Erişim_İzni_Yok
+    Erişim_Geçerli_Değil
+End Enum
+Public Enum buttonsol
+    BosBirsey
+    Normal
+    YanKitap
+    Arkakapak
+End Enum
+Public Enum buttonsag
+    BosBirsey
+    Normal
+End Enum

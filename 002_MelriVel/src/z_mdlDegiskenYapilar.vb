@@ -135,4 +135,32 @@ Module z_mdlDegiskenYapilar
         Dim ds As DataSet
         Dim Satır As DataRow
     End Structure
+    Structure StandartFontTipi
+        Dim FontAdı As String
+        Dim FontSize As Single
+    End Structure
 End Module
+' UC_SoruTaslak'ın gösterdiği sorunun satırı: metinler (Secenek.X) ve RTF akışları (Secenek.X2).
+Public Structure YapiSecenek
+    Dim A, B, C, D, E, F, G, H, Klasik, KlasikCevapVerilen As String
+    Dim A2, B2, C2, D2, E2, F2, G2, H2, Klasik2, KlasikCevapVerilen2 As IO.MemoryStream
+End Structure
+Public Structure YapiSoru
+    Dim id As Integer
+    Dim KayıtSatırı As Integer
+    Dim SiraNo As Integer
+    Dim HangiTaslak As Integer
+    Dim AltKonu As String
+    Dim SoruYalniz As String
+    Dim SoruYalniz2 As IO.MemoryStream
+    Dim Secenek As YapiSecenek
+    Dim SecenekTipi As Byte
+    Dim CevapVerilen As Byte
+    Dim VarsayilanPuan As Byte
+End Structure
+Public Structure YapiHatali
+    Dim Var As Boolean
+End Structure
+Public Structure YapiGorunum
+    Dim Yüklendi As Boolean
+End Structure
