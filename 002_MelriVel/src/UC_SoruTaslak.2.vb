@@ -17,7 +17,7 @@ Partial Public Class UC_SoruTaslak
     Public resimlerDY(9) As PictureBox
     Dim DoğruCevapRengi As Color = Color.LimeGreen
 
-    Private Sub AltSoruSepeti_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AltSoruSepeti_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AltSoruSepeti.Click
         Bebek.SayfaTazele()
 
         Gonder.Sepete(Soru.KayıtSatırı, True)
@@ -44,7 +44,7 @@ Partial Public Class UC_SoruTaslak
         End If
     End Sub
 
-    Private Sub CMenu1_Opened(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CMenu1_Opened(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenu1.Opened
         ' This is set before the state check, so it is recorded even when a test is open.
         KonuTıklandı = enmKonuTıklandı.TekSoruyuGönderSağTıkMenüsünden
 
@@ -70,7 +70,7 @@ Partial Public Class UC_SoruTaslak
 
     End Sub
 
-    Private Sub PicTutacak_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs)
+    Private Sub PicTutacak_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles PicTutacak.GiveFeedback
         ' This must be False, or Windows Forms keeps its default drag cursor.
         e.UseDefaultCursors = False
 
@@ -81,11 +81,11 @@ Partial Public Class UC_SoruTaslak
 
     End Sub
 
-    Private Sub PicTutacak_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicTutacak_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicTutacak.MouseUp
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub PicTutacak_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicTutacak_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicTutacak.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
             GenelSecilenSatirNo = Soru.KayıtSatırı
@@ -174,7 +174,7 @@ Partial Public Class UC_SoruTaslak
         LblSiraNo.Cursor = Cursors.Default
     End Sub
 
-    Private Sub rtbTaban_ContentsResized(ByVal sender As Object, ByVal e As System.Windows.Forms.ContentsResizedEventArgs)
+    Private Sub rtbTaban_ContentsResized(ByVal sender As Object, ByVal e As System.Windows.Forms.ContentsResizedEventArgs) Handles rtbTaban.ContentsResized
         If B.SoruYükleniyor = True Then
 
             ' sender is late bound. The box follows its content height only while a question is
@@ -183,11 +183,11 @@ Partial Public Class UC_SoruTaslak
         End If
     End Sub
 
-    Private Sub rtbTaban_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub rtbTaban_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles rtbTaban.DragEnter, Me.DragEnter
         If e.Data.GetDataPresent(DataFormats.Text) = True Then e.Effect = DragDropEffects.Copy
     End Sub
 
-    Private Sub rtbA_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rtbA_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtbA.MouseDown
         ' When no test is open, focus is always moved off the box.
         If Test.Açık = True Then
             ' For option types 1 to 15, focus always leaves the box. For other types it stays only
@@ -204,59 +204,59 @@ Partial Public Class UC_SoruTaslak
         End If
     End Sub
 
-    Private Sub rtbTıklandı(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rtbTıklandı(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtbTaban.MouseDown, rtbB.MouseDown, rtbC.MouseDown, rtbD.MouseDown, rtbE.MouseDown, rtbF.MouseDown, rtbG.MouseDown, rtbH.MouseDown
         frmTaban.btnFocus.Focus()
     End Sub
 
-    Private Sub Link_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Link_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Link.DoubleClick
         If WebAdresiDogrumu(TipOlusturanLink) = True Then
 
             Process.Start(TipOlusturanLink)
         End If
     End Sub
 
-    Private Sub PicTutacak_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicTutacak_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicTutacak.MouseMove
         ' imgList must hold at least 17 images. Index 16 shows while the mouse hovers, and index
         ' 15 shows after it leaves.
         PicTutacak.BackgroundImage = imgList.Images(16)
     End Sub
 
-    Private Sub PicTutacak_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PicTutacak_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicTutacak.MouseLeave
         PicTutacak.BackgroundImage = imgList.Images(15)
     End Sub
 
-    Private Sub tsMenuCogalt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsMenuCogalt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMenuCogalt.Click
         ' Only Yes duplicates the question. No and Cancel both leave it unchanged.
         If MsgBox(Soru.SiraNo.ToString & " numaraları soru çoğaltılsın mı?", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNoCancel) = vbYes Then
             GenelSoru.CogaltSimdi()
         End If
     End Sub
 
-    Private Sub tsMenuKopyala_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsMenuKopyala_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMenuKopyala.Click
         GenelSoru.KopyalaSimdi()
     End Sub
 
-    Private Sub tsMenuYapistir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsMenuYapistir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMenuYapistir.Click
 
         GenelSoru.YapıştırSimdi()
     End Sub
 
-    Private Sub tsMenuKes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsMenuKes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMenuKes.Click
         GenelSoru.KesSimdi()
     End Sub
 
-    Private Sub PanelUst_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs)
+    Private Sub PanelUst_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles PanelUst.GiveFeedback
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
             Cursor.Current = New Cursor(My.Resources.Surukle3.GetHicon())
         End If
     End Sub
 
-    Private Sub PanelUst_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelUst_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelUst.MouseUp
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub PanelUst_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelUst_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelUst.MouseDown
         If Test.AçıkVeyaGözdenGeçiriliyor = False Then
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 GenelSecilenSatirNo = Soru.KayıtSatırı
@@ -276,7 +276,7 @@ Partial Public Class UC_SoruTaslak
         End If
     End Sub
 
-    Private Sub LblSiraNo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LblSiraNo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblSiraNo.MouseDown
         If Test.AçıkVeyaGözdenGeçiriliyor = False Then
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 GenelSecilenSatirNo = Soru.KayıtSatırı
@@ -314,7 +314,7 @@ Partial Public Class UC_SoruTaslak
 
     End Sub
 
-    Private Sub tsMenuDuzenle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsMenuDuzenle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMenuDuzenle.Click
         ' An edit form that is already visible is disposed before this draft is opened for
         ' editing.
         If frmEkleSoru.Visible Then frmEkleSoru.Dispose()

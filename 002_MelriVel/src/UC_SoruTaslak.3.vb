@@ -119,7 +119,7 @@ Partial Public Class UC_SoruTaslak
         Dim Cevap As String = Geçici.Rtf
         Return Cevap
     End Function
-    Private Sub AltSuruklemeHedefi_Click(sender As Object, e As EventArgs)
+    Private Sub AltSuruklemeHedefi_Click(sender As Object, e As EventArgs) Handles AltSuruklemeHedefi.Click
         Bebek.SayfaTazele()
         Gonder.Kitaba(Gonder.KitapAdresi, Gonder.AdKonu, True)
     End Sub
