@@ -156,7 +156,7 @@ Public Structure YapiSoru
     Dim Secenek As YapiSecenek
     Dim SecenekTipi As Byte
     Dim CevapVerilen As Byte
-    Dim VarsayilanPuan As Byte
+    Dim VarsayilanPuan As Integer
 End Structure
 Public Structure YapiHatali
     Dim Var As Boolean
