@@ -608,6 +608,26 @@ Public Class ClassEklenecekSoru
     ''' <summary>
     ''' Değiştirilecek is 0, so an EklemeDurumu that was never set reads as edit mode.
     ''' </summary>
+    ''' <summary>
+    ''' Soru ekleme formundaki soru tipi düğmeleri; değer SeçiliSoruTipi'dir (cmbSoruTipi sırası).
+    ''' </summary>
+    Public Enum SoruTipleri As Byte
+        btnKlasik = 0
+        btnDoğruYanlış = 1
+        btnÇoktanSeçmeli_TekDoğru = 2
+        btnÇoktanSeçmeli_ÇokDoğru = 3
+        btnKısaCevap = 4
+    End Enum
+    ''' <summary>
+    ''' Soru tipinin ilk CevapTipi değeri: 0 klasik, 1 doğru/yanlış, 9–15 çok doğrulu, 16–23 kısa
+    ''' cevap. Seçenek sayısı eklenirken CevapTipi'ne katılır.
+    ''' </summary>
+    Public Enum CevapTipleri
+        cevaptipi_Klasik = 0
+        cevaptipi_DoğruYanlış = 1
+        cevaptipi_ÇoktanSeçmeli = 9
+        cevaptipi_KısaCevap = 16
+    End Enum
     Public Enum tipEkleme
         Değiştirilecek = 0
         YeniEklenecek = 1

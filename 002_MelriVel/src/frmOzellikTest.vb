@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Public Class frmOzellikTest
 
     Private Sub frmOzellikTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
