@@ -18,12 +18,12 @@ Module z_mdlDil
                 ' It is searched for in the assembly that holds frmTaban. Creating the
                 ' ResourceManager loads nothing yet. A wrong name shows up only when GetString
                 ' runs and throws MissingManifestResourceException.
-                RM = New System.Resources.ResourceManager("MelriVel.ResTR", GetType(frmTaban).Assembly)
+                RM = New System.Resources.ResourceManager("MelriVel.resTR", GetType(frmTaban).Assembly)
                 frmTaban.dil_Türkçe.Checked = True
             Case "English"
                 ' ResTR and ResEN are separate base names, so a key missing from one is never
                 ' taken from the other. Both files need every key that this module reads.
-                RM = New System.Resources.ResourceManager("MelriVel.ResEN", GetType(frmTaban).Assembly)
+                RM = New System.Resources.ResourceManager("MelriVel.resEN", GetType(frmTaban).Assembly)
                 frmTaban.dil_English.Checked = True
         End Select
     End Sub
@@ -691,6 +691,7 @@ Module z_mdlDil
         Dil.Üstte = rm.GetString("Üstte")
         Dil.AltAlta = rm.GetString("AltAlta")
         Dil.YanYana = rm.GetString("YanYana")
+        Dil.Kare = rm.GetString("Kare")
         Dil.Sıkı = rm.GetString("Sıkı")
         Dil.MetninÖnüne = rm.GetString("MetninÖnüne")
         Dil.MetninArkasına = rm.GetString("MetninArkasına")
@@ -707,7 +708,7 @@ Module z_mdlDil
         Dil.msjGuncellemeSıkıştırılıyor = rm.GetString("msjGuncellemeSıkıştırılıyor")
         Dil.msjKitapSıkıştırıldı = rm.GetString("msjKitapSıkıştırıldı")
         Dil.msjTestSıkıştırıldı = rm.GetString("msjTestSıkıştırıldı")
-        Dil.msjGuncellemeSıkıştırıldı = rm.GetString("msjGuncellemeSıkıştırıldı ")
+        Dil.msjGuncellemeSıkıştırıldı = rm.GetString("msjGuncellemeSıkıştırıldı")
         Dil.msjTestHazirlaniyor = rm.GetString("msjTestHazirlaniyor")
         Dil.msjKitapKaydediliyor = rm.GetString("msjKitapKaydediliyor")
         Dil.msjTestKaydediliyor = rm.GetString("msjTestKaydediliyor")
