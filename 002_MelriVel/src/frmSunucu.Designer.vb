@@ -260,6 +260,7 @@ Partial Class frmSunucu
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.Text = "Sunucu"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.panAyarlar.ResumeLayout(False)
         Me.panAyarlar.PerformLayout()
         CType(Me.listeOgrenci, System.ComponentModel.ISupportInitialize).EndInit()

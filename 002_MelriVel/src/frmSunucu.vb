@@ -5,6 +5,14 @@
 ''' </summary>
 Public Class frmSunucu
 
+    ''' <summary>
+    ''' ClassSunucu.Aç shows the form with a bare Show, so it is made a page of frmTaban here.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        Me.MdiParent = frmTaban
+    End Sub
+
     Private Sub frmSunucu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KontrolleriRenklendir(Me)
         listeOgrenci.Columns("Bilgisayar").HeaderText = Dil.Bilgisayar
