@@ -56,7 +56,8 @@ Public Class frmYazdir
         End Try
 
         Bar.Minimum = 0
-        Bar.Maximum = db.SoruSayısı + 1
+        ' One step per question written, and one more per question of the answer key.
+        Bar.Maximum = 2 * db.SoruSayısı + 1
         Bar.Value = 0
         ' The question writers print the leaf on show and then turn to the next one.
         Bebek.YaprakDegistir(0)
