@@ -13,19 +13,20 @@ Partial Public Class ctlFiltre
     End Function
 
     Private Sub chkZorluk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkZorluk1.CheckedChanged, chkZorluk2.CheckedChanged, chkZorluk3.CheckedChanged, chkZorluk4.CheckedChanged, chkZorluk5.CheckedChanged
-        FKitap.Zorluk1 = KutuDeğeri(chkZorluk1)
-        FKitap.Zorluk2 = KutuDeğeri(chkZorluk2)
-        FKitap.Zorluk3 = KutuDeğeri(chkZorluk3)
-        FKitap.Zorluk4 = KutuDeğeri(chkZorluk4)
-        FKitap.Zorluk5 = KutuDeğeri(chkZorluk5)
+        ' Yalnız değişen kutu yazılır; SeciliOzellikleriGir kutuları tek tek doldururken diğerleri bozulmaz.
+        If sender Is chkZorluk1 Then FKitap.Zorluk1 = KutuDeğeri(chkZorluk1)
+        If sender Is chkZorluk2 Then FKitap.Zorluk2 = KutuDeğeri(chkZorluk2)
+        If sender Is chkZorluk3 Then FKitap.Zorluk3 = KutuDeğeri(chkZorluk3)
+        If sender Is chkZorluk4 Then FKitap.Zorluk4 = KutuDeğeri(chkZorluk4)
+        If sender Is chkZorluk5 Then FKitap.Zorluk5 = KutuDeğeri(chkZorluk5)
     End Sub
 
     Private Sub chkCevapTipi_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCvpKlasik.CheckedChanged, chkCvpDY.CheckedChanged, chkCoktanSecmeliTekDogru.CheckedChanged, chkCoktanSecmeliCokDogru.CheckedChanged, chkKisaCevapli.CheckedChanged
-        FKitap.CvpKlasik = KutuDeğeri(chkCvpKlasik)
-        FKitap.CvpDY = KutuDeğeri(chkCvpDY)
-        FKitap.CvpCoktanSecmeliTekDogru = KutuDeğeri(chkCoktanSecmeliTekDogru)
-        FKitap.CvpCoktanSecmeliCokDogru = KutuDeğeri(chkCoktanSecmeliCokDogru)
-        FKitap.CvpKisaCevapli = KutuDeğeri(chkKisaCevapli)
+        If sender Is chkCvpKlasik Then FKitap.CvpKlasik = KutuDeğeri(chkCvpKlasik)
+        If sender Is chkCvpDY Then FKitap.CvpDY = KutuDeğeri(chkCvpDY)
+        If sender Is chkCoktanSecmeliTekDogru Then FKitap.CvpCoktanSecmeliTekDogru = KutuDeğeri(chkCoktanSecmeliTekDogru)
+        If sender Is chkCoktanSecmeliCokDogru Then FKitap.CvpCoktanSecmeliCokDogru = KutuDeğeri(chkCoktanSecmeliCokDogru)
+        If sender Is chkKisaCevapli Then FKitap.CvpKisaCevapli = KutuDeğeri(chkKisaCevapli)
     End Sub
 
     Private Sub chkSinif_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSinif1.CheckedChanged, chkSinif2.CheckedChanged, chkSinif3.CheckedChanged, chkSinif4.CheckedChanged, chkSinif5.CheckedChanged, chkSinif6.CheckedChanged, chkSinif7.CheckedChanged, chkSinif8.CheckedChanged, chkSinif9.CheckedChanged, chkSinif10.CheckedChanged, chkSinif11.CheckedChanged, chkSinif12.CheckedChanged, chkSinif13.CheckedChanged, chkSinif14.CheckedChanged, chkSinif15.CheckedChanged

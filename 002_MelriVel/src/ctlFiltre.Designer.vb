@@ -194,7 +194,7 @@ Partial Class ctlFiltre
         Me.chkO2.Location = New System.Drawing.Point(96, 0)
         Me.chkO2.Name = "chkO2"
         Me.chkO2.Size = New System.Drawing.Size(104, 20)
-        Me.chkO2.Text = "Önemli olmayan"
+        Me.chkO2.Text = "Önemsiz"
         Me.Panel1.Controls.Add(Me.chkO2)
         Me.Panel3.Location = New System.Drawing.Point(0, 21)
         Me.Panel3.Name = "Panel3"
@@ -222,7 +222,7 @@ Partial Class ctlFiltre
         Me.chkY2.Location = New System.Drawing.Point(96, 0)
         Me.chkY2.Name = "chkY2"
         Me.chkY2.Size = New System.Drawing.Size(104, 20)
-        Me.chkY2.Text = "Yazdırılmayacak"
+        Me.chkY2.Text = "Yazdırılmaz"
         Me.Panel2.Controls.Add(Me.chkY2)
         Me.Panel4.Location = New System.Drawing.Point(0, 63)
         Me.Panel4.Name = "Panel4"
@@ -231,12 +231,12 @@ Partial Class ctlFiltre
         Me.chkB1.Location = New System.Drawing.Point(0, 0)
         Me.chkB1.Name = "chkB1"
         Me.chkB1.Size = New System.Drawing.Size(95, 20)
-        Me.chkB1.Text = "Klasörüm"
+        Me.chkB1.Text = "Klasörümde"
         Me.Panel4.Controls.Add(Me.chkB1)
         Me.chkB2.Location = New System.Drawing.Point(96, 0)
         Me.chkB2.Name = "chkB2"
         Me.chkB2.Size = New System.Drawing.Size(104, 20)
-        Me.chkB2.Text = "Klasörümde olmayan"
+        Me.chkB2.Text = "Klasörde yok"
         Me.Panel4.Controls.Add(Me.chkB2)
         Me.PanIsaretler.Location = New System.Drawing.Point(0, 20)
         Me.PanIsaretler.Name = "PanIsaretler"
