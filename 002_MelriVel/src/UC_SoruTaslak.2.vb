@@ -298,6 +298,8 @@ Partial Public Class UC_SoruTaslak
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' Diziler, form gösterilmeden önce de (GosterSagTikMenuleri, Şıklar(i).Text) kullanılır.
+        UC_SoruTaslak_Load(Me, EventArgs.Empty)
 
         ' Add any initialization after the InitializeComponent() call.
         Soru.SoruYalniz2 = New MemoryStream

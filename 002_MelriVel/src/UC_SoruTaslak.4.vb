@@ -253,6 +253,8 @@ Partial Public Class UC_SoruTaslak
     ''' <summary>Bu taslağın numarası (1 veya 4), Form1.SoruTaslak1/SoruTaslak4.</summary>
     Public Property TipTaslakNo() As Integer
         Get
+            ' Verilmemişse taslağın adından alınır (SoruTaslak1 → 1, SoruTaslak4 → 4).
+            If Soru.HangiTaslak = 0 Then Soru.HangiTaslak = Val(Strings.Right(Me.Name, 1))
             Return Soru.HangiTaslak
         End Get
         Set(ByVal value As Integer)
@@ -319,9 +321,6 @@ Partial Public Class UC_SoruTaslak
         resimlerDY(6) = Pic6
         resimlerDY(7) = Pic7
         resimlerDY(8) = Pic8
-
-        ' Taslak numarası verilmemişse adından alınır (SoruTaslak1 → 1, SoruTaslak4 → 4).
-        If TipTaslakNo = 0 Then TipTaslakNo = Val(Strings.Right(Me.Name, 1))
     End Sub
 
     ''' <summary>
