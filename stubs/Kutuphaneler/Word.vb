@@ -26,9 +26,7 @@ Namespace Microsoft.Office.Interop.Word
     End Enum
 
     Public Enum WdPreferredWidthType
-        wdPreferredWidthAuto = 1
         wdPreferredWidthPercent = 2
-        wdPreferredWidthPoints = 3
     End Enum
 
     Public Enum WdGoToItem
@@ -39,7 +37,6 @@ Namespace Microsoft.Office.Interop.Word
     Public Enum WdGoToDirection
         wdGoToAbsolute = 1
         wdGoToFirst = 1
-        wdGoToNext = 2
         wdGoToPrevious = 3
         wdGoToLast = -1
     End Enum
@@ -47,7 +44,6 @@ Namespace Microsoft.Office.Interop.Word
     Public Enum WdBreakType
         wdSectionBreakContinuous = 3
         wdLineBreak = 6
-        wdPageBreak = 7
     End Enum
 
     Public Enum WdUnderline
@@ -57,30 +53,22 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Enum WdTrailingCharacter
         wdTrailingTab = 0
-        wdTrailingSpace = 1
-        wdTrailingNone = 2
     End Enum
 
     Public Enum WdListLevelAlignment
         wdListLevelAlignLeft = 0
-        wdListLevelAlignCenter = 1
-        wdListLevelAlignRight = 2
     End Enum
 
     Public Enum WdWrapType
-        wdWrapSquare = 0
         wdWrapTight = 1
     End Enum
 
     Public Enum WdWrapSideType
-        wdWrapBoth = 0
         wdWrapLeft = 1
-        wdWrapRight = 2
     End Enum
 
     Public Enum WdSaveFormat
         wdFormatDocument = 0
-        wdFormatRTF = 6
     End Enum
 
     Public Enum WdBorderType
@@ -89,14 +77,11 @@ Namespace Microsoft.Office.Interop.Word
         wdBorderBottom = -3
         wdBorderRight = -4
         wdBorderHorizontal = -5
-        wdBorderVertical = -6
         wdBorderDiagonalDown = -7
         wdBorderDiagonalUp = -8
     End Enum
 
     Public Enum WdStatistic
-        wdStatisticWords = 0
-        wdStatisticLines = 1
         wdStatisticPages = 2
     End Enum
 
@@ -104,7 +89,7 @@ Namespace Microsoft.Office.Interop.Word
     <ProgId("Word.Application")>
     Public Class ApplicationClass
         Public ReadOnly Property Documents As New Documents(Me)
-        Public Property ActiveDocument As Document
+        Friend ActiveDocument As Document
         Private görünür As Boolean
 
         Public ReadOnly Property Selection As Selection
@@ -140,12 +125,6 @@ Namespace Microsoft.Office.Interop.Word
         Friend Sub New(ByVal Uygulama As ApplicationClass)
             Me.Uygulama = Uygulama
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Liste.Count
-            End Get
-        End Property
 
         Public Function Add() As Document
             Dim Belge As New Document(Uygulama, "Belge" & (Liste.Count + 1).ToString)
@@ -186,7 +165,7 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Document
         Public ReadOnly Property Application As ApplicationClass
-        Public ReadOnly Property Name As String
+        Friend ReadOnly Name As String
         Public ReadOnly Property Paragraphs As New Paragraphs
         Public ReadOnly Property ListTemplates As New ListTemplates
         Public ReadOnly Property InlineShapes As New InlineShapes
@@ -256,15 +235,9 @@ Namespace Microsoft.Office.Interop.Word
             Return Başlar
         End Function
 
+        ''' <summary>The page count (the only statistic the program asks for).</summary>
         Public Function ComputeStatistics(ByVal Statistic As WdStatistic) As Integer
-            Select Case Statistic
-                Case WdStatistic.wdStatisticPages
-                    Return SayfaBaşları.Count
-                Case WdStatistic.wdStatisticLines
-                    Return Metin.Split(New Char() {CChar(vbCr), CChar(vbLf)}).Length
-                Case Else
-                    Return Metin.Split(New Char() {" "c, CChar(vbCr), CChar(vbLf), CChar(vbTab)}, StringSplitOptions.RemoveEmptyEntries).Length
-            End Select
+            Return SayfaBaşları.Count
         End Function
 
         ''' <summary>Pages: absolute (or first) page Count, the last page. Lines: the previous or the last line.</summary>
@@ -320,11 +293,6 @@ Namespace Microsoft.Office.Interop.Word
             Get
                 Dim Uzunluk As Integer = Belge.Metin.Length
                 Return New Range(Belge, Uzunluk, Uzunluk)
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Belge.Metin.Length
             End Get
         End Property
     End Class
