@@ -126,7 +126,7 @@ Module mdlPanelGörünüm
         frmTaban.mKitapAl.Enabled = False
         frmTaban.mKitapTara.Enabled = False
         frmTaban.mKitapVer.Enabled = False
-        frmTaban.mKitapSec.DropDown = Nothing
+        frmTaban.mKitapSec.DropDownItems.Clear() ' Mono: DropDown = Nothing throws
 
         frmTaban.umKonu.Visible = False
         frmTaban.menu2YeniKonu.Enabled = False
