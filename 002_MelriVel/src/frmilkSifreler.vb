@@ -3,6 +3,9 @@ Public Class frmilkSifreler
         Gonder.SuruklemeTipi = 0
         ' Applies the last chosen Dil once more before the dialog closes.
         DilIsleriniYap("Form1")
+        ' The first run is over once Kimlik.SifreDegistirme is filled (no password: MD5 of ""), so
+        ' this dialog and its Türkçe default do not come back at the next start.
+        Mysql_Veritabani.BilgiSetleString("ayarlar", "Kimlik", "SifreDegistirme", kripto.ToMD5(""), "1")
         Me.Close()
     End Sub
 
