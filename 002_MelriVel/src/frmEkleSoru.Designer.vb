@@ -4,6 +4,9 @@ Partial Class frmEkleSoru
 
     Public Sub New()
         InitializeComponent()
+        ' A page of frmTaban before its window exists: EkleVeBüyüt sets it again in Load, where
+        ' Mono would recreate the shown window and wait for it without end.
+        Me.MdiParent = frmTaban
     End Sub
 
     'Form overrides dispose to clean up the component list.
