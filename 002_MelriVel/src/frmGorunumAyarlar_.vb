@@ -84,7 +84,7 @@ Public Class frmGorunumAyarları
             Me.Dispose()
         Else
             GeçiciMesaj.Göster("", 2)
-            TabTaban.SelectTab(3)
+            TabTaban.SelectTab(TabSifre)
             txtSifre1.Focus()
         End If
     End Sub
