@@ -3,59 +3,46 @@ Imports System.Threading
 
 ''' <summary>
 ''' MelriVel'i, programın kendi başlangıcı gibi (frmTaban.Show → Form1_Load → AcilisAyarlari) ayrı bir
-''' uygulama alanında çalıştırır: her oturumun kendi genel değişkenleri ve varsayılan formları olur. Sürüm,
-''' programın baktığı yerde, StartupPath'teki mod.ini ile seçilir.
+''' süreçte çalıştırır: Testler.exe, verilen testin program tarafını programın içinde yürütür. Sürüm,
+''' programın baktığı yerde, StartupPath'teki (Testler.exe'nin klasörü) mod.ini ile seçilir.
 ''' </summary>
 Public Class ProgramOturumu
-    Implements IDisposable
 
-    Private ReadOnly alan As AppDomain
-    Private ReadOnly uç As ProgramUcu
-
-    Public Sub New(ByVal öğretmen As Boolean)
-        Dim modIni As String = Path.Combine(Application.StartupPath, "mod.ini")
+    Public Shared Sub Çalıştır(ByVal sınıf As Type, ByVal yöntem As String, ByVal öğretmen As Boolean)
+        Dim klasör As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim modIni As String = Path.Combine(klasör, "mod.ini")
         If öğretmen Then File.WriteAllText(modIni, "") Else File.Delete(modIni)
-        alan = AppDomain.CreateDomain("MelriVel", Nothing, New AppDomainSetup With {.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory})
-        uç = CType(alan.CreateInstanceAndUnwrap(GetType(ProgramUcu).Assembly.FullName, GetType(ProgramUcu).FullName), ProgramUcu)
+        Dim bilgi As New ProcessStartInfo("mono", """" & Path.Combine(klasör, "Testler.exe") & """ " & sınıf.FullName & " " & yöntem) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = klasör}
+        Using süreç As Process = Process.Start(bilgi)
+            Dim hata As Threading.Tasks.Task(Of String) = süreç.StandardError.ReadToEndAsync()
+            Dim çıktı As String = süreç.StandardOutput.ReadToEnd()
+            If Not süreç.WaitForExit(180000) Then süreç.Kill()
+            If süreç.ExitCode <> 0 Then Assert.Fail(yöntem & ":" & vbLf & çıktı & hata.Result)
+        End Using
     End Sub
-
-    ''' <summary>Paylaşılan (Shared) bir yöntemi program alanında çalıştırır; oradaki hata burada test hatası olur.</summary>
-    Public Sub Çalıştır(ByVal iş As Action)
-        Dim hata As String = uç.Çalıştır(iş)
-        If hata IsNot Nothing Then Assert.Fail(hata)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            AppDomain.Unload(alan)
-        Catch ex As CannotUnloadAppDomainException
-        End Try
-    End Sub
-End Class
-
-Public Class ProgramUcu
-    Inherits MarshalByRefObject
-
-    Public Sub New()
-        ProgramTarafı.Başlat()
-    End Sub
-
-    Public Function Çalıştır(ByVal iş As Action) As String
-        Try
-            iş()
-            Return Nothing
-        Catch ex As Exception
-            Return ex.ToString()
-        End Try
-    End Function
 End Class
 
 ''' <summary>
-''' Program alanında çalışır: programın formları kendi arayüz iş parçacığında yaşar; testler onlara bu
+''' Program sürecinde çalışır: programın formları kendi arayüz iş parçacığında yaşar; testler onlara bu
 ''' iş parçacığı üzerinden erişir. Kalıcı (modal) pencere açabilen işler ArayüzdeBaşlat ile başlatılır.
 ''' </summary>
 Public Module ProgramTarafı
     Private köprü As Control
+
+    Public Function Main(ByVal args As String()) As Integer
+        Try
+            Başlat()
+            Type.GetType(args(0)).GetMethod(args(1), Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, Nothing)
+            Console.Out.Flush()
+            Environment.Exit(0)
+        Catch ex As Exception
+            Console.WriteLine(If(ex.InnerException, ex).ToString())
+            Console.Out.Flush()
+            Environment.Exit(1)
+        End Try
+        Return 1
+    End Function
 
     Public Function Ana() As MelriVel.frmTaban
         Return MelriVel.My.MyProject.Forms.frmTaban
@@ -90,7 +77,7 @@ Public Module ProgramTarafı
         Return Arayüzden(Function() AçıkForm(ad))
     End Function
 
-    Friend Sub Başlat()
+    Private Sub Başlat()
         Dim hazır As New ManualResetEvent(False)
         Dim iş As New Thread(Sub()
                                  köprü = New Control()
@@ -105,10 +92,33 @@ Public Module ProgramTarafı
         ArayüzdeBaşlat(Sub() Ana().Show())
     End Sub
 
-    ''' <summary>Açılış bitene kadar bekler; ilk açılış penceresi (frmilkSifreler) gelirse Tamam'a basar.</summary>
-    Public Sub AçılışıBekle()
-        PencereBekle("frmilkSifreler")
-        Arayüzde(Sub() CType(AçıkForm("frmilkSifreler"), MelriVel.frmilkSifreler).btnTamam.PerformClick())
+    ''' <summary>
+    ''' Açılış bitene kadar bekler (Form1_Load bitti, tmrilkSifre çaldı); ilk açılış penceresi
+    ''' (frmilkSifreler) geldiyse Tamam'a basar ve True döner.
+    ''' </summary>
+    Public Function AçılışıBekle() As Boolean
+        Bekle(Function() Ana().tmrilkSifre.Enabled OrElse AçıkForm("frmilkSifreler") IsNot Nothing, "Form1_Load biter")
+        Bekle(Function() Not Ana().tmrilkSifre.Enabled, "tmrilkSifre çalar")
+        Thread.Sleep(500)
+        Dim ilk As MelriVel.frmilkSifreler = Arayüzden(Function() CType(AçıkForm("frmilkSifreler"), MelriVel.frmilkSifreler))
+        If ilk Is Nothing Then Return False
+        Arayüzde(Sub() ilk.btnTamam.PerformClick())
         Bekle(Function() AçıkForm("frmilkSifreler") Is Nothing, "ilk açılış penceresi kapanır")
-    End Sub
+        Return True
+    End Function
+
+    ''' <summary>Depo kökü: tests/Testler/bin/Debug/net48'in beş üstü.</summary>
+    Public Function DepoKökü() As String
+        Return Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+    End Function
+
+    Public Function VeritabanıÇalışıyor() As Boolean
+        Try
+            Using c As New System.Net.Sockets.TcpClient("127.0.0.1", 3506)
+                Return True
+            End Using
+        Catch ex As System.Net.Sockets.SocketException
+            Return False
+        End Try
+    End Function
 End Module
