@@ -14,4 +14,19 @@ Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' The page window stays maximized. Mono turns it to Normal, 2x2 pixels, when another page of
+    ''' frmTaban (frmEkleSoru, frmKitapAc…) is maximized over it, and leaves it so when that page is
+    ''' disposed; as Normal it then fills frmTaban's page area (Alan) whatever size that takes.
+    ''' </summary>
+    Private WithEvents Alan As Control
+
+    Private Sub Form1_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ParentChanged
+        Alan = Me.Parent
+    End Sub
+
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Alan.Resize
+        If Me.WindowState = FormWindowState.Normal AndAlso Alan IsNot Nothing Then Me.Bounds = Alan.ClientRectangle
+    End Sub
+
 End Class
