@@ -314,14 +314,16 @@ Public Class frmGuncellemePaketiEkle
                 PanAyarla(pan2, pan5)
                 TekDosyaGuncelle(DosyaAdresi) 'Direkt Yükle, İndir için güncellenmeyecek.
             Else
-                Me.Dispose()
+                ' Disposed once ShowDialog's loop runs: Mono raises Shown before that loop, which then
+                ' fails on the disposed form and ends the program.
+                Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
             End If
         ElseIf GenelGuncellemeDeğişkeni = "İnternettenPaketİndir" Then
             Yuklemeİnternetten = True
             PanAyarla(pan2, pan2)
             GuncellemeIndexIndırveOku()
         Else
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
         End If
 
     End Sub

@@ -143,7 +143,9 @@ Public Class frmGuncellemePaketiOLustur
             Me.Refresh()
             GeçiciMesaj.Göster("Veritabanında hata var", 2)
             Application.DoEvents()
-            Me.Dispose()
+            ' Disposed once ShowDialog's loop runs: Mono raises Shown before that loop, which then
+            ' fails on the disposed form and ends the program.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
             Exit Sub
         End If
         If GenelGuncellemeDeğişkeni = "DışarıyaAktar" Then
@@ -159,7 +161,7 @@ Public Class frmGuncellemePaketiOLustur
             Call Me.PanAyarla(pan3, pan7)
             GuncellemeIndexIndırveOku()
         Else
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
         End If
     End Sub
 

@@ -77,7 +77,9 @@ Public Class frmGuncellemePaketiYazari
         If FtpYukleme.Kimlik = "" Then
             GeçiciMesaj.Göster("", enmMesajKodları.KitaptaFTPBilgisiYok)
             Application.DoEvents()
-            Me.Dispose()
+            ' Disposed once ShowDialog's loop runs: Mono raises Shown before that loop, which then
+            ' fails on the disposed form and ends the program.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
             Exit Sub
         End If
 

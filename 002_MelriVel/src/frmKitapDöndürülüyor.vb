@@ -19,7 +19,9 @@ Public Class frmKitapDöndürülüyor
         Application.DoEvents()
         Döndür()
         ' Disposed rather than hidden, so the next ShowDialog gets a new form and Shown again.
-        Me.Dispose()
+        ' Disposed once ShowDialog's loop runs: Mono raises Shown before that loop, which then
+        ' fails on the disposed form and ends the program.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 
     Private Sub Döndür()
