@@ -594,12 +594,12 @@ Public Class ClassKitap
         End If
     End Sub
     Private Sub KitapBilgisiGir(ByVal Kitap As String)
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Guncelleme, 0, Date.Today.ToShortDateString)
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Guncelleme, 0, Date.Today.ToString("d.MM.yyyy"))
         KitapKimlikVeritabanınaKaydet2(enumKimlik.Kitap, 0, Genel.CumleDuzelt(Kitap))
         KitapKimlikVeritabanınaKaydet2(enumKimlik.KimlikNo, 0, Genel.CumleDuzelt(IdGetir()))
     End Sub
     Private Sub KitapBilgisiGirGüncellemeİçin(ByVal PaketNo As String)
-        KitapKimlikVeritabanınaKaydet2(enumKimlik.Guncelleme, 0, Date.Today.ToShortDateString)
+        KitapKimlikVeritabanınaKaydet2(enumKimlik.Guncelleme, 0, Date.Today.ToString("d.MM.yyyy"))
         KitapKimlikVeritabanınaKaydet2(enumKimlik.Kitap, 0, Genel.CumleDuzelt(Kimlik_Kitap))
         KitapKimlikVeritabanınaKaydet2(enumKimlik.KimlikNo, 0, Genel.CumleDuzelt(KimlikNo))
         KitapKimlikVeritabanınaKaydet2(enumKimlik.Olusturan, 0, Genel.CumleDuzelt(Kimlik_Olusturan))

@@ -394,7 +394,7 @@ Module Mysql_Veritabani
             Komut = New MySql.Data.MySqlClient.MySqlCommand("INSERT INTO Kimlik (id) VALUES (1)", Bağlantı)
             Komut.ExecuteNonQuery()
 
-            KitapKimlikVeritabanınaKaydet3(11, 0, Date.Today.ToShortDateString) ' guncelleme tarihi
+            KitapKimlikVeritabanınaKaydet3(11, 0, Date.Today.ToString("d.MM.yyyy")) ' guncelleme tarihi (day.month.year, as the update paths split it, whatever the culture)
 
             KitapKimlikVeritabanınaKaydet3(10, 0, KitapAdı.Substring(5)) ' kitabin adı
 
@@ -685,7 +685,7 @@ Module Mysql_Veritabani
             Komut = New MySql.Data.MySqlClient.MySqlCommand("INSERT INTO Kimlik (id) VALUES (1)", Bağlantı)
             Komut.ExecuteNonQuery()
 
-            KitapKimlikVeritabanınaKaydet3(11, 0, Date.Today.ToShortDateString) ' guncelleme tarihi
+            KitapKimlikVeritabanınaKaydet3(11, 0, Date.Today.ToString("d.MM.yyyy")) ' guncelleme tarihi (day.month.year, as the update paths split it, whatever the culture)
 
             KitapKimlikVeritabanınaKaydet3(10, 0, DosyaAdı.Substring(5)) ' Dosyanın adı
 
