@@ -110,6 +110,8 @@ Partial Public Class frmTaban
         Notify.Visible = False
     End Sub
     Public Sub NotifyMenuÇık_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyMenuÇık.Click
+        ' Under Mono a tray icon still shown at exit holds the process up to a minute after the window is gone.
+        Notify.Visible = False
         Me.Dispose()
     End Sub
     Private Sub Notify_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Notify.MouseDoubleClick
