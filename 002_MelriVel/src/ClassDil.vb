@@ -78,6 +78,7 @@ Public Class ClassDil
     Public SiteyeTestEkle, SiteyeKitapEkle, msjKitapAdıBoş, msjKitapZatenVar As String
     Public msjSorularınGideceğiYerFarklıOlmalı, msjListedeKonuSeç, msjKonuAdınıYaz, KitapOluştur, TestAnaliz As String
     Public EtiketEkle, KitapSeç, YukarıyaDoğru, AşağıyaDoğru As String
+    Public YeniDeğer, msjTümSorularYeniKitaba As String
 
     ''' <summary>
     ''' The text of the field named Ad; the name itself when there is no such field or it is empty.

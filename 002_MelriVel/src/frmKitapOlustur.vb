@@ -13,7 +13,7 @@ Public Class frmKitapOlustur
         btnTamam.Text = Dil.Oluştur
         btnIptal.Text = Dil.iptal
         If DuzenlenecekYer = "Kitap" Then
-            lblBilgi.Text = "Açık kitabın bütün soruları yeni kitaba aktarılacak."
+            lblBilgi.Text = Dil.msjTümSorularYeniKitaba
         Else
             lblBilgi.Text = Dil.UyarıYeniKitapAdınıYaz
         End If

@@ -8,7 +8,7 @@ Public Class frmOzellikDegistir
         KontrolleriRenklendir(Me)
         btnTamam.Text = Dil.Değiştir
         btnIptal.Text = Dil.iptal
-        lblDeger.Text = "Değer"
+        lblDeger.Text = Dil.YeniDeğer
         cmbDeger.Items.Clear()
         cmbDeger.DropDownStyle = ComboBoxStyle.DropDownList
         Select Case DeğişenÖzellik
@@ -20,7 +20,7 @@ Public Class frmOzellikDegistir
             Case enmOzellikDeğiştirme.Sınıf
                 lblBaslik.Text = Dil.SınıfTipi
                 For i As Integer = 1 To 15
-                    cmbDeger.Items.Add(i.ToString & ". Sınıf")
+                    cmbDeger.Items.Add(i.ToString & ". " & Dil.Sınıf)
                 Next
             Case enmOzellikDeğiştirme.Zorluk
                 lblBaslik.Text = Dil.ZorlukTipi

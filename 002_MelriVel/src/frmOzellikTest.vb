@@ -3,6 +3,7 @@ Public Class frmOzellikTest
 
     Private Sub frmOzellikTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KontrolleriRenklendir(Me)
+        DiliYukle()
         Resimler.PisPicSifirla()
         KontrolleriDoldur()
 
@@ -14,6 +15,90 @@ Public Class frmOzellikTest
                 TabTaban.SelectTab(TabSifre)
         End Select
         Tabgöster = enmTabGöster.Gösterme
+    End Sub
+
+    ''' <summary>The texts of the chosen language, from the Dil fields kept for this form.</summary>
+    Private Sub DiliYukle()
+        Tab1.Text = Dil.Etiket
+        btnEtiketYukle.Text = Dil.Yükle
+        btnEtiketSil.Text = Dil.Sil
+        btnSifre.Text = Dil.KilidiAç
+        Tab6.Text = Dil.GeriBildirim
+        panelCevaplanmaSayisi.Text = Dil.SorununCevaplanmaSayısı
+        rbCevapCokkez.Text = Dil.Verilencevapdeğiştirilebilir
+        rbCevapBirkez.Text = Dil.Yalnızcabirkezcevaplanabilir
+        PanelMesaj.Text = Dil.Mesaj
+        rbMesajOzellikTum.Text = Dil.SadeceBuradakigeribildirimmesajı
+        rbMesajOzellikBos.Text = Dil.Boşbırakılansorulardabumesajlargösterilsin
+        rbMesajOzellikHicbiri.Text = Dil.Boşbırakılansorulardabumesajlargösterilmesin
+        Label8.Text = Dil.Cevapdoğruolduğunda
+        Label9.Text = Dil.Cevapyanlışolduğunda
+        PanelGeriBildirim.Text = Dil.GeriBildirimTipi
+        rbSes.Text = Dil.Ses
+        rbMesaj.Text = Dil.Mesaj
+        rbResim.Text = Dil.Resim
+        rbYok.Text = Dil.Yok
+        Tab2.Text = Dil.Süre
+        PanelSure.Text = Dil.Süre
+        Label4.Text = Dil.Dakika
+        Label5.Text = Dil.Dakika
+        rbSureYok.Text = Dil.SüreSınırıYok
+        rbSureHerSoruya.Text = Dil.SüreSınırıHersoruya
+        rbSureToplam.Text = Dil.SüreSınırıToplam
+        Tab10.Text = Dil.Puanlama
+        panelGecmeNotu.Text = Dil.GeçmeNotu
+        Label13.Text = Dil.GeçmeNotu & ":"
+        Label25.Text = "Max " & Dil.Puan & ":"
+        PanelPuanlama.Text = Dil.Puanlama
+        Label26.Text = Dil.Puan
+        Label27.Text = Dil.Puan
+        rbPuanOzel.Text = Dil.DoğruCevapPuanıSorularınVarsayılanPuanlarıOlsun
+        rbPuanYok.Text = Dil.PuanlamaYapılmayacak
+        rbPuanSabit.Text = Dil.DoğruCevapPuanı
+        rbPuanOtomatik.Text = Dil.DoğruCevapPuanı
+        panelDogruYanlisGoturme.Text = Dil.NetHesaplama
+        Label24.Text = Dil.TaneYanlışVevapBirDoğru
+        Tab3.Text = Dil.Kapak
+        PanelBilgiKullanici.Text = Dil.TestiÇözendenistenecekBilgiler
+        Label10.Text = Dil.BilgiKullanıcıdanistenecektir
+        chkG1.Text = Dil.GirilmesiZorunlu
+        chkG2.Text = Dil.GirilmesiZorunlu
+        chkG3.Text = Dil.GirilmesiZorunlu
+        chkG4.Text = Dil.GirilmesiZorunlu
+        PanelBilgi.Text = Dil.Bilgi
+        Label6.Text = Dil.TestAdı & ":"
+        Label7.Text = Dil.Açıklama
+        Tab4.Text = Dil.Rapor
+        chkGosteristatistik.Text = Dil.TestSonundaRaporGösterilsin
+        chkGosterAldigiPuan.Text = Dil.Aldığıpuanvetestsonucugösterilsin
+        chkGosterTekrarCozme.Text = Dil.Tekrarçözmebutonugösterilsin
+        chkGosterGozdenGecirme.Text = Dil.İncelemebutonugösterilsin
+        Tab11.Text = Dil.Görünüm
+        PanelIsaretler.Text = Dil.İşaretler
+        chkBasliktaPuanGozuksun.Text = Dil.Sorupuanıgösterilsin
+        chkIpucu.Text = Dil.İpuçlarıgösterilsin
+        chkBayrak.Text = Dil.Bayrakgösterilsin
+        Tab9.Text = Dil.Karıştırma
+        PanelKaristirma.Text = Dil.Karıştırma
+        chkKarCevap.Text = Dil.Cevaplardinamikkarıştırılsın
+        chkKarSoru.Text = Dil.Sorularkarıştırılsın
+        TabSifre.Text = Dil.Şifre
+        PanelSifreDegistirme.Text = Dil.DüzenlemeŞifresi
+        PanelSifreOkuma.Text = Dil.OkumaŞifresi
+        Label12.Text = Dil.Şifre
+        Label17.Text = Dil.Şifre
+        Label1.Text = Dil.ŞifreTekrar
+        Label16.Text = Dil.ŞifreTekrar
+        Tab5.Text = Dil.Diğer
+        panelDuzenlemeBilgileri.Text = Dil.DüzenlenmeBilgileri
+        Label15.Text = Dil.DüzenleyenKişi
+        Label14.Text = Dil.DüzenlenmeTarihi
+        lblVersiyon.Text = Dil.TestVersiyon
+        panelKullanimSayisi.Text = Dil.Testinkullanımsayısı
+        chkTekKullanimlik.Text = Dil.Testtekkullanımlık
+        btnVarsayilan.Text = Dil.TestAyarlarınıGeriYükle
+        btnTamam.Text = Dil.Tamam
+        btnÇık.Text = Dil.iptal
     End Sub
 
     Private Sub KontrolleriDoldur()

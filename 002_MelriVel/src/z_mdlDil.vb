@@ -734,6 +734,8 @@ Module z_mdlDil
         Dil.KitapSeç = rm.GetString("KitapSeç")
         Dil.YukarıyaDoğru = rm.GetString("YukarıyaDoğru")
         Dil.AşağıyaDoğru = rm.GetString("AşağıyaDoğru")
+        Dil.YeniDeğer = rm.GetString("YeniDeğer")
+        Dil.msjTümSorularYeniKitaba = rm.GetString("msjTümSorularYeniKitaba")
 
 
     End Sub
