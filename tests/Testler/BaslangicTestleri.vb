@@ -95,6 +95,14 @@ Public Class BaslangicTestleri
         Arayüzde(Sub()
                      Assert.Same(ayar.TabSifre, ayar.TabTaban.SelectedTab)
                      ayar.txtSifre1.Text = "kalem42"
+                     ayar.txtSifre2.Text = "kalem24"
+                     ayar.TabTaban.SelectedIndex = 0
+                     ayar.btnTamam.PerformClick()
+                 End Sub)
+        Assert.Equal("", AçılışŞifresi)
+        Arayüzde(Sub()
+                     Assert.False(ayar.IsDisposed, "farklı iki şifre kaydedilmez")
+                     Assert.Same(ayar.TabSifre, ayar.TabTaban.SelectedTab)
                      ayar.txtSifre2.Text = "kalem42"
                      ayar.btnTamam.PerformClick()
                  End Sub)

@@ -174,7 +174,7 @@ Public Class ZennodexNetTestleri
     End Sub
 
     <Fact>
-    Public Sub YolİçerenDosyaAdıReddedilir()
+    Public Sub YolİçerenDosyaAdıReddedilirMeşgulVeİptalYanıtlanır()
         Using ham As New TcpClient("127.0.0.1", server.Port)
             Dim akış As NetworkStream = ham.GetStream()
             Dim cevap = Function(komut As String) As String
@@ -188,6 +188,11 @@ Public Class ZennodexNetTestleri
             Assert.Equal("0000012", cevap("10:../../" & Path.GetFileName(kaçak)))
             Assert.False(File.Exists(kaçak))
             ' Durum sıfırlandı: yeni bir gönderme isteği yeniden kabul edilir.
+            Assert.Equal("0000002", cevap("0000001"))
+            Assert.Equal("0000008", cevap("10:dogru.hst"))
+            ' Aktarım sürerken ikinci istek "meşgul" alır; iptal sıfırlar.
+            Assert.Equal("0000009", cevap("0000001"))
+            Assert.Equal("0000011", cevap("0000010"))
             Assert.Equal("0000002", cevap("0000001"))
         End Using
     End Sub
