@@ -167,6 +167,7 @@ Partial Public Class frmTaban
         'kullanıcı bazlı yada genel ayarlar 
         AcilisAyarlari()
         AracCubugu.ContextMenuStrip = menuAracCubuklari
+        AddHandler btnFocus.PreviewKeyDown, AddressOf Bebek.KlavyeKısayolları ' btnFocus holds the focus while pages are browsed
         EkleEtiketGenel.DropDown = cmsEtiketEkleGenel
         EkleEtiketOzel.DropDown = cmsEtiketEkleOzel
 

@@ -124,7 +124,7 @@ Module z_mdlDegiskenler
     Public GuncellemeNumarası As Integer
     Public BaşlangıçSayfasıAçık As Boolean
     Public SunucuOluşturuldu As Boolean
-    Public FareYuvarlamaİçinUygun As Boolean
+    Public FareYuvarlamaİçinUygun As Boolean = True ' False only while frmEkleSoru is open
     Public KitapSadeceSeçilecekMi As Boolean
     Public ResimEklemeDikdörteniAçık As Boolean
     Public İşletimSistemiWin7 As Boolean
