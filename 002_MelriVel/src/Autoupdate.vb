@@ -70,7 +70,7 @@ Public Module AutoUpdate
             Lines = Split(s, Chr(13))
             Dim ServerInfo() As String = Split(Lines(0), ";")
 
-            Dim File As String = Trim(Application.StartupPath.ToLower & "\" & ServerInfo(0).ToLower)
+            Dim File As String = Path.GetFullPath(Trim(Application.StartupPath.ToLower & "\" & ServerInfo(0).ToLower))
             Dim NowRunning As String = System.Windows.Forms.Application.ExecutablePath.ToLower
             Dim ServerVer As String = GetVersion(ServerInfo(1))
             Dim LocalVer As String = GetVersion(Application.ProductVersion)
@@ -156,7 +156,7 @@ Public Module AutoUpdate
             frmGuncelleme.lblDurum.Text = "Guncelleme listesi indirildi, inceleniyor."
             Application.DoEvents()
 
-            Dim File As String = Trim(Application.StartupPath.ToLower & "\" & ServerInfo(0).ToLower)
+            Dim File As String = Path.GetFullPath(Trim(Application.StartupPath.ToLower & "\" & ServerInfo(0).ToLower))
             Dim NowRunning As String = System.Windows.Forms.Application.ExecutablePath.ToLower
             Dim ServerVer As String = GetVersion(ServerInfo(1))
             Dim LocalVer As String = GetVersion(Application.ProductVersion)

@@ -485,10 +485,10 @@ Public Class ClassBebek
 
         Select Case Gorunum.Dil
             Case "Türkçe"
-                System.Diagnostics.Process.Start("http://anasayfa.example/tr")
+                AdresiAç("http://anasayfa.example/tr")
                 Exit Sub
             Case "English"
-                System.Diagnostics.Process.Start("http://anasayfa.example/en")
+                AdresiAç("http://anasayfa.example/en")
                 Exit Sub
         End Select
     End Sub

@@ -523,6 +523,16 @@ Module Genel
         End If
     End Function
 
+    ''' <summary>Bir web adresini sistemin açıcısıyla açar. Mono'nun kabuk açışı (Process.Start(adres)) xdg-open'ı
+    ''' bulur ama çalıştırmaz: Unix'te xdg-open doğrudan başlatılır.</summary>
+    Public Sub AdresiAç(ByVal Adres As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & Adres & """")
+        Else
+            Process.Start(Adres)
+        End If
+    End Sub
+
     Public Sub WebSayfasıGöster()
         ' The form is opened before the address is set.
         FormAç(frmWeb)

@@ -3,6 +3,7 @@ Public Class frmGuncelleme
 
     Private Sub _Downloader_FileDownloadFailed(ByVal ex As System.Exception) Handles _Downloader.FileDownloadFailed
         GüncellemeyeDevamEt = False
+        lblDurum.Text = ErrorMessage
     End Sub
 
     Private Sub _Downloader_FileDownloadSizeObtained(ByVal iFileSize As Long) Handles _Downloader.FileDownloadSizeObtained

@@ -192,7 +192,7 @@ Partial Public Class frmTaban
                 End Select
 
                 If frmEkleSoru.ResimÇekmeDüğmeleriTıklandı("bresimMasa") Then
-                    System.Diagnostics.Process.Start(AçılacakFormülSitesi)
+                    AdresiAç(AçılacakFormülSitesi)
                 End If
 
             Else
@@ -206,7 +206,7 @@ Partial Public Class frmTaban
 
     Private Sub menuYardimVideo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuYardimVideo.Click
         On Error Resume Next
-        System.Diagnostics.Process.Start("http://testportal.example/videolar")
+        AdresiAç("http://testportal.example/videolar")
     End Sub
 
 #End Region
@@ -215,11 +215,11 @@ Partial Public Class frmTaban
 
     Private Sub btnCubukPaySoruBankaları_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCubukPaySoruBankaları.Click
         On Error Resume Next
-        System.Diagnostics.Process.Start("http://testportal.example/soru_bankalari")
+        AdresiAç("http://testportal.example/soru_bankalari")
     End Sub
     Private Sub tler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tler.Click
         On Error Resume Next
-        System.Diagnostics.Process.Start("http://testportal.example/testler")
+        AdresiAç("http://testportal.example/testler")
     End Sub
 
 #End Region

@@ -148,7 +148,7 @@ Module z_mdlEmbedExe
             GeçiciMesaj.Göster(Err.Number.ToString, 2)
             If Err.Number = 5 Then
                 GeçiciMesaj.Göster("", 2)
-                System.Diagnostics.Process.Start("http://java.com/download")
+                AdresiAç("http://java.com/download")
                 frmMatPro.Hide()
                 frmMatPro.Close()
             End If
