@@ -875,7 +875,9 @@ Public Class ClassSoru
     Private Sub HafızadanWordeResimYaz(ByRef Memori As MemoryStream, Optional ByVal DoğruCevabıKırmızıYaz As Boolean = False)
         Memori.Position = 0
         GeçiciRtfKontrol.LoadFile(Memori, RichTextBoxStreamType.RichText)
-        GeçiciRtfKontrol.SelectAll()
+        ' Select(0, TextLength) rather than SelectAll: under Mono, SelectAll right after the RTF is
+        ' loaded selects nothing, and the question went to Word without its text.
+        GeçiciRtfKontrol.Select(0, GeçiciRtfKontrol.TextLength)
         If DoğruCevabıKırmızıYaz Then
             GeçiciRtfKontrol.SelectionColor = Color.Red
             GeçiciRtfKontrol.SelectionFont = New Font(GeçiciRtfKontrol.SelectionFont, GeçiciRtfKontrol.SelectionFont.Style Or FontStyle.Underline)
@@ -919,7 +921,7 @@ Public Class ClassSoru
         frmYazdir.yeniRtfKontrol.Rtf = frmYazdir.eskiRtfKontrol.TextRTF
         frmYazdir.yeniRtfKontrol.Rtf = frmYazdir.yeniRtfKontrol.Rtf.Replace("\par", "\line")
 
-        frmYazdir.yeniRtfKontrol.SelectAll()
+        frmYazdir.yeniRtfKontrol.Select(0, frmYazdir.yeniRtfKontrol.TextLength)
         If DoğruCevabıKırmızıYaz Then
             frmYazdir.yeniRtfKontrol.SelectionColor = Color.Red
         Else
@@ -937,7 +939,7 @@ Public Class ClassSoru
         frmYazdir.eskiRtfKontrol.SelFontName = B.Font.Name
         frmYazdir.yeniRtfKontrol.Rtf = frmYazdir.eskiRtfKontrol.TextRTF
         frmYazdir.yeniRtfKontrol.Rtf = frmYazdir.yeniRtfKontrol.Rtf.Replace("\par", "\line")
-        frmYazdir.yeniRtfKontrol.SelectAll()
+        frmYazdir.yeniRtfKontrol.Select(0, frmYazdir.yeniRtfKontrol.TextLength)
         If DoğruCevabıKırmızıYaz Then
             frmYazdir.yeniRtfKontrol.SelectionColor = Color.Red
         Else

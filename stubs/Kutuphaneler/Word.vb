@@ -2,7 +2,7 @@
 ' Microsoft.Office.Interop.Word). Only the members MelriVel calls. A document keeps the text,
 ' character formatting, alignment, list numbering, tables, header/footer text and column
 ' sections the program writes into it; SaveAs writes it as an RTF file, Visible shows it in a
-' window. Documents.Open reads a text or RTF file's text. Pages are estimated from the text
+' window and saves it on the Desktop (BelgeN.rtf), standing for the printed copy. Documents.Open reads a text or RTF file's text. Pages are estimated from the text
 ' (45 lines of up to 90 characters; a form feed starts a new page).
 Imports System.IO
 Imports System.Runtime.InteropServices
@@ -271,9 +271,16 @@ Namespace Microsoft.Office.Interop.Word
             If Application.ActiveDocument Is Me Then Application.ActiveDocument = Nothing
         End Sub
 
-        ''' <summary>Shows the document in a window (what Word does when it is made visible).</summary>
+        ''' <summary>Shows the document in a window (what Word does when it is made visible) and saves it,
+        ''' standing for the printed copy, on the Desktop as BelgeN.rtf (the first free number).</summary>
         Friend Sub Göster()
-            Dim Pencere As New Form With {.Text = Name & " - Word", .Width = 800, .Height = 600}
+            Dim Masaüstü As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+            Dim No As Integer = 1
+            While File.Exists(Path.Combine(Masaüstü, "Belge" & No & ".rtf"))
+                No += 1
+            End While
+            SaveAs(Path.Combine(Masaüstü, "Belge" & No & ".rtf"))
+            Dim Pencere As New Form With {.Text = "Belge" & No & ".rtf - Word", .Width = 800, .Height = 600}
             Dim Kutu As New RichTextBox With {.Dock = DockStyle.Fill, .ReadOnly = True, .WordWrap = False}
             Pencere.Controls.Add(Kutu)
             Kutu.Rtf = RtfYazıcı.Yaz(Me)
