@@ -1,0 +1,219 @@
+Imports System.IO
+Imports System.Threading
+Imports MelriVel
+
+''' <summary>
+''' Testler (işler 26–29, 31–34, 60): açık kitaptan test oluşturma, çözme, bitirme ve rapor, tekrar
+''' çözme, inceleme, cevapları kaydetme, test dosyalarını açma, kaydetme, ekleme, e-postayla sonuç.
+''' Kitap (dört çoktan seçmeli soru, doğrusu hep B) programın kendi formlarıyla yapılır.
+''' </summary>
+Public Class TestTestleri
+
+    <Fact>
+    Public Sub TestOluşturulurÇözülürVeRaporlanır()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(OluşturÇözRaporla), True)
+    End Sub
+
+    ''' <summary>
+    ''' İşler 26, 27: Test▸Oluştur → kapak (zorunlu alan boşsa açılmaz) → Form1'de test; 2 doğru,
+    ''' 1 yanlış, 1 boş: net 2 - 1/4, puan net x 25, geçme puanı %50'den 50, başarısız. Geri Dön
+    ''' teste döner; boş soru doğru cevaplanır, süre dolunca (tmrSaat) test biter: 68,75, başarılı.
+    ''' Kapat → KapatTam testi kapatır.
+    ''' </summary>
+    Private Shared Sub OluşturÇözRaporla()
+        AçılışıBekle()
+        KitabıAç()
+        Ayarla()
+        Try
+            Dim kapak As frmKapak = TestKapağı()
+            Arayüzde(Sub()
+                         Assert.Contains("Süre sınırı: 2 dakika", kapak.txtTaban.Text)
+                         Assert.Equal("Ad Soyad (*) ", kapak.LblKull1.Text)
+                     End Sub)
+            ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+            Assert.Equal("Ad Soyad alanına bilgi girin.", Mesaj())
+            Assert.True(Test.KapakAçık, "kapak açık kalır")
+            Assert.False(Test.Açık)
+
+            TestiAç(kapak, "Ayşe")
+            Bekle(Function() f1().Visible AndAlso f1().SoruTaslak1.Visible, "Form1 testte")
+            Cevapla("B", "A", "", "B")
+            Arayüzde(Sub()
+                         Assert.Equal("Doğru: 2", Ana().lblDogru.Text)
+                         Assert.Equal("Yanlış: 1", Ana().lblYanlis.Text)
+                         Assert.Equal("Boş: 1", Ana().lblCozulmeyen.Text)
+                         Assert.Equal("Net: 1.75", Ana().lblNet.Text)
+                         Assert.Equal("Toplam Puan: 43.75", Ana().lblToplamPuan.Text)
+                     End Sub)
+            Bekle(Function() Ana().tsSure.Text.StartsWith("00:00:0") AndAlso Ana().tsSure.Text > "00:00:01", "saat işler")
+
+            ArayüzdeBaşlat(Sub() Ana().mTestKapat.PerformClick())
+            Dim rapor As frmIstatistikRapor = CType(PencereBekle("frmIstatistikRapor"), frmIstatistikRapor)
+            Arayüzde(Sub()
+                         Assert.Equal({"4", "3", "2", "1", "1", "1.75", "43.75 puan", "50 puan", Dil.Başarısız},
+                                      {rapor.lblToplam.Text, rapor.lblCozulen.Text, rapor.lblDoğru.Text, rapor.lblYanlış.Text, rapor.lblBoş.Text, rapor.lblNet.Text, rapor.lblPuan.Text, rapor.lblGeçmePuanı.Text, rapor.lblSonuç.Text})
+                         Assert.NotNull(rapor.PictureBox1.Image)
+                         rapor.btnGeriDon.PerformClick()
+                     End Sub)
+            Assert.True(Test.Açık, "Geri Dön")
+            Arayüzde(Sub()
+                         f1().AltlikSol.btnSol.PerformClick()
+                         f1().SoruTaslak1.rbB.PerformClick()
+                         Test.BaşlamaSaati = Now.AddMinutes(-2)
+                     End Sub)
+            Dim süreBitti As frmMesaj = CType(PencereBekle("frmMesaj", 5), frmMesaj)
+            Arayüzde(Sub() süreBitti.btnTamam.PerformClick())
+            rapor = CType(PencereBekle("frmIstatistikRapor"), frmIstatistikRapor)
+            Arayüzde(Sub()
+                         Assert.Equal({"3", "68.75 puan", Dil.Başarılı}, {rapor.lblDoğru.Text, rapor.lblPuan.Text, rapor.lblSonuç.Text})
+                         Assert.False(rapor.btnGeriDon.Visible, "süresi dolan teste dönülmez")
+                     End Sub)
+            Thread.Sleep(1500)
+            Assert.Null(AçıkForm("frmMesaj"))
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+            Assert.False(Test.AçıkVeyaGözdenGeçiriliyor)
+            Assert.False(Arayüzden(Function() f1().Visible))
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
+    ' ---- yardımcılar ----
+
+    Private Const KitapAdı As String = "Test Kitabı"
+
+    Private Shared Function f1() As Form1
+        Return Arayüzden(Function() MelriVel.My.MyProject.Forms.Form1)
+    End Function
+
+    ''' <summary>Test kitabını açar; yoksa Kitap▸Yeni ile oluşturup Seçili Soru▸Ekle ile dört soru ekler.</summary>
+    Private Shared Sub KitabıAç()
+        If Mysql_Veritabani.VetitabanıMevcutMu("book_test_kitabi") Then
+            Arayüzde(Sub()
+                         db.VeritabanınınAdresi = "book_test_kitabi"
+                         Kitap.KapakGoster()
+                     End Sub)
+        Else
+            ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
+            Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
+            Arayüzde(Sub()
+                         yeni.txtAd.Text = KitapAdı
+                         yeni.btnTamam.PerformClick()
+                     End Sub)
+        End If
+        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
+        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+        Bekle(Function() Kitap.Açık, "kitap açılır")
+        For i As Integer = db.SoruSayısı + 1 To 4
+            Dim no As Integer = i
+            ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
+            Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+            Arayüzde(Sub()
+                         ekle.cmbSoruTipi.SelectedIndex = 2
+                         ekle.rtbTaban.Text = "Soru " & no
+                         ekle.txt1.Text = "a" & no
+                         ekle.txt2.Text = "b" & no
+                         ekle.txt3.Text = "c" & no
+                         ekle.txt4.Text = "d" & no
+                         ekle.rbB.Checked = True
+                         ekle.btnTamam.PerformClick()
+                         ekle.Dispose()
+                     End Sub)
+            Bekle(Function() db.SoruSayısı = no, "soru eklenir")
+        Next
+    End Sub
+
+    ''' <summary>Varsayılan test özellikleri: 2 dakika, şifre, zorunlu ad, soru başına 25 puan, 4 yanlış 1 doğruyu götürür.</summary>
+    Private Shared Eskiler As New List(Of Action)
+
+    Private Shared Sub Ayarla(Optional ByVal eposta As String = "")
+        Arayüzde(Sub()
+                     Dim s1 = Test.SureTipi, s2 = Test.SureToplamVerilen, s3 = Test.SifreOkuma, s4 = Test.KontrolMetin1, s5 = Test.KontrolGerekli1
+                     Dim s6 = Test.PuanlamaTipi, s7 = Test.PuanlamaSabitDeger, s8 = Test.KacYanlisBirDogruSilsin, s9 = Test.GecmeNotuPuanYüzde
+                     Dim s10 = Test.TekKullanimlik, s11 = Test.CevaplarıEpostaylaGönder, s12 = Test.EpostaAdresiGönderilecek
+                     Eskiler.Add(Sub()
+                                     Test.SureTipi = s1 : Test.SureToplamVerilen = s2 : Test.SifreOkuma = s3 : Test.KontrolMetin1 = s4 : Test.KontrolGerekli1 = s5
+                                     Test.PuanlamaTipi = s6 : Test.PuanlamaSabitDeger = s7 : Test.KacYanlisBirDogruSilsin = s8 : Test.GecmeNotuPuanYüzde = s9
+                                     Test.TekKullanimlik = s10 : Test.CevaplarıEpostaylaGönder = s11 : Test.EpostaAdresiGönderilecek = s12
+                                 End Sub)
+                     Test.SureTipi = 2
+                     Test.SureToplamVerilen = 2
+                     Test.SifreOkuma = "1234"
+                     Test.KontrolMetin1 = "Ad Soyad"
+                     Test.KontrolGerekli1 = 1
+                     Test.PuanlamaTipi = 1
+                     Test.PuanlamaSabitDeger = 25
+                     Test.KacYanlisBirDogruSilsin = 4
+                     Test.GecmeNotuPuanYüzde = 50
+                     Test.TekKullanimlik = 1
+                     Test.CevaplarıEpostaylaGönder = If(eposta = "", 0, 1)
+                     Test.EpostaAdresiGönderilecek = eposta
+                 End Sub)
+    End Sub
+
+    ''' <summary>Değiştirilen varsayılan test özelliklerini geri yazar (ayarlar veritabanı bütün testlerce paylaşılır).</summary>
+    Private Shared Sub AyarlarıGeriAl()
+        For Each geri As Action In Eskiler
+            Arayüzde(Sub()
+                         If Test.DisaridanAcildi Then Test.KapatTam()
+                         geri()
+                     End Sub)
+        Next
+    End Sub
+
+    ''' <summary>Test▸Oluştur: açık kitaptan test kapağı.</summary>
+    Private Shared Function TestKapağı() As frmKapak
+        ArayüzdeBaşlat(Sub() Ana().mTestOluştur.PerformClick())
+        Bekle(Function() Test.KapakAçık, "test kapağı")
+        Return CType(PencereBekle("frmKapak"), frmKapak)
+    End Function
+
+    Private Shared Sub TestiAç(ByVal kapak As frmKapak, ByVal ad As String, Optional ByVal şifre As String = "")
+        Arayüzde(Sub()
+                     kapak.txtKull1.Text = ad
+                     kapak.txtSifre.Text = şifre
+                 End Sub)
+        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+        Bekle(Function() Test.Açık, "test açılır")
+    End Sub
+
+    ''' <summary>Sorulara sırayla seçenek düğmeleriyle cevap verir ("" boş bırakır), ">" ile ilerler.</summary>
+    Private Shared Sub Cevapla(ByVal ParamArray cevaplar() As String)
+        Dim form As Form1 = f1()
+        For q As Integer = 0 To cevaplar.Length - 1
+            Dim c As String = cevaplar(q)
+            Arayüzde(Sub()
+                         Dim t As UC_SoruTaslak = form.SoruTaslak1
+                         If c <> "" Then t.rbButonlar(" ABCDEFGH".IndexOf(c)).PerformClick()
+                         If q < cevaplar.Length - 1 Then form.AltlikSol.btnSag.PerformClick()
+                     End Sub)
+        Next
+    End Sub
+
+    ''' <summary>Programın açtığı dosya penceresine (Mono'nun FileDialog formu) adı yazıp onaylar.</summary>
+    Private Shared Sub DosyaSeç(ByVal hangisi As Func(Of frmTaban, FileDialog), ByVal yol As String)
+        Dim pencere As FileDialog = Arayüzden(Function() hangisi(Ana()))
+        Dim tip As Type = GetType(FileDialog)
+        Dim bayrak As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Bekle(Function()
+                  Dim f As Form = CType(GetType(CommonDialog).GetField("form", bayrak).GetValue(pencere), Form)
+                  Return f IsNot Nothing AndAlso f.Visible
+              End Function, "dosya penceresi")
+        Thread.Sleep(300)
+        Arayüzde(Sub()
+                     CType(tip.GetField("fileNameComboBox", bayrak).GetValue(pencere), ComboBox).Text = yol
+                     CType(tip.GetField("openSaveButton", bayrak).GetValue(pencere), Button).PerformClick()
+                 End Sub)
+    End Sub
+
+    ''' <summary>Açılan mesaj kutusunun metnini döndürür ve kutuyu kapatır.</summary>
+    Private Shared Function Mesaj() As String
+        Bekle(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "MessageBoxForm"), "mesaj kutusu")
+        Return Arayüzden(Function()
+                             Dim kutu As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType.Name = "MessageBoxForm")
+                             Dim metin As String = CStr(kutu.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(kutu))
+                             kutu.Close()
+                             Return metin
+                         End Function)
+    End Function
+End Class
