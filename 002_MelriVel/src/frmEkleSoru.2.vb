@@ -369,8 +369,10 @@ Partial Public Class frmEkleSoru
 
     Private Sub SonSeçeneğiGöster2()
         Dim i As Integer = TarananSeçenekNo - 1
-        If tmpTxtKatar(i).Contains("########################################################################################################################################################################") Then
-            Dim DeğişeneAralığıBul As Integer = tmpTxtKatar(i).IndexOf("########################################################################################################################################################################")
+        ' The text's last character is never written (YazmaYeriniTespitEt stops before it), so the page
+        ' separator that ends the scanned pages is looked for without its last #.
+        If tmpTxtKatar(i).Contains("#######################################################################################################################################################################") Then
+            Dim DeğişeneAralığıBul As Integer = tmpTxtKatar(i).IndexOf("#######################################################################################################################################################################")
             tmpTxtKatar(i) = tmpTxtKatar(i).Substring(0, DeğişeneAralığıBul)
         End If
         SeçeneğiGöster2()

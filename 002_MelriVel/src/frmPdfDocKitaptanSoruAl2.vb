@@ -57,14 +57,14 @@ Public Class frmPdfDocKitaptanSoruAl2
     End Sub
 
     ''' <summary>
-    ''' Reads the answer key text into TarananKitap.Cevaplar, where index 0 is the answer of the
-    ''' first question scanned. Pairs like "12. C", "12-C" or "12)c" are used; a text with no
+    ''' Reads the answer key text into TarananKitap.Cevaplar, where index 1 is the answer of the
+    ''' first question scanned (frmEkleSoru.CevabıdaEkle reads it once the question number has moved on). Pairs like "12. C", "12-C" or "12)c" are used; a text with no
     ''' numbers is read as one letter per question in order. A question without an answer gets a
     ''' blank, which marks no option.
     ''' </summary>
     Private Sub CevaplarıAl()
         TarananKitap.CevapMevcut = False
-        TarananKitap.CevapBoyu = TarananKitap.SoruNoBitiş - TarananKitap.SoruNoBaşlangıç
+        TarananKitap.CevapBoyu = TarananKitap.SoruNoBitiş - TarananKitap.SoruNoBaşlangıç + 1
         ReDim TarananKitap.Cevaplar(TarananKitap.CevapBoyu)
         For i As Integer = 0 To TarananKitap.CevapBoyu
             TarananKitap.Cevaplar(i) = " "c
@@ -75,14 +75,14 @@ Public Class frmPdfDocKitaptanSoruAl2
         Dim Eşleşmeler As MatchCollection = Regex.Matches(Metin, "(\d+)\s*[\.\)\-:]?\s*([A-Ha-h])(?![A-Za-z])")
         If Eşleşmeler.Count > 0 Then
             For Each Eşleşme As Match In Eşleşmeler
-                Dim Sıra As Integer = CInt(Eşleşme.Groups(1).Value) - TarananKitap.SoruNoBaşlangıç
-                If Sıra >= 0 And Sıra <= TarananKitap.CevapBoyu Then
+                Dim Sıra As Integer = CInt(Eşleşme.Groups(1).Value) - TarananKitap.SoruNoBaşlangıç + 1
+                If Sıra >= 1 And Sıra <= TarananKitap.CevapBoyu Then
                     TarananKitap.Cevaplar(Sıra) = Char.ToUpper(Eşleşme.Groups(2).Value(0))
                     TarananKitap.CevapMevcut = True
                 End If
             Next
         Else
-            Dim Sıra As Integer = 0
+            Dim Sıra As Integer = 1
             For Each Harf As Char In Metin.ToUpper
                 If Harf >= "A"c And Harf <= "H"c And Sıra <= TarananKitap.CevapBoyu Then
                     TarananKitap.Cevaplar(Sıra) = Harf
