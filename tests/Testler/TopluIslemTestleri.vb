@@ -170,11 +170,12 @@ Friend Module KitapHazırlığı
     Public Structure YeniSoru
         Dim Metin, Konu, Etiket As String
         Dim Zorluk, Sınıf, CevapTipi As Integer
+        Dim A As String
     End Structure
 
     Public Function Soru(ByVal metin As String, ByVal konu As String, Optional ByVal zorluk As Integer = 0, Optional ByVal sınıf As Integer = 1,
-                         Optional ByVal cevapTipi As Integer = 0, Optional ByVal etiket As String = "§") As YeniSoru
-        Return New YeniSoru With {.Metin = metin, .Konu = konu, .Zorluk = zorluk, .Sınıf = sınıf, .CevapTipi = cevapTipi, .Etiket = etiket}
+                         Optional ByVal cevapTipi As Integer = 0, Optional ByVal etiket As String = "§", Optional ByVal a As String = "") As YeniSoru
+        Return New YeniSoru With {.Metin = metin, .Konu = konu, .Zorluk = zorluk, .Sınıf = sınıf, .CevapTipi = cevapTipi, .Etiket = etiket, .A = a}
     End Function
 
     ''' <summary>Kitap▸Yeni ile kitabı, Konu▸Yeni ile konularını oluşturur; soruları ClassSoru.Ekle ile ekler; kapak açık kalır.</summary>
@@ -204,6 +205,7 @@ Friend Module KitapHazırlığı
                                  .Secenekler2(s) = New IO.MemoryStream()
                              Next
                              .Secenekler(0) = sorular(i).Metin
+                             .Secenekler(1) = sorular(i).A
                              .AltKonuTipi = sorular(i).Konu
                              .EtiketTipi = sorular(i).Etiket
                              .ZorlukTipi = sorular(i).Zorluk
@@ -283,14 +285,16 @@ Friend Module KitapHazırlığı
         Bekle(Function() AçıkForm("frmKitapAc") Is Nothing, "kitap seçilir")
     End Sub
 
-    ''' <summary>Açık ileti kutusunda (MsgBox) verilen düğmeye basar.</summary>
-    Public Sub İletiyiYanıtla(ByVal düğme As String)
+    ''' <summary>Açık ileti kutusunda (MsgBox) verilen düğmeye basar; iletinin metnini döner.</summary>
+    Public Function İletiyiYanıtla(ByVal düğme As String) As String
         Dim ileti As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
         Bekle(Function() ileti() IsNot Nothing, "ileti kutusu")
         Threading.Thread.Sleep(300)
+        Dim metin As String = Arayüzden(Function() CStr(ileti().GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ileti())))
         Arayüzde(Sub() ileti().Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = düğme).PerformClick())
         Bekle(Function() ileti() Is Nothing, "ileti kutusu kapanır")
-    End Sub
+        Return metin
+    End Function
 
     Public Sub ÖzellikDeğiştir(ByVal menü As ToolStripMenuItem, ByVal doldur As Action(Of frmOzellikDegistir))
         ArayüzdeBaşlat(Sub() menü.PerformClick())
