@@ -46,8 +46,8 @@ Public Class TopluIslemTestleri
         Assert.Equal(3, Say("1"))
         ArayüzdeBaşlat(Sub() Ana().mTumSorulariSil.PerformClick())
         İletiyiYanıtla("Yes")
+        Bekle(Function() db.SoruSayısı = 0, "kitap boşalır")
         Assert.Equal(0, Say("1"))
-        Assert.Equal(0, Arayüzden(Function() db.SoruSayısı))
         Assert.Equal(5, Say("1", "book_toplu.Sorular"))
     End Sub
 
