@@ -36,7 +36,7 @@ Public Class TestTestleri
             Assert.False(Test.Açık)
 
             TestiAç(kapak, "Ayşe")
-            Bekle(Function() f1().Visible AndAlso f1().SoruTaslak1.Visible, "Form1 testte")
+            Assert.True(Arayüzden(Function() f1().Visible AndAlso f1().SoruTaslak1.Visible), "Form1 testte")
             Cevapla("B", "A", "", "B")
             Arayüzde(Sub()
                          Assert.Equal("Doğru: 2", Ana().lblDogru.Text)
@@ -47,8 +47,7 @@ Public Class TestTestleri
                      End Sub)
             Bekle(Function() Ana().tsSure.Text.StartsWith("00:00:0") AndAlso Ana().tsSure.Text > "00:00:01", "saat işler")
 
-            ArayüzdeBaşlat(Sub() Ana().mTestKapat.PerformClick())
-            Dim rapor As frmIstatistikRapor = CType(PencereBekle("frmIstatistikRapor"), frmIstatistikRapor)
+            Dim rapor As frmIstatistikRapor = TestiBitir()
             Arayüzde(Sub()
                          Assert.Equal({"4", "3", "2", "1", "1", "1.75", "43.75 puan", "50 puan", Dil.Başarısız},
                                       {rapor.lblToplam.Text, rapor.lblCozulen.Text, rapor.lblDoğru.Text, rapor.lblYanlış.Text, rapor.lblBoş.Text, rapor.lblNet.Text, rapor.lblPuan.Text, rapor.lblGeçmePuanı.Text, rapor.lblSonuç.Text})
@@ -78,6 +77,87 @@ Public Class TestTestleri
         End Try
     End Sub
 
+    <Fact>
+    Public Sub BitenTestTekrarÇözülürVeİncelenir()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(TekrarÇözVeİncele), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 28: raporda Tekrar Çöz cevapları siler ve testi yeniden açar; İncele▸Yanlışları testi gözden
+    ''' geçirmek için açar: süzgeç yalnız yanlış cevaplı soruyu gösterir, cevaplar değiştirilemez ve
+    ''' doğru seçenek renklenir.
+    ''' </summary>
+    Private Shared Sub TekrarÇözVeİncele()
+        AçılışıBekle()
+        KitabıAç()
+        Ayarla()
+        Try
+            TestiAç(TestKapağı(), "Ayşe")
+            Cevapla("B", "A", "", "B")
+            Dim rapor As frmIstatistikRapor = TestiBitir()
+            Arayüzde(Sub() Ana().btnTekrarÇöz.PerformButtonClick())
+            Assert.True(rapor.IsDisposed)
+            Assert.True(Test.Açık, "tekrar çöz")
+            Assert.Equal("Cevaplanan: 0", Arayüzden(Function() Ana().lblCozulen.Text))
+            Cevapla("B", "B", "A", "")
+            rapor = TestiBitir()
+            Assert.Equal({"2", "1", "1"}, Arayüzden(Function() {rapor.lblDoğru.Text, rapor.lblYanlış.Text, rapor.lblBoş.Text}))
+
+            Arayüzde(Sub() Ana().inceleYanlışları.PerformClick())
+            Assert.True(Test.GözdenGeçiriliyor, "incele")
+            Assert.Equal(1, db.SoruSayısı)
+            Arayüzde(Sub()
+                         Dim t As UC_SoruTaslak = f1().SoruTaslak1
+                         Assert.Contains("Soru 3", t.rtbTaban.Text)
+                         Assert.True(t.rbA.Checked)
+                         Assert.False(t.rbB.Enabled)
+                         Assert.Equal(Drawing.Color.Red, t.resimlerDY(1).BackColor)
+                         Assert.NotEqual(Drawing.Color.Transparent, t.ŞıklarLbl(2).BackColor)
+                     End Sub)
+            rapor = TestiBitir()
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+            Assert.False(Test.AçıkVeyaGözdenGeçiriliyor)
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CevaplarKaydedilirVeSonuçlardaAçılır()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(CevaplarıKaydet), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 29: raporda Cevap Kaydet, cevapları .hzc (7z) olarak kaydeder; iş 60: .hzc dosyası
+    ''' (UzantıyaGöreDosyaAç) test sonuçlarında çözenin satırıyla açılır.
+    ''' </summary>
+    Private Shared Sub CevaplarıKaydet()
+        AçılışıBekle()
+        KitabıAç()
+        Ayarla()
+        Try
+            TestiAç(TestKapağı(), "Ayşe")
+            Cevapla("B", "A", "", "B")
+            TestiBitir()
+            Dim dosya As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ayse.hzc")
+            ArayüzdeBaşlat(Sub() Ana().btnCubukCevapKaydet.PerformClick())
+            DosyaSeç(Function(t) t.SaveDlg, dosya)
+            Bekle(Function() File.Exists(dosya) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmGeciciMesaj" AndAlso f.Visible), "cevap dosyası")
+            Assert.Equal("7z", Text.Encoding.ASCII.GetString(File.ReadAllBytes(dosya), 0, 2))
+            Arayüzde(Sub() CType(AçıkForm("frmIstatistikRapor"), frmIstatistikRapor).btnKapat.PerformClick())
+
+            ArayüzdeBaşlat(Sub() UzantıyaGöreDosyaAç(dosya))
+            Dim sonuçlar As frmTestSonucları = CType(PencereBekle("frmTestSonucları"), frmTestSonucları)
+            Bekle(Function() sonuçlar.DataGridView1.Rows.Count > 0, "çözenin satırı")
+            Arayüzde(Sub()
+                         Dim satır As DataGridViewRow = sonuçlar.DataGridView1.Rows(0)
+                         Assert.Equal({"Ayşe", "2", "1", "1", "1.75", "43.75"}, {"Bilgi1", "Dogru", "Yanlis", "Bos", "Net", "Puan"}.Select(Function(a) CStr(satır.Cells(a).Value)))
+                     End Sub)
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
     ' ---- yardımcılar ----
 
     Private Const KitapAdı As String = "Test Kitabı"
@@ -102,8 +182,7 @@ Public Class TestTestleri
                      End Sub)
         End If
         Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
-        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
-        Bekle(Function() Kitap.Açık, "kitap açılır")
+        Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
         For i As Integer = db.SoruSayısı + 1 To 4
             Dim no As Integer = i
             ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
@@ -163,8 +242,7 @@ Public Class TestTestleri
 
     ''' <summary>Test▸Oluştur: açık kitaptan test kapağı.</summary>
     Private Shared Function TestKapağı() As frmKapak
-        ArayüzdeBaşlat(Sub() Ana().mTestOluştur.PerformClick())
-        Bekle(Function() Test.KapakAçık, "test kapağı")
+        Arayüzde(Sub() Ana().mTestOluştur.PerformClick())
         Return CType(PencereBekle("frmKapak"), frmKapak)
     End Function
 
@@ -173,9 +251,15 @@ Public Class TestTestleri
                      kapak.txtKull1.Text = ad
                      kapak.txtSifre.Text = şifre
                  End Sub)
-        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
-        Bekle(Function() Test.Açık, "test açılır")
+        Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
+        Assert.True(Test.Açık, "test açılır")
     End Sub
+
+    ''' <summary>Test▸Kapat: test biter, rapor açılır.</summary>
+    Private Shared Function TestiBitir() As frmIstatistikRapor
+        Arayüzde(Sub() Ana().mTestKapat.PerformClick())
+        Return CType(PencereBekle("frmIstatistikRapor"), frmIstatistikRapor)
+    End Function
 
     ''' <summary>Sorulara sırayla seçenek düğmeleriyle cevap verir ("" boş bırakır), ">" ile ilerler.</summary>
     Private Shared Sub Cevapla(ByVal ParamArray cevaplar() As String)
