@@ -77,7 +77,7 @@ Public Module YazdirmaYardımcıları
 
     ''' <summary>
     ''' Kitap▸Yeni Kitap ile kitabı oluşturur, kapağındaki AÇ ile açar, frmEkleSoru ile soruları ekler: soru n
-    ''' "Soru metni n", seçenekleri "Seçenek na", "nb", "nc", doğru cevabı (n - 1) Mod 3 + 1 (A, B, C, A, ...).
+    ''' "Soru metni n", seçenekleri "Seçenek na", "nb", "nc", doğru cevabı (n - 1) Mod 3 + 1 (A, B, C, A, ...), zorluğu n Mod 2 (Kolay, Çok Kolay, ...).
     ''' </summary>
     Public Sub KitapOluştur(ByVal ad As String, ByVal soruSayısı As Integer)
         ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
@@ -99,12 +99,49 @@ Public Module YazdirmaYardımcıları
                          ekle.txt2.Text = "Seçenek " & no & "b"
                          ekle.txt3.Text = "Seçenek " & no & "c"
                          ekle.rbCevaplar((no - 1) Mod 3 + 1).Checked = True
+                         ekle.ComboZorluk.SelectedIndex = no Mod 2
                          ekle.btnTamam.PerformClick()
                      End Sub)
             Assert.Equal(no, CInt(Arayüzden(Function() db.SoruSayısı)))
         Next
         Arayüzde(Sub() ekle.btnIptal.PerformClick())
     End Sub
+
+    ''' <summary>Açık kitabı Kitap▸Kapat ile kapatır, Kitap▸Aç ile seçer ve kapağını açar.</summary>
+    Public Function KapağıAç(ByVal ad As String) As frmKapak
+        Arayüzde(Sub() Ana().mKitapKapat.PerformClick())
+        ArayüzdeBaşlat(Sub() Ana().mKitapSec.PerformClick())
+        Dim seç As frmKitapAc = CType(PencereBekle("frmKitapAc"), frmKitapAc)
+        Arayüzde(Sub()
+                     seç.listeKitaplar.SelectedItem = ad
+                     Tıkla(seç.btnAc)
+                 End Sub)
+        Bekle(Function() Kitap.KapakAçık, "kitap kapağı")
+        Return CType(PencereBekle("frmKapak"), frmKapak)
+    End Function
+
+    ''' <summary>Denetimin Click olayını fareyle tıklanmış gibi doğurur (PerformClick seçilemeyen düğmede bir şey yapmaz).</summary>
+    Public Sub Tıkla(ByVal denetim As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(denetim, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Açık kitaptan Test▸Oluştur ile testin kapağını açar.</summary>
+    Public Function TestKapağı() As frmKapak
+        Arayüzde(Sub() Ana().mTestOluştur.PerformClick())
+        Bekle(Function() Test.KapakAçık, "test kapağı")
+        Return CType(PencereBekle("frmKapak"), frmKapak)
+    End Function
+
+    ''' <summary>Açılan MsgBox'ı (Mono'nun MessageBoxForm'u) bekler, Tamam'la kapatır ve metnini döner.</summary>
+    Public Function MesajıKapat() As String
+        Dim kutu = Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+        Bekle(Function() kutu() IsNot Nothing, "mesaj kutusu")
+        Return Arayüzden(Function()
+                             Dim açık As Form = kutu()
+                             açık.DialogResult = DialogResult.OK
+                             Return CStr(açık.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(açık))
+                         End Function)
+    End Function
 
     Private Function Belgeler() As String()
         Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "Belge*.rtf")
