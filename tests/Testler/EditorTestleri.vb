@@ -8,7 +8,7 @@ Imports UglyToad.PdfPig.Writer
 
 ''' <summary>Soru düzenleyicinin araçları: belge tarama (iş 8), formüller ve dış matematik programları (iş 56),
 ''' biçimlendirme ve resimler (iş 57).</summary>
-Public Class EditorTestleri
+Partial Public Class EditorTestleri
 
 #Region "Yardımcılar"
     Private Const Gizli As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
@@ -98,5 +98,82 @@ Public Class EditorTestleri
         Assert.Equal({"Masa", "Mavi", "Kalem"}, {Düz(sorular.Rows(1)("A")), Düz(sorular.Rows(1)("B")), Düz(sorular.Rows(1)("C"))})
         Assert.Equal(1, CInt(sorular.Rows(0)("TipDogruCevap")))
         Assert.Equal(2, CInt(sorular.Rows(1)("TipDogruCevap")))
+    End Sub
+End Class
+
+Partial Public Class EditorTestleri
+
+    ''' <summary>Boş bir kitapta soru ekleme penceresi, imleç soru kutusunda.</summary>
+    Private Shared Function Düzenleyici(ByVal kitap As String) As frmEkleSoru
+        AçılışıBekle()
+        BoşKitabıAç(kitap)
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSoruEkle.PerformClick())
+        Dim f As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+        Threading.Thread.Sleep(300)
+        Arayüzde(Sub() f.ActiveControl = f.rtbTaban)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub KalınVeRenkSeçiliYazıyıDeğiştirir()
+        ProgramOturumu.Çalıştır(GetType(EditorTestleri), NameOf(Biçimlendir), True)
+    End Sub
+
+    Private Shared Sub Biçimlendir()
+        Dim f As frmEkleSoru = Düzenleyici("bicim")
+        Arayüzde(Sub()
+                     f.rtbTaban.Text = "Kalın ve kırmızı"
+                     f.rtbTaban.Select(0, 5)
+                     Ana().bKalın.PerformClick()
+                     Assert.True(f.rtbTaban.SelectionFont.Bold)
+                     f.rtbTaban.Select(9, 7)
+                     Assert.False(f.rtbTaban.SelectionFont.Bold)
+                     f.ColorDialog1.Color = Drawing.Color.Red
+                 End Sub)
+        ArayüzdeBaşlat(Sub() Ana().bRenkYazi.PerformClick())
+        Dim form As FieldInfo = GetType(CommonDialog).GetField("form", Gizli)
+        Bekle(Function() form.GetValue(f.ColorDialog1) IsNot Nothing AndAlso CType(form.GetValue(f.ColorDialog1), Form).Visible, "renk penceresi")
+        Arayüzde(Sub() CType(GetType(ColorDialog).GetField("okButton", Gizli).GetValue(f.ColorDialog1), Button).PerformClick())
+        Bekle(Function() Not CType(form.GetValue(f.ColorDialog1), Form).Visible, "renk penceresi kapanır")
+        Arayüzde(Sub()
+                     Assert.Equal(Drawing.Color.Red.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
+                     f.rtbTaban.Select(0, 5)
+                     Assert.Equal(Drawing.Color.Black.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FormülResmeÇevrilirDışProgramBaşlar()
+        ProgramOturumu.Çalıştır(GetType(EditorTestleri), NameOf(FormülVeDışProgram), True)
+    End Sub
+
+    Private Shared Sub FormülVeDışProgram()
+        Dim matPro As String = Path.Combine(Application.StartupPath, "MatPro")
+        If Not Directory.Exists(matPro) Then
+            Process.Start("ln", "-s """ & Path.Combine(DepoKökü(), "stubs", "programlar", "MatPro") & """ """ & matPro & """").WaitForExit()
+        End If
+        Dim kayıt As String = "/usr/share/Talvolix/MelriVel/baslatilan-programlar.txt"
+        File.Delete(kayıt)
+        Dim f As frmEkleSoru = Düzenleyici("formul")
+        Arayüzde(Sub()
+                     Ana().bFormulEkleMat.PerformClick()
+                     Assert.Equal(50, f.panelAlt.ColumnStyles(1).Width)
+                     Dim formül As Control = CType(GetType(frmEkleSoru).GetField("MathMLControl1", Gizli).GetValue(f), Control)
+                     formül.Controls(0).Text = "x^2 + 1"
+                     f.btnÇiz.PerformClick()
+                     Assert.True(f.picMat.Image.Width > 20)
+                     Assert.True(Clipboard.ContainsImage())
+                 End Sub)
+
+        ' Kurulu olmayan program: "bulunamadı" yolu; kurulu olan (stubs'taki Graph.exe) başlatılır.
+        Arayüzde(Sub()
+                     Ana().bMatDeadLine.PerformClick()
+                     f.ActiveControl = f.rtbTaban
+                     Ana().bMatGraph.PerformClick()
+                 End Sub)
+        Bekle(Function() File.Exists(kayıt), "Graph.exe başlar")
+        Assert.Single(File.ReadAllLines(kayıt))
+        Assert.Contains("Graph.exe", File.ReadAllText(kayıt))
+        Assert.NotNull(AçıkForm("frmResimDikdörtgeni"))
     End Sub
 End Class
