@@ -57,6 +57,33 @@ Partial Public Class UC_SoruTaslak
             GenelSecilenSıraNo = SiraNo
             GenelSoru.işaretle()
         End If
+        ' Etiketle ▸ Ekle: the tag menus add the clicked tag to this question (EtiketiSoruyaEkleme).
+        Kitap.SecilenSoru = TipTaslakNo
+        Bebek.EtiketişiNerdeYapılıyor = ClassBebek.enmEtiketişi.TekSoruda
+        EtiketGenel.DropDown = cmsEtiketEkleGenel
+        EtiketOzel.DropDown = cmsEtiketEkleOzel
+    End Sub
+
+    Private Sub tsMenuSil_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsMenuSil.Click
+        GenelSoru.Sil()
+    End Sub
+
+    ''' <summary>İşaretle menüsü: işaret yoksa koyar (255, toplu işaretleme gibi), varsa kaldırır; ayarlayıcılar kaydeder.</summary>
+    Private Sub menuIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuIconKlasorum.Click, menuIconCozuldu.Click, menuIconOnemli.Click, menuIconYazdir.Click
+        Select Case sender.Name
+            Case "menuIconKlasorum"
+                IsaretleKlasorum = If(IsaretleKlasorum = 0, 255, 0)
+            Case "menuIconCozuldu"
+                TipIsaretKalp = If(TipIsaretKalp = 0, 255, 0)
+            Case "menuIconOnemli"
+                TipOnemli = If(TipOnemli = 0, 255, 0)
+            Case "menuIconYazdir"
+                IsaretleYazdir = If(IsaretleYazdir = 0, 255, 0)
+        End Select
+        OnemliIsaretlePic.Visible = (TipOnemli <> 0)
+        CozulduIsaretlePic.Visible = (TipIsaretKalp <> 0)
+        YazdirIsaretlePic.Visible = (IsaretleYazdir <> 0)
+        KlasorumIsaretlePic.Visible = (IsaretleKlasorum <> 0)
     End Sub
 
     Public Sub GosterTasima(ByVal Value As Boolean)

@@ -116,7 +116,7 @@ Partial Public Class frmEkleSoru
         For I As Integer = 0 To 8
             ' Turns paragraph marks into line breaks in the RTF of the question box (0) and all
             ' eight choice boxes.
-            Cevaplar(I).Rtf = Cevaplar(I).Rtf.Replace("\par", "\line")
+            Cevaplar(I).Rtf = KutuRtf(Cevaplar(I)).Replace("\par", "\line")
         Next
     End Sub
 
@@ -285,12 +285,32 @@ Partial Public Class frmEkleSoru
 
     End Function
 
+    ''' <summary>
+    ''' The box's RTF. Mono writes a letter above 255 (ı, ğ, ş, İ…) as \'131, which comes back as
+    ''' "1"; each of them is written as \u305? instead, in the order of the text.
+    ''' </summary>
+    Private Function KutuRtf(ByVal Kutu As RichTextBox) As String
+        Dim Rtf As String = Kutu.Rtf
+        Dim Yer As Integer = 0
+        For Each Harf As Char In Kutu.Text
+            If AscW(Harf) > 255 Then
+                Dim Eski As String = "\'" & Hex(AscW(Harf))
+                Yer = Rtf.IndexOf(Eski, Yer, StringComparison.Ordinal)
+                If Yer < 0 Then Exit For
+                Rtf = Rtf.Remove(Yer, Eski.Length).Insert(Yer, "\u" & AscW(Harf) & "?")
+            End If
+        Next
+        Return Rtf
+    End Function
+
     Private Sub HafızayaKaydet(ByVal No As Byte)
         EklenenSoru.Secenekler2(No).Flush()
         ' The stream is rewound so the RTF is written from its start, and Secenekler keeps the
         ' plain text beside it. Slots 0–8 follow the box indices.
         EklenenSoru.Secenekler2(No).Position = 0
-        Cevaplar(No).SaveFile(EklenenSoru.Secenekler2(No), RichTextBoxStreamType.RichText)
+        EklenenSoru.Secenekler2(No).SetLength(0) ' a shorter RTF must not keep the end of the one before
+        Dim Rtf() As Byte = System.Text.Encoding.ASCII.GetBytes(KutuRtf(Cevaplar(No)))
+        EklenenSoru.Secenekler2(No).Write(Rtf, 0, Rtf.Length)
         Application.DoEvents()
         EklenenSoru.Secenekler(No) = Cevaplar(No).Text
     End Sub
@@ -300,7 +320,9 @@ Partial Public Class frmEkleSoru
         Dim No As Integer = 9
         EklenenSoru.Secenekler2(No).Flush()
         EklenenSoru.Secenekler2(No).Position = 0
-        Cevaplar(1).SaveFile(EklenenSoru.Secenekler2(No), RichTextBoxStreamType.RichText)
+        EklenenSoru.Secenekler2(No).SetLength(0) ' a shorter RTF must not keep the end of the one before
+        Dim Rtf() As Byte = System.Text.Encoding.ASCII.GetBytes(KutuRtf(Cevaplar(1)))
+        EklenenSoru.Secenekler2(No).Write(Rtf, 0, Rtf.Length)
         Application.DoEvents()
         EklenenSoru.Secenekler(No) = Cevaplar(1).Text
     End Sub

@@ -1,0 +1,139 @@
+Imports MelriVel
+
+''' <summary>Sorular ve sepet: ekle (iş 13), düzenle (14), sil (15), çoğalt (16), kes/kopyala/yapıştır (17),
+''' gönder (18), sepet (25), yeni soru varsayılanları (35), editörün ekleri (58), soru taslağı UC_SoruTaslak (59).</summary>
+Public Class SoruTestleri
+
+    ''' <summary>Kitap▸Yeni Kitap Oluştur (frmKitapOlustur) ile boş kitap, kapaktan AÇ.</summary>
+    Friend Shared Sub YeniKitapAç(ByVal ad As String)
+        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
+        Dim oluştur As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
+        Arayüzde(Sub()
+                     oluştur.txtAd.Text = ad
+                     oluştur.btnTamam.PerformClick()
+                 End Sub)
+        KapaktanAç()
+    End Sub
+
+    Friend Shared Sub KapaktanAç()
+        PencereBekle("frmKapak")
+        Arayüzde(Sub() MelriVel.My.MyProject.Forms.frmKapak.TestVeKitapAcmaBotonu())
+        Bekle(Function() Kitap.Açık AndAlso Sayfa().Visible, "kitap açılır")
+    End Sub
+
+    ''' <summary>Sayfa penceresi; varsayılan örnekler iş parçacığına bağlı olduğundan arayüzde alınır.</summary>
+    Friend Shared Function Sayfa() As Form1
+        Return Arayüzden(Function() MelriVel.My.MyProject.Forms.Form1)
+    End Function
+
+    Friend Shared Function EkleFormu(Optional ByVal menü As ToolStripItem = Nothing) As frmEkleSoru
+        ArayüzdeBaşlat(Sub() Call If(menü, Ana().btnCubukSoruEkle).PerformClick())
+        Dim f As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+        Threading.Thread.Sleep(300)
+        Return f
+    End Function
+
+    ''' <summary>Kullanıcının tıklaması: denetimin Click olayı.</summary>
+    Friend Shared Sub Tıkla(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Açık ileti kutusunu (MsgBox) verilen düğmeyle kapatır, metnini döner.</summary>
+    Friend Shared Function İletiyiYanıtla(ByVal yanıt As DialogResult) As String
+        Bekle(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name.Contains("MessageBox")), "ileti kutusu")
+        Return Arayüzden(Function()
+                             Dim kutu As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType.Name.Contains("MessageBox"))
+                             Dim metin As String = String.Join(" ", TümDenetimler(kutu).Select(Function(c) c.Text))
+                             TümDenetimler(kutu).OfType(Of Button).First(Function(b) b.DialogResult = yanıt).PerformClick()
+                             Return metin
+                         End Function)
+    End Function
+
+    Private Shared Function TümDenetimler(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(TümDenetimler(x)))
+    End Function
+
+    ''' <summary>Taslaktaki kutunun yazısı (Mono'nun RTF okuyucusu sona satır ve boş karakter bırakır).</summary>
+    Friend Shared Function Metin(ByVal kutu As RichTextBox) As String
+        Return kutu.Text.Trim(" "c, vbCr(0), vbLf(0), vbNullChar(0))
+    End Function
+
+    <Fact>
+    Public Sub YeniKullanıcıGibi()
+        ProgramOturumu.Çalıştır(GetType(SoruTestleri), NameOf(YeniKullanıcı), True)
+    End Sub
+
+    ''' <summary>Yeni kitapta üç farklı tipte soru ekle, ikinciyi düzenle, çoğalt, işaretle, sepete gönder,
+    ''' sepeti açıp gör, bir soru sil.</summary>
+    Private Shared Sub YeniKullanıcı()
+        AçılışıBekle()
+        YeniKitapAç("deneme")
+        Dim F1 As Form1 = Sayfa()
+        Dim f As frmEkleSoru = EkleFormu()
+        Arayüzde(Sub()
+                     f.cmbSoruTipi.SelectedIndex = 0
+                     f.rtbTaban.Text = "Klasik soru"
+                     f.txt1.Text = "klasik cevap"
+                     f.btnTamam.PerformClick()
+                     f.cmbSoruTipi.SelectedIndex = 1
+                     f.rtbTaban.Text = "Dünya yuvarlaktır"
+                     f.rbA.Checked = True
+                     f.btnTamam.PerformClick()
+                     f.cmbSoruTipi.SelectedIndex = 2
+                     f.rtbTaban.Text = "Üçüncü soru"
+                     f.txt1.Text = "bir"
+                     f.txt2.Text = "iki"
+                     f.txt3.Text = "üç"
+                     f.rbB.Checked = True
+                     f.btnTamam.PerformClick()
+                     Assert.Equal(3, db.SoruSayısı)
+                     f.btnIptal.PerformClick()
+                     Assert.Equal("Üçüncü soru", Metin(F1.SoruTaslak1.rtbTaban))
+                     Assert.Equal("iki", Metin(F1.SoruTaslak1.rtbB))
+
+                     Bebek.KitapBaşınaGit()
+                     Assert.Equal("Dünya yuvarlaktır", Metin(F1.SoruTaslak4.rtbTaban))
+                     Assert.Equal("Doğru", Metin(F1.SoruTaslak4.rtbA))
+                     Assert.Equal("klasik cevap", Metin(F1.SoruTaslak1.rtbA))
+                     Tıkla(F1.SoruTaslak4.rtbTaban)
+                     Assert.Equal(2, GenelSecilenSıraNo)
+                 End Sub)
+
+        Dim d As frmEkleSoru = EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
+        Arayüzde(Sub()
+                     Assert.Equal("Değiştir", d.btnTamam.Text)
+                     Assert.Equal(1, d.cmbSoruTipi.SelectedIndex)
+                     d.rtbTaban.Text = "Dünya düzdür"
+                     d.rbB.Checked = True
+                     d.btnTamam.PerformClick()
+                     d.btnIptal.PerformClick()
+                     Assert.Equal("Dünya düzdür", Metin(F1.SoruTaslak4.rtbTaban))
+                     Assert.Equal(2, F1.SoruTaslak4.TipCevapDoğru)
+
+                     Tıkla(F1.SoruTaslak4.rtbTaban)
+                     Ana().mSeciliSoruCogalt.PerformClick()
+                     Assert.Equal(4, db.SoruSayısı)
+
+                     F1.SoruTaslak1.menuIconOnemli.PerformClick()
+                     Assert.True(F1.SoruTaslak1.OnemliIsaretlePic.Visible)
+                     Bebek.SayfaTazele()
+                     Assert.True(F1.SoruTaslak1.OnemliIsaretlePic.Visible)
+                     Assert.False(F1.SoruTaslak4.OnemliIsaretlePic.Visible)
+
+                     Tıkla(F1.SoruTaslak4.LblSiraNo)
+                     Ana().UstSoruSepeti.PerformClick()
+                     Ana().mSepetAc.PerformClick()
+                 End Sub)
+        KapaktanAç()
+        Arayüzde(Sub()
+                     Assert.True(SoruSepeti.Açık)
+                     Assert.Equal(1, db.SoruSayısı)
+                     Assert.Equal("Dünya düzdür", Metin(F1.SoruTaslak1.rtbTaban))
+                     Tıkla(F1.SoruTaslak1.rtbTaban)
+                 End Sub)
+        ArayüzdeBaşlat(Sub() Ana().mSeciliSoruSil.PerformClick())
+        İletiyiYanıtla(DialogResult.Yes)
+        Bekle(Function() db.SoruSayısı = 0, "sepetteki soru silinir")
+        Assert.False(Arayüzden(Function() F1.SoruTaslak1.Visible))
+    End Sub
+End Class
