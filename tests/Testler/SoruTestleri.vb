@@ -44,7 +44,7 @@ Public Class SoruTestleri
         Return Arayüzden(Function()
                              Dim kutu As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType.Name.Contains("MessageBox"))
                              Dim metin As String = String.Join(" ", TümDenetimler(kutu).Select(Function(c) c.Text))
-                             TümDenetimler(kutu).OfType(Of Button).First(Function(b) b.DialogResult = yanıt).PerformClick()
+                             kutu.DialogResult = yanıt
                              Return metin
                          End Function)
     End Function
@@ -114,6 +114,7 @@ Public Class SoruTestleri
                      Ana().mSeciliSoruCogalt.PerformClick()
                      Assert.Equal(4, db.SoruSayısı)
 
+                     Gorunum.Onemli = 255 ' işaretler görünüm ayarıyla gösterilir
                      F1.SoruTaslak1.menuIconOnemli.PerformClick()
                      Assert.True(F1.SoruTaslak1.OnemliIsaretlePic.Visible)
                      Bebek.SayfaTazele()
@@ -122,6 +123,7 @@ Public Class SoruTestleri
 
                      Tıkla(F1.SoruTaslak4.LblSiraNo)
                      Ana().UstSoruSepeti.PerformClick()
+                     Ana().mKitapKapat.PerformClick()
                      Ana().mSepetAc.PerformClick()
                  End Sub)
         KapaktanAç()
