@@ -134,12 +134,30 @@ Partial Public Class EditorTestleri
         Dim form As FieldInfo = GetType(CommonDialog).GetField("form", Gizli)
         Bekle(Function() form.GetValue(f.ColorDialog1) IsNot Nothing AndAlso CType(form.GetValue(f.ColorDialog1), Form).Visible, "renk penceresi")
         Arayüzde(Sub() CType(GetType(ColorDialog).GetField("okButton", Gizli).GetValue(f.ColorDialog1), Button).PerformClick())
-        Bekle(Function() Not CType(form.GetValue(f.ColorDialog1), Form).Visible, "renk penceresi kapanır")
+        Bekle(Function() form.GetValue(f.ColorDialog1) Is Nothing OrElse Not CType(form.GetValue(f.ColorDialog1), Form).Visible, "renk penceresi kapanır")
         Arayüzde(Sub()
                      Assert.Equal(Drawing.Color.Red.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
                      f.rtbTaban.Select(0, 5)
                      Assert.Equal(Drawing.Color.Black.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
                  End Sub)
+
+        ' Dosyadan resim: seçilen dosyanın resmi panoya alınıp soru kutusuna yapıştırılır.
+        Dim png As String = Path.Combine(Path.GetTempPath(), "resim.png")
+        Using b As New Drawing.Bitmap(30, 20)
+            b.Save(png, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        ArayüzdeBaşlat(Sub()
+                           Clipboard.Clear()
+                           f.ActiveControl = f.rtbTaban
+                           Ana().bresimDosyadan.PerformClick()
+                       End Sub)
+        Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(d) d.GetType().Name = "DialogForm" AndAlso d.Visible), "resim dosyası penceresi")
+        Dim pencere As FileDialog = Arayüzden(Function()
+                                                  Dim d As Form = Application.OpenForms.Cast(Of Form)().First(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                                  Return CType(d.GetType().GetFields(Gizli).First(Function(a) GetType(CommonDialog).IsAssignableFrom(a.FieldType)).GetValue(d), FileDialog)
+                                              End Function)
+        DosyaSeç(pencere, png)
+        Bekle(Function() Clipboard.ContainsImage(), "resim panoda")
     End Sub
 
     <Fact>
@@ -175,5 +193,15 @@ Partial Public Class EditorTestleri
         Assert.Single(File.ReadAllLines(kayıt))
         Assert.Contains("Graph.exe", File.ReadAllText(kayıt))
         Assert.NotNull(AçıkForm("frmResimDikdörtgeni"))
+
+        ' ▸Siteler: adres açıcıya gider.
+        Dim adresler As String = "/usr/share/Talvolix/MelriVel/acilan-adresler.txt"
+        File.Delete(adresler)
+        Arayüzde(Sub()
+                     f.ActiveControl = f.rtbTaban
+                     Ana().bOnlineDesmos.PerformClick()
+                 End Sub)
+        Bekle(Function() File.Exists(adresler), "site açılır")
+        Assert.Equal("https://www.desmos.com/calculator", File.ReadAllText(adresler).Trim())
     End Sub
 End Class
