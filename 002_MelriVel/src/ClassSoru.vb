@@ -277,7 +277,7 @@ Public Class ClassSoru
         iKullaniciDegistirdi = 1
 
         For i As Integer = 0 To 9
-            simg(i) = New Byte(EklenenSoru.Secenekler2(i).Length) {}
+            simg(i) = New Byte(EklenenSoru.Secenekler2(i).Length - 1) {} ' VB gives the upper bound: one byte more would read back as a \0 after the text
             If EklenenSoru.Secenekler2(i).Length > 1 Then
                 EklenenSoru.Secenekler2(i).Position = 0
                 EklenenSoru.Secenekler2(i).Read(simg(i), 0, EklenenSoru.Secenekler2(i).Length)

@@ -28,8 +28,12 @@ Partial Public Class frmEkleSoru
 
 
     Private Sub PicIpucu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicIpucu.Click
+        ' While a question is edited IpucuTaslakNo names its draft, which Değiştir saves to: it
+        ' comes back after the hint dialog.
+        Dim TaslakNo As String = EklenenSoru.IpucuTaslakNo
         EklenenSoru.IpucuTaslakNo = "7"
         frmIpucu.ShowDialog(Me)
+        EklenenSoru.IpucuTaslakNo = TaslakNo
         EklenenSoru.IsaretleIpucu()
     End Sub
 

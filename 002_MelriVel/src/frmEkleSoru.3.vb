@@ -217,7 +217,7 @@ Partial Public Class frmEkleSoru
                         System.Windows.Forms.Application.DoEvents()
                         ' Copying Rtf keeps the formatting and images of the moved choice. Check
                         ' marks move with it for types 2 and 3 only.
-                        Cevaplar(T - 1).Rtf = Cevaplar(T).Rtf
+                        Cevaplar(T - 1).Rtf = KutuRtf(Cevaplar(T))
                         Select Case EklenenSoru.SeçiliSoruTipi
                             Case 2
                                 If rbCevaplar(T).Checked Then
@@ -286,8 +286,10 @@ Partial Public Class frmEkleSoru
     End Function
 
     ''' <summary>
-    ''' The box's RTF. Mono writes a letter above 255 (ı, ğ, ş, İ…) as \'131, which comes back as
-    ''' "1"; each of them is written as \u305? instead, in the order of the text.
+    ''' The box's RTF as it reads back into the same text. Mono writes a letter above 255 (ı, ğ, ş,
+    ''' İ…) as \'131, which comes back as "1": each of them is written as \u305? instead, in the
+    ''' order of the text. Mono also reads the closing \par as one more line break (an empty box
+    ''' would come back holding it and count as a filled choice): it is left out.
     ''' </summary>
     Private Function KutuRtf(ByVal Kutu As RichTextBox) As String
         Dim Rtf As String = Kutu.Rtf
@@ -300,7 +302,7 @@ Partial Public Class frmEkleSoru
                 Rtf = Rtf.Remove(Yer, Eski.Length).Insert(Yer, "\u" & AscW(Harf) & "?")
             End If
         Next
-        Return Rtf
+        Return System.Text.RegularExpressions.Regex.Replace(Rtf, "\\par(\s*\}\s*)$", "$1")
     End Function
 
     Private Sub HafızayaKaydet(ByVal No As Byte)

@@ -138,4 +138,128 @@ Public Class SoruTestleri
         Bekle(Function() db.SoruSayısı = 0, "sepetteki soru silinir")
         Assert.False(Arayüzden(Function() F1.SoruTaslak1.Visible))
     End Sub
+
+    ''' <summary>Açık ileti penceresini (frmIpucu, frmGeriBildirimAyar…) tıklamayla açar, bekler.</summary>
+    Friend Shared Function DiyalogAç(ByVal tıklanan As Control, ByVal ad As String) As Form
+        ArayüzdeBaşlat(Sub() Tıkla(tıklanan))
+        Return PencereBekle(ad)
+    End Function
+
+    ''' <summary>Kalıcı pencerenin kapanıp ShowDialog'un dönmesini bekler.</summary>
+    Friend Shared Sub DiyalogKapandı(ByVal ad As String)
+        Bekle(Function() AçıkForm(ad) Is Nothing, ad & " kapanır")
+        Threading.Thread.Sleep(200)
+    End Sub
+
+    <Fact>
+    Public Sub VarsayılanlarlaEklenirAyrıntılarKaydedilirDüzenlemedeGezilir()
+        ProgramOturumu.Çalıştır(GetType(SoruTestleri), NameOf(AyrıntılıEkleme), True)
+    End Sub
+
+    Private Shared Sub AyrıntılıEkleme()
+        AçılışıBekle()
+        Arayüzde(Sub()
+                     GenelEtiketEkle("Geometri")
+                     GenelEtiketleriYukle()
+                 End Sub)
+        ArayüzdeBaşlat(Sub() Ana().menuSoruEkleme.PerformClick())
+        Dim v As frmVarsayilanSoruEklemeAyarlari = CType(PencereBekle("frmVarsayilanSoruEklemeAyarlari"), frmVarsayilanSoruEklemeAyarlari)
+        Arayüzde(Sub()
+                     v.cmbSoruTipi.SelectedIndex = 3
+                     v.nmSecenek.Value = 4
+                     v.ComboZorluk.SelectedIndex = 3
+                     v.ComboSinif.SelectedIndex = 6
+                     v.nmPuan.Value = 5
+                     v.listEtiket.SetItemChecked(0, True)
+                     v.btnTamam.PerformClick()
+                 End Sub)
+        YeniKitapAç("ayrinti")
+        Dim F1 As Form1 = Sayfa()
+        Dim f As frmEkleSoru = EkleFormu()
+        Arayüzde(Sub()
+                     Assert.Equal(3, f.cmbSoruTipi.SelectedIndex)
+                     Assert.Equal(3, f.ComboZorluk.SelectedIndex)
+                     Assert.Equal(6, f.ComboSinif.SelectedIndex)
+                     Assert.Equal(5D, f.nmPuan.Value)
+                     Assert.Equal("§Geometri§", EklenenSoru.TipEtiket)
+                     f.rtbTaban.Text = "Hangileri asal?"
+                     f.txt1.Text = "2"
+                     f.txt2.Text = "4"
+                     f.txt3.Text = "5"
+                     f.chkA.Checked = True
+                     f.chkC.Checked = True
+                     f.ComboZorluk.SelectedIndex = 4
+                 End Sub)
+        Dim ipucu As frmIpucu = CType(DiyalogAç(f.PicIpucu, "frmIpucu"), frmIpucu)
+        Arayüzde(Sub()
+                     ipucu.txtNot.Text = "tek sayılar"
+                     ipucu.btnTamam.PerformClick()
+                 End Sub)
+        Dim bildirim As frmGeriBildirimAyar = CType(DiyalogAç(f.picBildirim, "frmGeriBildirimAyar"), frmGeriBildirimAyar)
+        Arayüzde(Sub()
+                     bildirim.chkAktif.Checked = True
+                     bildirim.txtDogru.Text = "Aferin"
+                     bildirim.txtYanlis.Text = "Tekrar"
+                     bildirim.btnTamam.PerformClick()
+                 End Sub)
+        Arayüzde(Sub()
+                     ' Editörün ekleri (iş 58): ayrıntılar ve belge bölmeleri açılıp kapanır.
+                     Tıkla(f.bAyrintilar)
+                     Assert.Equal(150.0F, f.panTaban.ColumnStyles(1).Width)
+                     Tıkla(f.bAyrintilar)
+                     Assert.Equal(0.0F, f.panTaban.ColumnStyles(1).Width)
+                     Tıkla(f.bBelgeGoster)
+                     Assert.Equal(50.0F, f.panelAlt.ColumnStyles(0).Width)
+                     Tıkla(f.bBelgeGoster)
+                     Assert.Equal(0.0F, f.panelAlt.ColumnStyles(0).Width)
+
+                     f.btnTamam.PerformClick()
+                     f.cmbSoruTipi.SelectedIndex = 0
+                     f.rtbTaban.Text = "İkinci soru"
+                     f.txt1.Text = "cevap"
+                     f.btnTamam.PerformClick()
+                     Assert.Equal(2, db.SoruSayısı)
+                     f.btnIptal.PerformClick()
+
+                     With F1.SoruTaslak1
+                         Assert.Equal("Hangileri asal?", Metin(.rtbTaban))
+                         Assert.Equal(4, .TipZorluk)
+                         Assert.Equal(7, .TipSinif)
+                         Assert.Equal(5, .TipVarsayilanPuan)
+                         Assert.Equal("tek sayılar", .TipIpucu)
+                         Assert.NotEqual(0, CInt(.TipGeriBildirimOZel))
+                         Assert.Equal("Aferin", .TipGeriBildirimD)
+                         Assert.Equal("§Geometri§", .TipEtiket)
+                         Assert.Equal(10, .TipCevapŞekli)
+                         Assert.True(ÇokluCevaptaBuSeçenekDoğruMu(.TipCevapDoğru, 1) And ÇokluCevaptaBuSeçenekDoğruMu(.TipCevapDoğru, 3))
+                         Assert.False(ÇokluCevaptaBuSeçenekDoğruMu(.TipCevapDoğru, 2))
+                     End With
+                     Tıkla(F1.SoruTaslak1.rtbTaban)
+                 End Sub)
+
+        ' Düzenleme (iş 14): > ikinci soruya, < birinciye geçer; ipucu değişir, Değiştir kaydeder.
+        Dim d As frmEkleSoru = EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
+        Arayüzde(Sub()
+                     Assert.Equal("Hangileri asal?", d.rtbTaban.Text)
+                     d.btnİleri.PerformClick()
+                     Assert.Equal("İkinci soru", d.rtbTaban.Text)
+                     Assert.Equal(0, d.cmbSoruTipi.SelectedIndex)
+                     d.btnGeri.PerformClick()
+                     Assert.Equal("Hangileri asal?", d.rtbTaban.Text)
+                 End Sub)
+        ipucu = CType(DiyalogAç(d.PicIpucu, "frmIpucu"), frmIpucu)
+        Arayüzde(Sub()
+                     Assert.Equal("tek sayılar", ipucu.txtNot.Text)
+                     ipucu.txtNot.Text = "çift olmayanlar"
+                     ipucu.btnTamam.PerformClick()
+                 End Sub)
+        DiyalogKapandı("frmIpucu")
+        Arayüzde(Sub()
+                     d.rtbTaban.Text = "Hangileri asaldır?"
+                     d.btnTamam.PerformClick()
+                     d.btnIptal.PerformClick()
+                     Assert.Equal("Hangileri asaldır?", Metin(F1.SoruTaslak1.rtbTaban))
+                     Assert.Equal("çift olmayanlar", F1.SoruTaslak1.TipIpucu)
+                 End Sub)
+    End Sub
 End Class
