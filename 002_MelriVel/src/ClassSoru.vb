@@ -683,10 +683,12 @@ Public Class ClassSoru
             End If
         End Set
     End Property
+    ''' <summary>
+    ''' A book (or subject) being opened shows the paste items as the held question allows: a
+    ''' question cut or copied in another book is pasted here, and a cut one is not lost.
+    ''' </summary>
     Public Sub KesKopyaYapistirIsleriniHazirla()
-        DegerHafizaDolu = False
-        DegerKesildi = False
-        Gorunum.SimgeAktifYapistir(False)
+        Gorunum.SimgeAktifYapistir(DegerHafizaDolu)
     End Sub
     Public Function Seçildimi() As Boolean
         Seçildimi = (GenelSecilenTaslakNo <> -1)

@@ -43,14 +43,12 @@ Public Class SoruTestleri
         Bekle(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name.Contains("MessageBox")), "ileti kutusu")
         Return Arayüzden(Function()
                              Dim kutu As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType.Name.Contains("MessageBox"))
-                             Dim metin As String = String.Join(" ", TümDenetimler(kutu).Select(Function(c) c.Text))
+                             ' Mono'nun ileti kutusu metni kendi alanında tutup kendisi çizer.
+                             Dim metin As String = String.Join(" ", kutu.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                 Where(Function(a) a.FieldType Is GetType(String)).Select(Function(a) CStr(a.GetValue(kutu))))
                              kutu.DialogResult = yanıt
                              Return metin
                          End Function)
-    End Function
-
-    Private Shared Function TümDenetimler(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(TümDenetimler(x)))
     End Function
 
     ''' <summary>Taslaktaki kutunun yazısı (Mono'nun RTF okuyucusu sona satır ve boş karakter bırakır).</summary>
@@ -260,6 +258,108 @@ Public Class SoruTestleri
                      d.btnIptal.PerformClick()
                      Assert.Equal("Hangileri asaldır?", Metin(F1.SoruTaslak1.rtbTaban))
                      Assert.Equal("çift olmayanlar", F1.SoruTaslak1.TipIpucu)
+                 End Sub)
+    End Sub
+
+    ''' <summary>Soru taslağının sağ tık menüsünü açar (CMenu1.Opened soruyu seçer), öğeye tıklar.</summary>
+    Friend Shared Sub SağTık(ByVal taslak As UC_SoruTaslak, ByVal öğe As ToolStripItem)
+        taslak.CMenu1.Show(taslak, New Drawing.Point(5, 5))
+        öğe.PerformClick()
+        taslak.CMenu1.Close()
+    End Sub
+
+    ''' <summary>Kitap seçme penceresinin (frmKitapAc) seçince yaptığı: kitabın kapağı.</summary>
+    Friend Shared Sub KitabıAç(ByVal ad As String)
+        Arayüzde(Sub()
+                     Ana().mKitapKapat.PerformClick()
+                     db.VeritabanınınAdresi = "book_" & ad
+                     Kitap.KapakGoster()
+                 End Sub)
+        KapaktanAç()
+    End Sub
+
+    <Fact>
+    Public Sub BaşkaKitabaGönderilirKesilipYapıştırılırSepetBoşalır()
+        ProgramOturumu.Çalıştır(GetType(SoruTestleri), NameOf(KitaplarArası), True)
+    End Sub
+
+    Private Shared Sub KitaplarArası()
+        AçılışıBekle()
+        ' Hedef kitabın Genel konusu sürükleme hedefi olur (iş 12), kapakta.
+        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
+        Dim oluştur As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
+        Arayüzde(Sub()
+                     oluştur.txtAd.Text = "hedef"
+                     oluştur.btnTamam.PerformClick()
+                 End Sub)
+        PencereBekle("frmKapak")
+        Arayüzde(Sub()
+                     Ana().menu2SeçiliKonudanSürüklemeHedefi.PerformClick()
+                     Assert.Equal(1, Gonder.SuruklemeTipi)
+                     Ana().mKitapKapat.PerformClick()
+                 End Sub)
+        YeniKitapAç("kaynak")
+        Dim F1 As Form1 = Sayfa()
+        Dim f As frmEkleSoru = EkleFormu()
+        Arayüzde(Sub()
+                     For Each metin As String In {"Birinci", "İkinci"}
+                         f.cmbSoruTipi.SelectedIndex = 0
+                         f.rtbTaban.Text = metin
+                         f.txt1.Text = "cevap"
+                         f.btnTamam.PerformClick()
+                     Next
+                     f.btnIptal.PerformClick()
+                     Bebek.KitapBaşınaGit()
+                     ' Sağ tık ▸ Gönder ▸ Sürükleme Hedefine; ikincisi araç çubuğuna sürüklenir.
+                     SağTık(F1.SoruTaslak1, F1.SoruTaslak1.AltSuruklemeHedefi)
+                     Tıkla(F1.SoruTaslak4.LblSiraNo)
+                     Dim veri As New DataObject(DataFormats.StringFormat, "1")
+                     GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ana().AracCubugu,
+                         {New DragEventArgs(veri, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+                     Assert.Equal(2, db.SoruSayısı)
+                     ' Sağ tık ▸ Kes: soru kaynaktan çıkar, başka kitaba yapıştırılır.
+                     SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuKes)
+                     Assert.Equal(1, db.SoruSayısı)
+                 End Sub)
+        KitabıAç("hedef")
+        Arayüzde(Sub()
+                     Assert.Equal(2, db.SoruSayısı)
+                     Assert.Equal("Birinci", Metin(F1.SoruTaslak1.rtbTaban))
+                     Assert.Equal("İkinci", Metin(F1.SoruTaslak4.rtbTaban))
+                     Assert.True(Ana().mSeciliSoruYapıştır.Enabled)
+                     Ana().mSeciliSoruYapıştır.PerformClick()
+                     Assert.Equal(3, db.SoruSayısı)
+                     Assert.False(Ana().mSeciliSoruYapıştır.Enabled)
+                     ' Kopyala ve Yapıştır: kopyası seçilen sorunun önüne eklenir, kopyalanan yerinde kalır.
+                     Bebek.KitapBaşınaGit()
+                     SağTık(F1.SoruTaslak1, F1.SoruTaslak1.tsMenuKopyala)
+                     SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuYapistir)
+                     Assert.Equal(4, db.SoruSayısı)
+                     Assert.Equal("Birinci", Metin(F1.SoruTaslak1.rtbTaban))
+                     Assert.Equal("Birinci", Metin(F1.SoruTaslak4.rtbTaban))
+                     ' Sepete iki kez: ikincisinde soru üzerine yazılsın mı diye sorulur.
+                     SağTık(F1.SoruTaslak1, F1.SoruTaslak1.AltSoruSepeti)
+                 End Sub)
+        ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak1, F1.SoruTaslak1.AltSoruSepeti))
+        Assert.Contains("zaten var", İletiyiYanıtla(DialogResult.No))
+        Arayüzde(Sub()
+                     Ana().mKitapKapat.PerformClick()
+                     Ana().btnCubukSoruSepeti.PerformClick()
+                 End Sub)
+        KapaktanAç()
+        Arayüzde(Sub()
+                     Assert.Equal(1, db.SoruSayısı)
+                     Assert.Equal("Birinci", Metin(F1.SoruTaslak1.rtbTaban))
+                 End Sub)
+        ArayüzdeBaşlat(Sub() Ana().mSepetBosalt.PerformClick())
+        İletiyiYanıtla(DialogResult.Yes)
+        Bekle(Function() db.SoruSayısı = 0, "sepet boşalır")
+        Arayüzde(Sub()
+                     Assert.Equal(1, db.AltkonuSayısı)
+                     Assert.Equal("Genel", db.Altkonular(1))
+                     Ana().mSepetKapat.PerformClick()
+                     Assert.False(Kitap.Açık)
+                     Assert.False(SoruSepeti.Açık)
                  End Sub)
     End Sub
 End Class
