@@ -103,6 +103,35 @@ End Class
 
 Partial Public Class EditorTestleri
 
+    <Fact>
+    Public Sub DocTaranırSorularKitabaGirer()
+        ProgramOturumu.Çalıştır(GetType(EditorTestleri), NameOf(DocTara), True)
+    End Sub
+
+    Private Shared Sub DocTara()
+        AçılışıBekle()
+        BoşKitabıAç("doctarama")
+        ' Düz metin .doc (Word yedeği okur). Program Word'den son sayfanın başından önceki satıra kadar olan
+        ' metni ister: sorular birinci sayfada, son sayfa (form feed ile) ikincide.
+        Dim doc As String = Path.Combine(Path.GetTempPath(), "tarama.doc")
+        File.WriteAllText(doc, String.Join(vbCrLf, {"1. Baskent neresidir?", "A) Ankara", "B) Izmir", "2. Hangisi bir renktir?", "A) Masa", "B) Mavi", vbFormFeed & "Son sayfa"}))
+        ArayüzdeBaşlat(Sub() Ana().mKitapTara.PerformClick())
+        DosyaSeç(Arayüzden(Function() Ana().dlgKitap), doc)
+        Dim ayar As frmPdfDocKitaptanSoruAl2 = CType(PencereBekle("frmPdfDocKitaptanSoruAl2"), frmPdfDocKitaptanSoruAl2)
+        Arayüzde(Sub()
+                     ayar.nmSoruSon.Value = 2
+                     ayar.nmSecenekSayisi.Value = 2
+                     ayar.rbOtomatik.Checked = True
+                     ayar.btnTamam.PerformClick()
+                 End Sub)
+        PencereBekle("frmEkleSoru")
+        Bekle(Function() db.SoruSayısı >= 2, "iki soru eklenir", 60)
+        Dim sorular As DataTable = Satırlar("SELECT Soru, A, B FROM sorular ORDER BY Yer")
+        Assert.Equal({"Baskent neresidir?", "Ankara", "Izmir", "Hangisi bir renktir?", "Masa", "Mavi"},
+                     {Düz(sorular.Rows(0)("Soru")), Düz(sorular.Rows(0)("A")), Düz(sorular.Rows(0)("B")),
+                      Düz(sorular.Rows(1)("Soru")), Düz(sorular.Rows(1)("A")), Düz(sorular.Rows(1)("B"))})
+    End Sub
+
     ''' <summary>Boş bir kitapta soru ekleme penceresi, imleç soru kutusunda.</summary>
     Private Shared Function Düzenleyici(ByVal kitap As String) As frmEkleSoru
         AçılışıBekle()
