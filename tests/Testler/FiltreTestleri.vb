@@ -8,17 +8,27 @@ Public Class FiltreTestleri
         Return F1().Filtre
     End Function
 
-    ''' <summary>Açık kitabın sayfalarında gösterilen soruların metinleri, yaprak yaprak.</summary>
+    ''' <summary>
+    ''' Sayfaların yüklendiği sorgunun (db.StrKomutTabanAcma) soruları, sırayla; ilk yaprağın iki
+    ''' sayfası (SoruTaslak1, SoruTaslak4) ilk ikisini gösterir.
+    ''' </summary>
     Private Shared Function Gösterilenler() As String
         Return Arayüzden(Function()
                              Dim liste As New List(Of String)
-                             For yaprak As Integer = 0 To db.YaprakSayısı - 1
-                                 Bebek.YaprakDegistir(yaprak)
-                                 For Each taslak As UC_SoruTaslak In {F1().SoruTaslak1, F1().SoruTaslak4}
-                                     If Not taslak.BeniGizle Then liste.Add(taslak.Soru.SoruYalniz)
-                                 Next
+                             Using k As New MySql.Data.MySqlClient.MySqlCommand(db.StrKomutTabanAcma & " ORDER BY Yer", db.KomutX.Connection)
+                                 Using okuyucu = k.ExecuteReader()
+                                     While okuyucu.Read()
+                                         liste.Add(okuyucu("Soru").ToString())
+                                     End While
+                                 End Using
+                             End Using
+                             Assert.Equal(liste.Count, CInt(db.SoruSayısı))
+                             Bebek.KitapBaşınaGit()
+                             Dim taslaklar As UC_SoruTaslak() = {F1().SoruTaslak1, F1().SoruTaslak4}
+                             For i As Integer = 0 To 1
+                                 Assert.Equal(i < liste.Count, Not taslaklar(i).BeniGizle)
+                                 If i < liste.Count Then Assert.Equal(liste(i), taslaklar(i).Soru.SoruYalniz)
                              Next
-                             Bebek.YaprakDegistir(0)
                              Return String.Join(",", liste)
                          End Function)
     End Function
