@@ -16,12 +16,12 @@ Public Class frmResimAraçKutusu
         Threading.Thread.Sleep(200)
 
         Try
-            Using Resim As New Bitmap(Alan.Width, Alan.Height)
-                Using Çizim As Graphics = Graphics.FromImage(Resim)
-                    Çizim.CopyFromScreen(Alan.Location, Point.Empty, Alan.Size)
-                End Using
-                Clipboard.SetImage(Resim)
+            ' Not disposed: the clipboard keeps the picture itself (Mono reads it only when it is pasted).
+            Dim Resim As New Bitmap(Alan.Width, Alan.Height)
+            Using Çizim As Graphics = Graphics.FromImage(Resim)
+                Çizim.CopyFromScreen(Alan.Location, Point.Empty, Alan.Size)
             End Using
+            Clipboard.SetImage(Resim)
         Catch ex As Exception
             GeçiciMesaj.Göster(ex.Message, 2)
         End Try

@@ -223,6 +223,15 @@ Partial Public Class EditorTestleri
         Assert.Contains("Graph.exe", File.ReadAllText(kayıt))
         Assert.NotNull(AçıkForm("frmResimDikdörtgeni"))
 
+        ' Ekran görüntüsü: açık çerçevenin altındaki alan çekilip panoya alınır, çerçeve kapanır.
+        Arayüzde(Sub()
+                     Clipboard.Clear()
+                     f.ActiveControl = f.rtbTaban
+                     Ana().bresimCek.PerformClick()
+                 End Sub)
+        Bekle(Function() AçıkForm("frmResimDikdörtgeni") Is Nothing, "çerçeve kapanır")
+        Assert.True(Arayüzden(Function() Clipboard.ContainsImage()))
+
         ' ▸Siteler: adres açıcıya gider.
         Dim adresler As String = "/usr/share/Talvolix/MelriVel/acilan-adresler.txt"
         File.Delete(adresler)
