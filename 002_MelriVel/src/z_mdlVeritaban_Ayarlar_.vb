@@ -110,11 +110,11 @@ Module z_mdlVeritabanıAyarları
                 End If
             Else
                 ' Bulk updates and deletions in this module append YedekAcmaStringi as their WHERE
-                ' clause. Under a subtopic it holds only the AltKonu condition, without the book
-                ' filter, so those statements cover the whole subtopic even when FKitap is active.
+                ' clause: the subtopic's questions, and of those only the ones the book filter shows.
                 db.YedekAcmaStringi = " where AltKonu = '" & MySqlHelper.EscapeString(db.Altkonu) & "'"
                 strKomutAltkonu = "from Sorular where AltKonu = '" & MySqlHelper.EscapeString(db.Altkonu) & "'"
                 If Form1.Filtre.FKitap.Aktif Then
+                    db.YedekAcmaStringi = db.YedekAcmaStringi & " AND " & Form1.Filtre.FKitap.Cümle
                     strKomutAltkonu = strKomutAltkonu & " AND " & Form1.Filtre.FKitap.Cümle
                 End If
                 strKomutCozulmeyen = strKomutAltkonu & " AND (TipVerilenCevap = 0)"

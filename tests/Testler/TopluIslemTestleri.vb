@@ -113,6 +113,33 @@ Public Class TopluIslemTestleri
     End Sub
 
     <Fact>
+    Public Sub KonudaSüzülenSorularİşlenirGerisiKalır()
+        ProgramOturumu.Çalıştır(GetType(TopluIslemTestleri), NameOf(KonudaSüzülen), True)
+    End Sub
+
+    ' Konu seçilip süzgeç uygulanınca işaret, özellik ve silme yalnız gösterilen sorulara gider.
+    Private Shared Sub KonudaSüzülen()
+        Açılış()
+        KitapHazırla("suzulen", {"Cebir"}, {Soru("denklem bir", "Cebir"), Soru("denklem iki", "Cebir"), Soru("oran", "Cebir"), Soru("denklem üç", "Genel")})
+        KitabıAç("Cebir")
+        Arayüzde(Sub()
+                     Ana().mKomutlarArama.PerformClick()
+                     F1().Filtre.txtSoru.Text = "denklem"
+                     F1().Filtre.btnTamam.PerformClick()
+                 End Sub)
+        Assert.Equal(2, Arayüzden(Function() db.SoruSayısı))
+        Arayüzde(Sub() Ana().EkleTopluYildiz.PerformClick())
+        ÖzellikDeğiştir(Arayüzden(Function() Ana().mDeğiştirSınıf), Sub(f) f.cmbDeger.SelectedIndex = 4)
+        Assert.Equal(2, Say("TipOnemli > 0 AND TipSinif = 5"))
+        Assert.Equal(2, Say("TipOnemli = 0 AND TipSinif <> 5"))
+        ArayüzdeBaşlat(Sub() Ana().mTumSorulariSil.PerformClick())
+        İletiyiYanıtla("Yes")
+        Bekle(Function() db.SoruSayısı = 0, "gösterilenler silinir")
+        Assert.Equal(2, Say("Soru IN ('oran', 'denklem üç')"))
+        Assert.Equal(2, Say("1"))
+    End Sub
+
+    <Fact>
     Public Sub TümSorularınÖzelliğiDeğişir()
         ProgramOturumu.Çalıştır(GetType(TopluIslemTestleri), NameOf(Özellikler), True)
     End Sub
