@@ -133,8 +133,9 @@ Module Genel
                 'Soru Seti
                 Test.EklemedenGoster(Adres, False)
             Case ".hst"
-                'Test Dosyası
-                If Adres.Contains(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache)) Then
+                'Test Dosyası (Mono has no browser cache folder: "" would match every path)
+                Dim Önbellek As String = Environment.GetFolderPath(Environment.SpecialFolder.InternetCache)
+                If Önbellek <> "" AndAlso Adres.Contains(Önbellek) Then
                     Test.EkleVeGoster(Adres)
                 Else
                     Test.EklemedenGoster(Adres, False)

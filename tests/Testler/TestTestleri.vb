@@ -158,6 +158,182 @@ Public Class TestTestleri
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TestDışarıyaKaydedilirVeEklemedenAçılır()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(DışarıyaKaydetEklemedenAç), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 33 (dışarıya): test kapağından .hzt (düz döküm) ve .hst (7z) kaydedilir; iş 31: Gözat ile
+    ''' .hzt eklenmeden (geçici veritabanında) açılır; okuma şifresi yanlışsa test açılmaz.
+    ''' </summary>
+    Private Shared Sub DışarıyaKaydetEklemedenAç()
+        AçılışıBekle()
+        KitabıAç()
+        Ayarla()
+        Try
+            TestKapağı()
+            Dim hzt As String = DışarıyaKaydet("disari.hzt")
+            Assert.Contains("CREATE TABLE", File.ReadAllText(hzt))
+            Assert.Equal("7z", Text.Encoding.ASCII.GetString(File.ReadAllBytes(DışarıyaKaydet("disari.hst")), 0, 2))
+
+            Dim kapak As frmKapak = DosyadanAç(hzt)
+            Assert.StartsWith("temp_", db.VeritabanınınAdresi)
+            Assert.Empty(frmKitapAc.VeritabanlarınıListele("test_disari"))
+            Assert.True(Arayüzden(Function() kapak.PanAnahtar.Visible), "şifre sorulur")
+            Arayüzde(Sub()
+                         kapak.txtKull1.Text = "Ayşe"
+                         kapak.txtSifre.Text = "yanlış"
+                         kapak.TestVeKitapAcmaBotonu()
+                     End Sub)
+            Assert.False(Test.Açık, "yanlış şifreyle açılmaz")
+            TestiAç(kapak, "Ayşe", "1234")
+            Assert.Equal(4, db.SoruSayısı)
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DışarıdanAçılanTestinSonucuKaydedilirPostalanırVeTekKullanımlıktır()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(SonucuKaydetPostala), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 27 (KapatTam): dışarıdan açılan test kapanınca sonuç ayarlar.TestSonucu'na yazılır, ağ
+    ''' varsa (Bebek.NetVarmi, yerel web) cevap dosyası ayarlardaki SMTP sunucusuna (127.0.0.1'de
+    ''' aiosmtpd) postalanır; tek kullanımlık test bir daha açılmaz.
+    ''' </summary>
+    Private Shared Sub SonucuKaydetPostala()
+        AçılışıBekle()
+        Dim gelen As New Text.StringBuilder
+        Dim posta As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-u -m aiosmtpd -n -l 127.0.0.1:2525") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        AddHandler posta.OutputDataReceived, Sub(o, e)
+                                                 SyncLock gelen
+                                                     gelen.AppendLine(e.Data)
+                                                 End SyncLock
+                                             End Sub
+        posta.BeginOutputReadLine()
+        Try
+            Arayüzde(Sub()
+                         Bebek.EpostaSMTP = "127.0.0.1"
+                         Bebek.EpostaPortNo = "2525"
+                     End Sub)
+            KitabıAç()
+            Ayarla("ogretmen@okul.example")
+            TestKapağı()
+            Dim hst As String = DışarıyaKaydet("posta.hst")
+            TestiAç(DosyadanAç(hst), "Ayşe", "1234")
+            Dim kimlik As String = Test.TestId
+            Assert.True(String.IsNullOrEmpty(Test.DahaÖnceÇözüldümü()), "daha önce çözülmedi")
+            Cevapla("B", "A", "", "B")
+            Dim rapor As frmIstatistikRapor = TestiBitir()
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+            Assert.False(Test.AçıkVeyaGözdenGeçiriliyor)
+            Assert.Equal(kimlik, Test.TestId)
+            Assert.False(String.IsNullOrEmpty(Test.DahaÖnceÇözüldümü()), "sonuç kaydedilir")
+            Bekle(Function()
+                      SyncLock gelen
+                          Return gelen.ToString.Contains("43.75")
+                      End SyncLock
+                  End Function, "posta gelir")
+            Assert.Contains("To: ogretmen@okul.example", gelen.ToString)
+
+            Dim kapak As frmKapak = DosyadanAç(hst)
+            Arayüzde(Sub() kapak.txtKull1.Text = "Ayşe")
+            Arayüzde(Sub() kapak.txtSifre.Text = "1234")
+            ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+            Assert.Contains("tarihinde çözülmüştür", Mesaj())
+            Assert.False(Test.Açık)
+        Finally
+            posta.Kill()
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TestİçeriyeKaydedilirEklenirVeKayıtlılardanAçılır()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(İçeriyeKaydetEkleAç), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 33 (içeriye): frmTestOlustur testi test_ veritabanı olarak kaydeder; iş 34: Test▸Ekle bir
+    ''' .hst dosyasını frmDosyaAdiGetir'de verilen adla ekler; iş 32: frmTestAc ikisini de listeler
+    ''' ve seçileni kapağıyla açar.
+    ''' </summary>
+    Private Shared Sub İçeriyeKaydetEkleAç()
+        AçılışıBekle()
+        KitabıAç()
+        Ayarla()
+        Try
+            TestKapağı()
+            ArayüzdeBaşlat(Sub() Ana().btnCubukTestKaydetIceriye.PerformClick())
+            Dim ad As frmTestOlustur = CType(PencereBekle("frmTestOlustur"), frmTestOlustur)
+            Arayüzde(Sub()
+                         ad.txtAd.Text = "Ara Sınav"
+                         ad.btnTamam.PerformClick()
+                     End Sub)
+            Bekle(Function() Mysql_Veritabani.VetitabanıMevcutMu("test_ara_sinav"), "içeriye kaydedilir")
+            Dim hst As String = DışarıyaKaydet("eklenecek.hst")
+
+            ArayüzdeBaşlat(Sub() Ana().mTestEkle.PerformClick())
+            DosyaSeç(Function(t) t.dlgKitap, hst)
+            Dim ekle As frmDosyaAdiGetir = CType(PencereBekle("frmDosyaAdiGetir"), frmDosyaAdiGetir)
+            Arayüzde(Sub()
+                         Assert.Equal("eklenecek", ekle.txtAd.Text)
+                         ekle.txtAd.Text = "Eklenen"
+                         ekle.btnTamam.PerformClick()
+                     End Sub)
+            Bekle(Function() Mysql_Veritabani.VetitabanıMevcutMu("test_eklenen"), "eklenir")
+
+            Arayüzde(Sub() Ana().mTestAcIceriden.PerformClick())
+            Dim aç As frmTestAc = CType(PencereBekle("frmTestAc"), frmTestAc)
+            Arayüzde(Sub()
+                         Assert.Contains("ara_sinav", aç.listeTestler.Items.Cast(Of String))
+                         aç.listeTestler.SelectedItem = "eklenen"
+                         aç.btnAc.PerformClick()
+                     End Sub)
+            Assert.True(Test.KapakAçık AndAlso Test.DisaridanAcildi, "kayıtlı test kapağı")
+            Assert.Equal("test_eklenen", db.VeritabanınınAdresi)
+            TestiAç(CType(PencereBekle("frmKapak"), frmKapak), "Ayşe", "1234")
+            Assert.Equal(4, db.SoruSayısı)
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TestDosyasıİkinciAçılıştaAçılır()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(İkinciAçılış), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 60: programa ikinci kez verilen .hst (StartupNextInstance) açık kitabı kapatıp testi
+    ''' eklemeden açar.
+    ''' </summary>
+    Private Shared Sub İkinciAçılış()
+        AçılışıBekle()
+        KitabıAç()
+        Ayarla()
+        Try
+            TestKapağı()
+            Dim hst As String = DışarıyaKaydet("ikinci.hst")
+            Arayüzde(Sub() Ana().mKitapKapat.PerformClick())
+            KitabıAç()
+            Arayüzde(Sub()
+                         Dim uygulama As Object = MelriVel.My.MyProject.Application
+                         uygulama.GetType.GetMethod("MyApplication_StartupNextInstance", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(uygulama,
+                             {uygulama, New ApplicationServices.StartupNextInstanceEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({hst}), True)})
+                     End Sub)
+            Assert.False(Kitap.Açık, "kitap kapanır")
+            Assert.True(Test.KapakAçık AndAlso Test.DisaridanAcildi, "test kapağı")
+            Assert.StartsWith("temp_", db.VeritabanınınAdresi)
+            Assert.Equal(4, db.SoruSayısı)
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
     ' ---- yardımcılar ----
 
     Private Const KitapAdı As String = "Test Kitabı"
@@ -254,6 +430,25 @@ Public Class TestTestleri
         Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
         Assert.True(Test.Açık, "test açılır")
     End Sub
+
+    ''' <summary>Test kapağında Testi Kaydet▸Dışarıya: masaüstüne verilen adla kaydeder, yolunu döndürür.</summary>
+    Private Shared Function DışarıyaKaydet(ByVal ad As String) As String
+        Dim yol As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, ad)
+        ArayüzdeBaşlat(Sub() Ana().btnCubukTestKaydetDisariya.PerformClick())
+        DosyaSeç(Function(t) t.SaveDlg, yol)
+        Bekle(Function() File.Exists(yol) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal), "test kaydedilir")
+        Thread.Sleep(500)
+        Return yol
+    End Function
+
+    ''' <summary>Test▸Aç▸Gözat: dosyayı eklemeden açar, kapağını döndürür.</summary>
+    Private Shared Function DosyadanAç(ByVal yol As String) As frmKapak
+        ArayüzdeBaşlat(Sub() Ana().mTestAcDisaridan.PerformClick())
+        DosyaSeç(Function(t) t.dlgKitap, yol)
+        Bekle(Function() Test.KapakAçık AndAlso Test.DisaridanAcildi AndAlso AçıkForm("frmKapak") IsNot Nothing, "dışarıdan test kapağı")
+        Thread.Sleep(500)
+        Return CType(PencereBekle("frmKapak"), frmKapak)
+    End Function
 
     ''' <summary>Test▸Kapat: test biter, rapor açılır.</summary>
     Private Shared Function TestiBitir() As frmIstatistikRapor
