@@ -265,4 +265,37 @@ Public Class FiltreTestleri
         Uygula()
         Assert.Equal(6, Arayüzden(Function() db.SoruSayısı))
     End Sub
+
+    <Fact>
+    Public Sub TestteCevaplananlarVeCevaplanmayanlarSüzülür()
+        ProgramOturumu.Çalıştır(GetType(FiltreTestleri), NameOf(CevapDurumu), True)
+    End Sub
+
+    ' Test açıkken panel yalnız cevap durumunu gösterir; iki soru cevaplanıp süzülür.
+    Private Shared Sub CevapDurumu()
+        Açılış()
+        KitapHazırla("cevapdurumu", {}, {Soru("s1", "Genel", cevapTipi:=4, a:="x"), Soru("s2", "Genel", cevapTipi:=4, a:="x"),
+                                         Soru("s3", "Genel", cevapTipi:=4, a:="x"), Soru("s4", "Genel", cevapTipi:=4, a:="x")})
+        KitabıAç()
+        Arayüzde(Sub() Ana().mTestOluştur.PerformClick())
+        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
+        Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
+        Assert.True(Arayüzden(Function() Test.Açık), "test açılır")
+        For Each ileri As Boolean In {True, True, False}
+            Arayüzde(Sub()
+                         If ileri Then F1().SoruTaslak1.rbButonlar(1).PerformClick()
+                         F1().AltlikSol.btnSag.PerformClick()
+                     End Sub)
+        Next
+        Arayüzde(Sub() Ana().mKomutlarArama.PerformClick())
+        Assert.True(Arayüzden(Function() Filtre().Panel13.Visible AndAlso Not Filtre().Panel7.Visible), "yalnız cevap durumu")
+        Arayüzde(Sub() Filtre().rbCevaplananlar.Checked = True)
+        Uygula()
+        Assert.Equal(2, Arayüzden(Function() db.SoruSayısı))
+        Arayüzde(Sub() Filtre().rbCevaplanmayanlar.Checked = True)
+        Uygula()
+        Assert.Equal(2, Arayüzden(Function() db.SoruSayısı))
+        Arayüzde(Sub() Ana().butonAramaIptalAlt.PerformClick())
+        Assert.Equal(4, Arayüzden(Function() db.SoruSayısı))
+    End Sub
 End Class
