@@ -68,6 +68,19 @@ Public Class KitapTestleri
     Private Shared Sub Tuş(ByVal tuş As Keys)
         Arayüzde(Sub() GetType(Control).GetMethod("OnPreviewKeyDown", Gizli).Invoke(Ana().btnFocus, New Object() {New PreviewKeyDownEventArgs(tuş)}))
     End Sub
+
+    ''' <summary>Açık dosya penceresine (Mono'nun FileDialog formu) yolu yazar ve Aç/Kaydet'e basar.</summary>
+    Private Shared Sub DosyaSeç(ByVal pencere As Func(Of FileDialog), ByVal yol As String)
+        Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible), "dosya penceresi")
+        Arayüzde(Sub()
+                     CType(GetType(FileDialog).GetField("fileNameComboBox", Gizli).GetValue(pencere()), ComboBox).Text = yol
+                     CType(GetType(FileDialog).GetField("openSaveButton", Gizli).GetValue(pencere()), Button).PerformClick()
+                 End Sub)
+    End Sub
+
+    Private Shared Function Sorgula(ByVal cümle As String) As Object
+        Return Arayüzden(Function() New MySql.Data.MySqlClient.MySqlCommand(cümle, z_mdlDegiskenler.Bağlantı).ExecuteScalar())
+    End Function
 #End Region
 
     <Fact>
@@ -209,5 +222,143 @@ Public Class KitapTestleri
         Assert.Equal(3, Yaprak())
         Tuş(Keys.Escape)
         Assert.False(Arayüzden(Function() Kitap.Açık))
+    End Sub
+    <Fact>
+    Public Sub KitapDosyayaKaydedilirVeBaşkaAdlaEklenir()
+        ProgramOturumu.Çalıştır(GetType(KitapTestleri), NameOf(KaydetVeEkle), True)
+    End Sub
+
+    Private Shared Sub KaydetVeEkle()
+        AçılışıBekle()
+        KitapHazırla("aktarilan", 3)
+        Sorgula("INSERT INTO book_aktarilan.altkonular (AltKonu) VALUES ('Fizik')")
+        Sorgula("UPDATE book_aktarilan.sorular SET AltKonu = 'Fizik' WHERE Yer = 3")
+        ArayüzdeBaşlat(Sub()
+                           db.VeritabanınınAdresi = "book_aktarilan"
+                           Kitap.KapakGoster()
+                       End Sub)
+        KapakBekle()
+        Dim dosya As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "aktarilan.hzk")
+        ArayüzdeBaşlat(Sub() Ana().mKitapVer.PerformClick())
+        DosyaSeç(Function() Ana().SaveDlg, dosya)
+        Bekle(Function() Not Kitap.KapakAçık, "kaydedilen kitap kapanır", 60)
+        Assert.True(File.Exists(dosya))
+        ' Var olan bir ad reddedilir; başka adla eklenen kitap aynı soruları ve konuları tutar.
+        ArayüzdeBaşlat(Sub() Ana().mKitapAl.PerformClick())
+        DosyaSeç(Function() Ana().dlgKitap, dosya)
+        Dim ad As frmDosyaAdiGetir = CType(PencereBekle("frmDosyaAdiGetir", 60), frmDosyaAdiGetir)
+        Assert.Equal("aktarilan", Arayüzden(Function() ad.txtAd.Text))
+        ArayüzdeBaşlat(Sub() ad.btnTamam.PerformClick())
+        Assert.Equal(Arayüzden(Function() Dil.msjDosyaZatenMevcut), MesajıKapat())
+        Arayüzde(Sub()
+                     ad.txtAd.Text = "Deneme2"
+                     ad.btnTamam.PerformClick()
+                 End Sub)
+        Bekle(Function() AçıkForm("frmDosyaAdiGetir") Is Nothing, "frmDosyaAdiGetir kapanır")
+        Bekle(Function() CInt(Sorgula("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = 'book_deneme2'")) = 4, "book_deneme2", 60)
+        Assert.Equal(Sorgula("SELECT GROUP_CONCAT(AltKonu, Soru ORDER BY Yer) FROM book_aktarilan.sorular"),
+                     Sorgula("SELECT GROUP_CONCAT(AltKonu, Soru ORDER BY Yer) FROM book_deneme2.sorular"))
+        Assert.Equal("Fizik,Genel", Sorgula("SELECT GROUP_CONCAT(AltKonu ORDER BY AltKonu) FROM book_deneme2.altkonular"))
+        Assert.Equal("aktarilan", Sorgula("SELECT Kitap FROM book_deneme2.kimlik"))
+    End Sub
+    <Fact>
+    Public Sub KonularEklenirAdıDeğişirSilinirVeKapakİzler()
+        ProgramOturumu.Çalıştır(GetType(KitapTestleri), NameOf(Konular), True)
+    End Sub
+
+    Private Shared Function KapaktakiKonular() As String
+        Return Arayüzden(Function() String.Join(",", CType(AçıkForm("frmKapak"), frmKapak).cmbKonular.Items.Cast(Of String)().Skip(1)))
+    End Function
+
+    Private Shared Sub KonuİşiniYap(ByVal menü As ToolStripMenuItem, ByVal seçilen As String, ByVal ad As String)
+        ArayüzdeBaşlat(Sub() menü.PerformClick())
+        Dim konu As frmKonuIsleri = CType(PencereBekle("frmKonuIsleri"), frmKonuIsleri)
+        ArayüzdeBaşlat(Sub()
+                           If seçilen IsNot Nothing Then konu.listeKonular.SelectedItem = seçilen
+                           konu.txtAd.Text = ad
+                           konu.btnTamam.PerformClick()
+                       End Sub)
+    End Sub
+
+    Private Shared Sub Konular()
+        AçılışıBekle()
+        KitapHazırla("konulu", 2)
+        ArayüzdeBaşlat(Sub()
+                           db.VeritabanınınAdresi = "book_konulu"
+                           Kitap.KapakGoster()
+                       End Sub)
+        KapakBekle()
+        KonuİşiniYap(Arayüzden(Function() Ana().menu2YeniKonu), Nothing, "Fizik")
+        Bekle(Function() KapaktakiKonular() = "Fizik,Genel", "kapakta Fizik")
+        KonuİşiniYap(Arayüzden(Function() Ana().menu2YeniKonu), Nothing, "Fizik")
+        Assert.Equal(Arayüzden(Function() Dil.HataAltkonuOlusturma), MesajıKapat())
+        Arayüzde(Sub() CType(AçıkForm("frmKonuIsleri"), frmKonuIsleri).btnIptal.PerformClick())
+        Sorgula("UPDATE book_konulu.sorular SET AltKonu = 'Fizik' WHERE Yer = 2")
+        KonuİşiniYap(Arayüzden(Function() Ana().menu2KonuAdiDegistir), "Fizik", "Kimya")
+        Bekle(Function() KapaktakiKonular() = "Genel,Kimya", "kapakta Kimya")
+        Assert.Equal("Kimya", Sorgula("SELECT AltKonu FROM book_konulu.sorular WHERE Yer = 2"))
+        ' Silinen konunun soruları Genel'e geçer; Genel silinmez.
+        KonuİşiniYap(Arayüzden(Function() Ana().menu2KonuSil), "Kimya", "")
+        MesajıKapat(DialogResult.OK)
+        Bekle(Function() KapaktakiKonular() = "Genel", "kapakta yalnız Genel")
+        Assert.Equal(2L, Sorgula("SELECT COUNT(*) FROM book_konulu.sorular WHERE AltKonu = 'Genel'"))
+        KonuİşiniYap(Arayüzden(Function() Ana().menu2KonuSil), "Genel", "")
+        Threading.Thread.Sleep(300)
+        Arayüzde(Sub() CType(AçıkForm("frmKonuIsleri"), frmKonuIsleri).btnIptal.PerformClick())
+        Bekle(Function() AçıkForm("frmKonuIsleri") Is Nothing, "frmKonuIsleri kapanır")
+        Assert.Equal("Genel", KapaktakiKonular())
+    End Sub
+
+    <Fact>
+    Public Sub GenelVeKitabaÖzelEtiketlerEklenirAdıDeğişirSilinir()
+        ProgramOturumu.Çalıştır(GetType(KitapTestleri), NameOf(Etiketler), True)
+    End Sub
+
+    Private Shared Function EtiketPenceresi(ByVal menü As ToolStripItem) As frmEkleEtiket
+        ArayüzdeBaşlat(Sub() menü.PerformClick())
+        Return CType(PencereBekle("frmEkleEtiket"), frmEkleEtiket)
+    End Function
+
+    Private Shared Sub Etiketler()
+        AçılışıBekle()
+        Dim pencere As frmEkleEtiket = EtiketPenceresi(Arayüzden(Function() Ana().mKitapEtiketiGenel))
+        Arayüzde(Sub()
+                     pencere.txtEtiket.Text = "Ödev"
+                     pencere.btnEkle.PerformClick()
+                     Assert.Contains("Ödev", pencere.list.Items.Cast(Of String)())
+                     pencere.list.SelectedItem = "Ödev"
+                     pencere.txtEtiket.Text = "Sınav"
+                     pencere.btnAdDegistir.PerformClick()
+                     Assert.Contains("Sınav", pencere.list.Items.Cast(Of String)())
+                     Assert.DoesNotContain("Ödev", pencere.list.Items.Cast(Of String)())
+                     Assert.Contains("Sınav", z_mdlDegiskenler.cmsEtiketEkleGenel.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+                     pencere.txtEtiket.Text = "sınav"
+                 End Sub)
+        ArayüzdeBaşlat(Sub() pencere.btnEkle.PerformClick())
+        Assert.Equal("Bu etiket zaten var.", MesajıKapat())
+        Arayüzde(Sub() pencere.list.SelectedItem = "Sınav")
+        ArayüzdeBaşlat(Sub() pencere.btnSil.PerformClick())
+        MesajıKapat(DialogResult.Yes)
+        Bekle(Function() Not pencere.list.Items.Contains("Sınav"), "Sınav silinir")
+        Arayüzde(Sub() pencere.btnKapat.PerformClick())
+        Assert.Equal(0L, Sorgula("SELECT COUNT(*) FROM ayarlar.etiketler WHERE Etiket IN ('Ödev', 'Sınav')"))
+        ' Kitabın kendi etiketleri kitabın veritabanında.
+        KitapHazırla("etiketli", 1)
+        ArayüzdeBaşlat(Sub()
+                           db.VeritabanınınAdresi = "book_etiketli"
+                           Kitap.KapakGoster()
+                       End Sub)
+        KapakBekle()
+        pencere = EtiketPenceresi(Arayüzden(Function() Ana().btnCubukKitapEtiketi))
+        Arayüzde(Sub()
+                     pencere.txtEtiket.Text = "Bölüm 1"
+                     pencere.btnEkle.PerformClick()
+                     pencere.list.SelectedItem = "Bölüm 1"
+                     pencere.txtEtiket.Text = "Bölüm 2"
+                     pencere.btnAdDegistir.PerformClick()
+                     Assert.Equal(New String() {"Bölüm 2"}, pencere.list.Items.Cast(Of String)().ToArray())
+                     pencere.btnKapat.PerformClick()
+                 End Sub)
+        Assert.Equal("Bölüm 2", Sorgula("SELECT GROUP_CONCAT(Etiket) FROM book_etiketli.etiketler"))
     End Sub
 End Class
