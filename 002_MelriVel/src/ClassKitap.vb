@@ -1025,7 +1025,7 @@ Public Class ClassKitap
         Dim GeçiciKlasör As String = ""
         GeçiciMesaj.Göster(Dil.msjZipKitapAçılıyor & vbNewLine & Dil.msjLütfenBekleyiniz, 200)
         Threading.Thread.Sleep(0)
-        KlasörYolu = My.Computer.FileSystem.SpecialDirectories.Temp & "\MelriVel\Kitaplar\"
+        KlasörYolu = My.Computer.FileSystem.SpecialDirectories.Temp & "\MelriVel\Kitaplar" ' no closing "\": before the closing quote of 7za's -o"…" it escaped the quote
         My.Computer.FileSystem.DeleteDirectory(KlasörYolu, FileIO.DeleteDirectoryOption.DeleteAllContents)
         My.Computer.FileSystem.CreateDirectory(KlasörYolu)
         Threading.Thread.Sleep(0)

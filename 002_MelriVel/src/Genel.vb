@@ -142,8 +142,9 @@ Module Genel
                 End If
             Case ".hzk"
 
-                'Kitap Seti
-                If ProgramTipi = enmProgram.Server Then KitapEkleDosyadanTiklandi(Adres, "")
+                'Kitap Seti: a .hzk is a 7z of the book's dump, as Kitap.Kaydet writes it (KitapEkleDosyadanTiklandi
+                ' opens the path as a database name and fails)
+                If ProgramTipi = enmProgram.Server Then Kitap.EkleVeGoster(Adres)
             Case ".hsk"
                 'Kitap Dosyası
                 If ProgramTipi = enmProgram.Server Then Kitap.EkleVeGoster(Adres)

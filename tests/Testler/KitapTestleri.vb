@@ -17,12 +17,15 @@ Public Class KitapTestleri
     ''' <summary>Açılan MsgBox'ı bekler, metnini döner ve verilen sonuçla kapatır.</summary>
     Private Shared Function MesajıKapat(Optional ByVal sonuç As DialogResult = DialogResult.OK) As String
         Bekle(Function() MesajKutusu() IsNot Nothing, "mesaj kutusu")
-        Return Arayüzden(Function()
-                             Dim kutu As Form = MesajKutusu()
-                             Dim metin As String = CStr(kutu.GetType().GetField("msgbox_text", Gizli).GetValue(kutu))
-                             kutu.DialogResult = sonuç
-                             Return metin
-                         End Function)
+        Dim metin As String = Arayüzden(Function()
+                                            Dim kutu As Form = MesajKutusu()
+                                            kutu.DialogResult = sonuç
+                                            Return CStr(kutu.GetType().GetField("msgbox_text", Gizli).GetValue(kutu))
+                                        End Function)
+        ' Kutunun döngüsü bir ileti daha işleyip biter; sonraki iletiler MsgBox'ı açan işin bitiminden sonra gelir.
+        Arayüzde(Sub() Return)
+        Arayüzde(Sub() Return)
+        Return metin
     End Function
 
     ''' <summary>Denetimin Click olayını fareyle tıklanmış gibi doğurur.</summary>
@@ -360,5 +363,162 @@ Public Class KitapTestleri
                      pencere.btnKapat.PerformClick()
                  End Sub)
         Assert.Equal("Bölüm 2", Sorgula("SELECT GROUP_CONCAT(Etiket) FROM book_etiketli.etiketler"))
+    End Sub
+    <Fact>
+    Public Sub SürüklemeHedefiKonuSepetVeSeçilenKitapOlurVeAyarlardaKalır()
+        ProgramOturumu.Çalıştır(GetType(KitapTestleri), NameOf(SürüklemeHedefi), True)
+    End Sub
+
+    Private Shared Function Ayar(ByVal no As Integer) As Object
+        Return Sorgula("SELECT " & CType(no, enumKitap).ToString() & " FROM ayarlar.ayarlar WHERE id = 1")
+    End Function
+
+    Private Shared Sub SürüklemeHedefi()
+        AçılışıBekle()
+        KitapHazırla("hedef", 0)
+        KitapHazırla("kaynak", 0)
+        Sorgula("INSERT INTO book_kaynak.altkonular (AltKonu) VALUES ('Fizik')")
+        ArayüzdeBaşlat(Sub()
+                           db.VeritabanınınAdresi = "book_kaynak"
+                           Kitap.KapakGoster()
+                       End Sub)
+        Dim kapak As frmKapak = KapakBekle()
+        Arayüzde(Sub()
+                     kapak.cmbKonular.SelectedItem = "Fizik"
+                     Ana().menu2SeçiliKonudanSürüklemeHedefi.PerformClick()
+                     Assert.Equal(1, CInt(Gonder.SuruklemeTipi))
+                     Assert.Equal("book_kaynak", Gonder.KitapAdresi)
+                     Assert.Equal("Fizik", Gonder.AdKonu)
+                 End Sub)
+        Assert.Equal("book_kaynak", Ayar(43))
+        Assert.Equal("Fizik", Ayar(47))
+        Assert.Equal(1, CInt(Ayar(27)))
+        Arayüzde(Sub()
+                     Ana().mKitapKapat.PerformClick()
+                     Ana().mAyarlarSoruSepeti.PerformClick()
+                 End Sub)
+        Assert.Equal(0, CInt(Ayar(27)))
+        ' Ayarlar▸Kitap Seç: seçilen kitap açılmaz, hedef olur.
+        ArayüzdeBaşlat(Sub() Ana().mAyarlarKitapSeç.PerformClick())
+        Dim liste As frmKitapAc = CType(PencereBekle("frmKitapAc"), frmKitapAc)
+        Arayüzde(Sub()
+                     liste.listeKitaplar.SelectedItem = "hedef"
+                     liste.btnAc.PerformClick()
+                     Assert.False(Kitap.KapakAçık)
+                 End Sub)
+        Assert.Equal("book_hedef", Ayar(43))
+        Assert.Equal("Genel", Ayar(47))
+        Assert.Equal(1, CInt(Ayar(27)))
+    End Sub
+
+    <Fact>
+    Public Sub KitapÖzellikleriŞifreleriVeYeniKitabınVarsayılanlarıKaydedilir()
+        ProgramOturumu.Çalıştır(GetType(KitapTestleri), NameOf(Özellikler), True)
+    End Sub
+
+    Private Shared Function ÖzellikPenceresi(ByVal menü As Func(Of ToolStripItem)) As frmOzellikKitap
+        ArayüzdeBaşlat(Sub() menü().PerformClick())
+        Return CType(PencereBekle("frmOzellikKitap"), frmOzellikKitap)
+    End Function
+
+    Private Shared Sub Özellikler()
+        AçılışıBekle()
+        ' Ayarlar▸Varsayılan▸Yeni Kitap ve Ayarlar▸Şifreler▸Soru Bankası: yeni kitaplar bunlarla başlar.
+        Dim pencere As frmOzellikKitap = ÖzellikPenceresi(Function() Ana().menuVarsayılanKitapOluşturmaAyarları)
+        Arayüzde(Sub()
+                     Assert.False(pencere.txtKitapAdi.Enabled)
+                     pencere.txtOlusturan.Text = "Öğretmen"
+                     pencere.txtAciklama.Text = "Fizik soruları"
+                     pencere.btnTamam.PerformClick()
+                 End Sub)
+        pencere = ÖzellikPenceresi(Function() Ana().mAyarlarŞifreSoruBankası)
+        Arayüzde(Sub()
+                     Assert.Same(pencere.TabSifre, pencere.TabTaban.SelectedTab)
+                     Assert.Equal("Öğretmen", pencere.txtOlusturan.Text)
+                     pencere.txtSifreOkuma1.Text = "oku"
+                     pencere.txtSifreOkuma2.Text = "oku"
+                     pencere.btnTamam.PerformClick()
+                 End Sub)
+        KitapHazırla("ozellikli", 1)
+        Assert.Equal("Öğretmen|Fizik soruları|" & kripto.ToMD5("oku"), Sorgula("SELECT CONCAT_WS('|', Olusturan, Aciklama, SifreOkuma) FROM book_ozellikli.kimlik"))
+        ' Komutlar▸Özellikler açık kitabın kimliğini yazar; iki farklı şifre kaydedilmez.
+        ArayüzdeBaşlat(Sub()
+                           db.VeritabanınınAdresi = "book_ozellikli"
+                           Kitap.KapakGoster()
+                       End Sub)
+        Dim kapak As frmKapak = KapakBekle()
+        Assert.True(Arayüzden(Function() kapak.PanAnahtar.Visible))
+        pencere = ÖzellikPenceresi(Function() Ana().mKomutlarOzellikler)
+        ArayüzdeBaşlat(Sub()
+                           pencere.txtKitapAdi.Text = "Özellikli Kitap"
+                           pencere.txtOlusturanLink.Text = "http://127.0.0.1/"
+                           pencere.txtSifreOkuma1.Text = ""
+                           pencere.txtSifreOkuma2.Text = ""
+                           pencere.txtSifreDegistirme1.Text = "duz"
+                           pencere.txtSifreDegistirme2.Text = "dzu"
+                           pencere.rbFtpOzel.Checked = True
+                           pencere.txtFtpKullanici.Text = "yazar"
+                           pencere.btnTamam.PerformClick()
+                       End Sub)
+        MesajıKapat()
+        Arayüzde(Sub()
+                     Assert.Same(pencere.TabSifre, pencere.TabTaban.SelectedTab)
+                     pencere.txtSifreDegistirme2.Text = "duz"
+                     pencere.btnTamam.PerformClick()
+                 End Sub)
+        Bekle(Function() AçıkForm("frmOzellikKitap") Is Nothing, "frmOzellikKitap kapanır")
+        Assert.Equal("Özellikli Kitap|http://127.0.0.1/|" & kripto.ToMD5("") & "|" & kripto.ToMD5("duz") & "|2|yazar",
+                     Sorgula("SELECT CONCAT_WS('|', Kitap, OlusturanLink, SifreOkuma, SifreDegistirme, FtpDefault, FtpKullanici) FROM book_ozellikli.kimlik"))
+        Arayüzde(Sub()
+                     Assert.Equal("Özellikli Kitap", kapak.Text)
+                     Assert.False(kapak.PanAnahtar.Visible)
+                 End Sub)
+        ' Düzenleme şifresi olan kitabın özellikleri şifreyle açılır.
+        pencere = ÖzellikPenceresi(Function() Ana().mKomutlarOzellikler)
+        Arayüzde(Sub()
+                     Assert.False(pencere.btnTamam.Enabled)
+                     pencere.txtSifre.Text = "yanlış"
+                 End Sub)
+        ArayüzdeBaşlat(Sub() pencere.btnSifre.PerformClick())
+        Assert.Equal(Arayüzden(Function() Dil.DüzenlemeŞifresinigir), MesajıKapat())
+        Bekle(Function() pencere.txtSifre.Text = "", "şifre kutusu boşalır")
+        Arayüzde(Sub()
+                     Assert.False(pencere.btnTamam.Enabled)
+                     pencere.txtSifre.Text = "duz"
+                     pencere.btnSifre.PerformClick()
+                     Assert.True(pencere.btnTamam.Enabled)
+                     pencere.btnÇık.PerformClick()
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub İkinciAçılışaVerilenHzkVeHskKitabıEklenirVeGösterilir()
+        ProgramOturumu.Çalıştır(GetType(KitapTestleri), NameOf(DosyaArgümanı), True)
+    End Sub
+
+    ''' <summary>Programın ikinci kez bu argümanla başlatılması (My.Application.StartupNextInstance).</summary>
+    Private Shared Sub İkinciAçılış(ByVal dosya As String)
+        Dim olay As New ApplicationServices.StartupNextInstanceEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({dosya}), True)
+        ArayüzdeBaşlat(Sub() GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartupNextInstance", Gizli).Invoke(MelriVel.My.MyProject.Application, New Object() {olay}))
+    End Sub
+
+    Private Shared Sub DosyaArgümanı()
+        AçılışıBekle()
+        KitapHazırla("gonderilen", 3)
+        Dim hzk As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "gonderilen.hzk")
+        Dim hsk As String = Path.ChangeExtension(hzk, ".hsk")
+        Arayüzde(Sub() Assert.True(Dump("book_gonderilen", hzk, enmDosyaTipi.Kitap)))
+        File.Copy(hzk, hsk)
+        For Each dosya As String In {hzk, hsk}
+            İkinciAçılış(dosya)
+            Dim ad As frmDosyaAdiGetir = CType(PencereBekle("frmDosyaAdiGetir", 60), frmDosyaAdiGetir)
+            Dim yeni As String = "arguman" & Path.GetExtension(dosya).Substring(1)
+            Arayüzde(Sub()
+                         Assert.Equal("gonderilen", ad.txtAd.Text)
+                         ad.txtAd.Text = yeni
+                         ad.btnTamam.PerformClick()
+                     End Sub)
+            Bekle(Function() Kitap.KapakAçık AndAlso db.VeritabanınınAdresi = "book_" & yeni, "book_" & yeni & " kapağı", 60)
+            Assert.Equal(3L, Sorgula("SELECT COUNT(*) FROM book_" & yeni & ".sorular"))
+        Next
     End Sub
 End Class
