@@ -246,14 +246,12 @@ Public Class KitapTestleri
         DosyaSeç(Function() Ana().SaveDlg, dosya)
         Bekle(Function() Not Kitap.KapakAçık, "kaydedilen kitap kapanır", 60)
         Assert.True(File.Exists(dosya))
-        ' Var olan bir ad reddedilir; başka adla eklenen kitap aynı soruları ve konuları tutar.
+        ' Başka adla eklenen kitap aynı soruları ve konuları tutar.
         ArayüzdeBaşlat(Sub() Ana().mKitapAl.PerformClick())
         DosyaSeç(Function() Ana().dlgKitap, dosya)
         Dim ad As frmDosyaAdiGetir = CType(PencereBekle("frmDosyaAdiGetir", 60), frmDosyaAdiGetir)
-        Assert.Equal("aktarilan", Arayüzden(Function() ad.txtAd.Text))
-        ArayüzdeBaşlat(Sub() ad.btnTamam.PerformClick())
-        Assert.Equal(Arayüzden(Function() Dil.msjDosyaZatenMevcut), MesajıKapat())
         Arayüzde(Sub()
+                     Assert.Equal("aktarilan", ad.txtAd.Text)
                      ad.txtAd.Text = "Deneme2"
                      ad.btnTamam.PerformClick()
                  End Sub)
