@@ -362,4 +362,84 @@ Public Class SoruTestleri
                      Assert.False(SoruSepeti.Açık)
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SağTıkMenüsüİşlerVeEksikGirişUyarılır()
+        ProgramOturumu.Çalıştır(GetType(SoruTestleri), NameOf(SağTıkVeHatalar), True)
+    End Sub
+
+    Private Shared Sub SağTıkVeHatalar()
+        AçılışıBekle()
+        Arayüzde(Sub()
+                     GenelEtiketEkle("Tarih")
+                     GenelEtiketleriYukle()
+                 End Sub)
+        YeniKitapAç("sagtik")
+        Dim F1 As Form1 = Sayfa()
+        Dim f As frmEkleSoru = EkleFormu()
+        ' Boş soru ve işaretlenmemiş doğru cevap eklenmez.
+        ArayüzdeBaşlat(Sub()
+                           f.rtbTaban.Text = ""
+                           f.btnTamam.PerformClick()
+                       End Sub)
+        Assert.Contains("Boş soru giremezsiniz", İletiyiYanıtla(DialogResult.OK))
+        ArayüzdeBaşlat(Sub()
+                           f.cmbSoruTipi.SelectedIndex = 2
+                           f.rtbTaban.Text = "Doğrusu işaretlenmemiş"
+                           f.txt1.Text = "a"
+                           f.txt2.Text = "b"
+                           f.btnTamam.PerformClick()
+                       End Sub)
+        Dim mesaj As frmMesaj = CType(PencereBekle("frmMesaj"), frmMesaj)
+        Arayüzde(Sub() mesaj.btnTamam.PerformClick())
+        DiyalogKapandı("frmMesaj")
+        Arayüzde(Sub()
+                     Assert.Equal(0, db.SoruSayısı)
+                     f.rbA.Checked = True
+                     f.btnTamam.PerformClick()
+                     f.cmbSoruTipi.SelectedIndex = 0
+                     f.rtbTaban.Text = "Klasik"
+                     f.txt1.Text = "cevap"
+                     f.btnTamam.PerformClick()
+                     Assert.Equal(2, db.SoruSayısı)
+                     f.btnIptal.PerformClick()
+                     Bebek.KitapBaşınaGit()
+
+                     ' Me.DragEnter: soru taslağı sürüklenen yazıyı kabul eder.
+                     Dim sürükle As New DragEventArgs(New DataObject(DataFormats.StringFormat, "0"), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
+                     GetType(Control).GetMethod("OnDragEnter", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F1.SoruTaslak1, {sürükle})
+                     Assert.Equal(DragDropEffects.Copy, sürükle.Effect)
+
+                     ' Etiketle ▸ Ekle ▸ Genel ▸ Tarih, kaydedilir; Kaldır ▸ Tarih.
+                     F1.SoruTaslak1.CMenu1.Show(F1.SoruTaslak1, New Drawing.Point(5, 5))
+                     F1.SoruTaslak1.EtiketGenel.DropDownItems.Cast(Of ToolStripItem).First(Function(x) x.Text = "Tarih").PerformClick()
+                     F1.SoruTaslak1.CMenu1.Close()
+                     Bebek.SayfaTazele()
+                     Assert.Equal("§Tarih§", F1.SoruTaslak1.TipEtiket)
+                     F1.SoruTaslak1.CMenu1.Show(F1.SoruTaslak1, New Drawing.Point(5, 5))
+                     F1.SoruTaslak1.menuKaldir.DropDownItems(0).PerformClick()
+                     F1.SoruTaslak1.CMenu1.Close()
+                     Bebek.SayfaTazele()
+                     Assert.Equal("§", F1.SoruTaslak1.TipEtiket)
+                 End Sub)
+        ' Çoğalt sorar: Hayır'da değişmez, Evet'te soru çoğalır.
+        ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuCogalt))
+        İletiyiYanıtla(DialogResult.No)
+        ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuCogalt))
+        İletiyiYanıtla(DialogResult.Yes)
+        Bekle(Function() db.SoruSayısı = 3, "soru çoğalır")
+        ' Düzenle taslaktaki soruyu açar.
+        ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuDuzenle))
+        Dim d As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+        Arayüzde(Sub()
+                     Assert.Equal("Klasik", d.rtbTaban.Text)
+                     Assert.Equal("Değiştir", d.btnTamam.Text)
+                     d.btnIptal.PerformClick()
+                 End Sub)
+        ' Sil sorar; Evet'te soru silinir.
+        ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak1, F1.SoruTaslak1.tsMenuSil))
+        İletiyiYanıtla(DialogResult.Yes)
+        Bekle(Function() db.SoruSayısı = 2, "soru silinir")
+        Assert.Equal("Klasik", Arayüzden(Function() Metin(F1.SoruTaslak1.rtbTaban)))
+    End Sub
 End Class
