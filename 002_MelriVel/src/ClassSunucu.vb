@@ -82,6 +82,8 @@ Public Class ClassSunucu
     End Sub
 
     Public WithEvents server As New Zennodex.Net.MessageServer(SunucuPortu)
+    ' Made on the window's thread: the default form instances (My.Forms) are kept per thread.
+    Private ReadOnly AnaPencere As Form = frmTaban
     Public ReadOnly hosts As New List(Of Zennodex.Net.HostInfo)
 
 
@@ -114,12 +116,15 @@ Public Class ClassSunucu
     End Sub
 
     Private Sub server_ConnectionAccepted(ByVal sender As Object, ByVal e As Zennodex.Net.ConnectionEventArgs) Handles server.ConnectionAccepted
+        ' Events come on the socket's thread; the list is filled on the window's thread.
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.ConnectionEventHandler(AddressOf server_ConnectionAccepted), sender, e) : Exit Sub
         ' The host is recorded even when the server is not open, so it can be listed once Aç runs.
         Sunucu.hosts.Add(e.Host)
         ÖğrenciEkle(e.Host)
     End Sub
 
     Private Sub server_MessageReceived(ByVal sender As Object, ByVal e As Zennodex.Net.MessageReceivedEventArgs) Handles server.MessageReceived
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.MessageReceivedEventHandler(AddressOf server_MessageReceived), sender, e) : Exit Sub
         Dim Gelen_Mesaj As String
         Gelen_Mesaj = CType(e, Zennodex.Net.MessageReceivedEventArgs).Message
         Dim Gelen_Dizi() As String
@@ -303,6 +308,7 @@ Public Class ClassSunucu
     End Sub
 
     Private Sub server_ConnectionClosed(ByVal sender As Object, ByVal e As Zennodex.Net.ConnectionEventArgs) Handles server.ConnectionClosed
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.ConnectionEventHandler(AddressOf server_ConnectionClosed), sender, e) : Exit Sub
         Sunucu.hosts.Remove(e.Host)
         ClientSil(e.Host)
     End Sub

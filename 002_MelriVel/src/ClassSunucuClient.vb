@@ -4,6 +4,8 @@ Public Class ClassSunucuClient
     Public port As Int32 = SunucuPortu
 
     Friend WithEvents client As Zennodex.Net.MessageClient
+    ' Made on the window's thread: the default form instances (My.Forms) are kept per thread.
+    Private ReadOnly AnaPencere As Form = frmTaban
 
     Private Declare Function SendMessage _
   Lib "user32" Alias "SendMessageA" _
@@ -37,18 +39,22 @@ Public Class ClassSunucuClient
     Public KaydedilenCevapDosyası As String
 
     Private Sub client_ConnectionFailed(ByVal sender As Object, ByVal e As Zennodex.Net.ConnectionEventArgs) Handles client.ConnectionFailed
+        ' Events come on the socket's thread; the windows are worked on their own thread.
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.ConnectionEventHandler(AddressOf client_ConnectionFailed), sender, e) : Exit Sub
         frmTaban.lblBaglantiDurumu.ForeColor = Color.Red
         frmTaban.lblBaglantiDurumu.Text = "BAĞLANTI KURULAMADI"
         SunucuClient = New ClassSunucuClient
     End Sub
 
     Private Sub client_ConnectionAccepted(ByVal sender As Object, ByVal e As Zennodex.Net.ConnectionEventArgs) Handles client.ConnectionAccepted
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.ConnectionEventHandler(AddressOf client_ConnectionAccepted), sender, e) : Exit Sub
         Dim s As Object = e.Host.ToString
         frmTaban.lblBaglantiDurumu.ForeColor = Color.Green
         frmTaban.lblBaglantiDurumu.Text = "SUNUCUYA BAĞLANDI"
     End Sub
 
     Private Sub client_MessageReceived(ByVal sender As Object, ByVal e As Zennodex.Net.MessageReceivedEventArgs) Handles client.MessageReceived
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.MessageReceivedEventHandler(AddressOf client_MessageReceived), sender, e) : Exit Sub
         Dim GeciciDizi() As String
         Dim Cevap As Boolean = False
 
@@ -137,6 +143,7 @@ Public Class ClassSunucuClient
     End Sub
 
     Private Sub client_ConnectionClosed(ByVal sender As Object, ByVal e As Zennodex.Net.ConnectionEventArgs) Handles client.ConnectionClosed
+        If AnaPencere.InvokeRequired Then AnaPencere.BeginInvoke(New Zennodex.Net.ConnectionEventHandler(AddressOf client_ConnectionClosed), sender, e) : Exit Sub
         frmTaban.lblBaglantiDurumu.ForeColor = Color.Red
         frmTaban.lblBaglantiDurumu.Text = "BAĞLANTI KOPTU"
         SunucuClient = New ClassSunucuClient

@@ -72,6 +72,7 @@ Module mdlOtoBaglanma
             GeçiciMesaj.Göster("", 2) : Exit Sub
         Else
             Dim UdpSocket As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+            UdpSocket.EnableBroadcast = True
             Dim serverAddr As IPAddress
             Dim ServerEp As IPEndPoint
 
