@@ -235,7 +235,7 @@ Public Class SoruTestleri
                      Tıkla(F1.SoruTaslak1.rtbTaban)
                  End Sub)
 
-        ' Düzenleme (iş 14): > ikinci soruya, < birinciye geçer; ipucu değişir, Değiştir kaydeder.
+        ' Düzenleme (iş 14): > ve >> ikinci soruya, < ve << birinciye geçer; ipucu değişir, Değiştir kaydeder.
         Dim d As frmEkleSoru = EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
         Arayüzde(Sub()
                      Assert.Equal("Hangileri asal?", d.rtbTaban.Text)
@@ -243,6 +243,10 @@ Public Class SoruTestleri
                      Assert.Equal("İkinci soru", d.rtbTaban.Text)
                      Assert.Equal(0, d.cmbSoruTipi.SelectedIndex)
                      d.btnGeri.PerformClick()
+                     Assert.Equal("Hangileri asal?", d.rtbTaban.Text)
+                     d.btnSon.PerformClick()
+                     Assert.Equal("İkinci soru", d.rtbTaban.Text)
+                     d.btnBas.PerformClick()
                      Assert.Equal("Hangileri asal?", d.rtbTaban.Text)
                  End Sub)
         ipucu = CType(DiyalogAç(d.PicIpucu, "frmIpucu"), frmIpucu)
@@ -434,6 +438,14 @@ Public Class SoruTestleri
         Arayüzde(Sub()
                      Assert.Equal("Klasik", d.rtbTaban.Text)
                      Assert.Equal("Değiştir", d.btnTamam.Text)
+                     d.btnIptal.PerformClick()
+                 End Sub)
+        ' Soruya çift tıklamak da onu seçip düzenlemeye açar.
+        ArayüzdeBaşlat(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F1.SoruTaslak1.rtbTaban, {EventArgs.Empty}))
+        d = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+        Arayüzde(Sub()
+                     Assert.Equal(1, GenelSecilenSıraNo)
+                     Assert.Equal("Doğrusu işaretlenmemiş", d.rtbTaban.Text)
                      d.btnIptal.PerformClick()
                  End Sub)
         ' Sil sorar; Evet'te soru silinir.
