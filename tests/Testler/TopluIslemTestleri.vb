@@ -35,7 +35,7 @@ Public Class TopluIslemTestleri
 
         ArayüzdeBaşlat(Sub() Ana().mTumSorularSepete.PerformClick())
         DöndürmeBitsin()
-        Assert.Equal(3, Say("TipOnemli > 0", "soru_sepeti.Sorular"))
+        Assert.Equal(3, Say("TipOnemli > 0 AND TipZorluk = 2 AND Soru IN ('birinci', 'ikinci', 'üçüncü')", "soru_sepeti.Sorular"))
 
         Arayüzde(Sub() Ana().mKitapKapat.PerformClick())
         KitapSeç(Arayüzden(Function() Ana().mKitapSec), "kopya")
