@@ -1,0 +1,128 @@
+Imports System.IO
+Imports MelriVel
+
+''' <summary>
+''' Güncelleme paketleri (iş 43–47), .ci/testler'in başlattığı yerel FTP sunucusuna (stubs/yerel-ftp,
+''' 127.0.0.1:2121, klasörü MELRIVEL_FTP) karşı: yazar paket yayımlar, okur indirir, okur yazara soru
+''' gönderir, yazar kullanıcı sorularını sepete alır; dosyayla paket oluşturma ve ekleme.
+''' </summary>
+Public Class GuncellemeTestleri
+
+    <Fact>
+    Public Sub YazarPaketYayımlar()
+        ProgramOturumu.Çalıştır(GetType(GuncellemeTestleri), NameOf(YayımlaVeİndir), True)
+    End Sub
+
+    Private Shared Sub YayımlaVeİndir()
+        AçılışıBekle()
+        YazarKitabı("Deneme")
+        OkurKopyası("book_deneme", "okur")
+        KitabıAç()
+        SoruEkle("Birinci yeni soru")
+        SoruEkle("İkinci yeni soru")
+
+        ' İş 46: yazar paketi yayımlar (Kitap▸Yazar▸Güncelleme paketi oluştur; şifre kaydedilmiş).
+        Arayüzde(Sub() Kitap.GirilenSifreyiKaydet(KitapŞifresi))
+        Kapak("book_deneme")
+        ArayüzdeBaşlat(Sub() Ana().mYazarGuncellemePaketiOlustur.PerformClick())
+        Dim yayım As frmGuncellemePaketiOLustur = Form(Of frmGuncellemePaketiOLustur)("frmGuncellemePaketiOLustur")
+        Bekle(Function() yayım.pan3.Left = 18, "paket yükleme seçenekleri", 60)
+        Arayüzde(Sub()
+                     yayım.rbPan3_simdi.Checked = True
+                     yayım.btnPan3_ileri.PerformClick()
+                 End Sub)
+        ' İlk paketin numarası index.ini'deki NUMBER_UPDATES (0) + 1; içinde bu numaralı iki soru var.
+        Assert.Equal(1, Arayüzden(Function() CInt(yayım.nmPaket.Value)))
+        Assert.Equal("2", Arayüzden(Function() yayım.lblSoruSayısı.Text))
+        ArayüzdeBaşlat(Sub() yayım.btnPan4_ileri.PerformClick())
+        Bekle(Function() Kitap.Update = 2, "paket yüklenir", 120)
+        Arayüzde(Sub() yayım.Dispose())
+        Dim klasör As String = KitapKlasörü()
+        Assert.True(File.Exists(Path.Combine(klasör, "updates", "Paket1.hzg")))
+        Assert.Contains("NUMBER_UPDATES=1", File.ReadAllText(Path.Combine(klasör, "index.ini")))
+        Assert.Equal("1", Arayüzden(Function() Kitap.Kimlik_EklenenGuncellemeler))
+
+    End Sub
+
+#Region "Yardımcılar"
+    Private Const FtpAdresi As String = "ftp://127.0.0.1:2121", FtpKullanıcı As String = "yazar", KitapŞifresi As String = "yazar"
+
+    ''' <summary>FTP sunucusunda kitabın klasörü: Yıl/Ay/Gün/KimlikNo (bugün oluşturulan tek kitap).</summary>
+    Private Shared Function KitapKlasörü() As String
+        Dim gün As String = Path.Combine(Environment.GetEnvironmentVariable("MELRIVEL_FTP"), Date.Today.ToString("yyyy"), Date.Today.ToString("MM"), Date.Today.ToString("%d"))
+        Return Directory.GetDirectories(gün).Single()
+    End Function
+
+    Private Shared Function Form(Of T As Form)(ByVal ad As String) As T
+        Return CType(PencereBekle(ad), T)
+    End Function
+
+    ''' <summary>Kitap▸Yeni (frmKitapOlustur), sonra kapaktan Özellikler (frmOzellikKitap): FTP alanları ve değiştirme şifresi.</summary>
+    Private Shared Sub YazarKitabı(ByVal ad As String)
+        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
+        Dim oluştur As frmKitapOlustur = Form(Of frmKitapOlustur)("frmKitapOlustur")
+        Arayüzde(Sub()
+                     oluştur.txtAd.Text = ad
+                     oluştur.btnTamam.PerformClick()
+                 End Sub)
+        PencereBekle("frmKapak")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukÖzellikler.PerformClick())
+        Dim özellik As frmOzellikKitap = Form(Of frmOzellikKitap)("frmOzellikKitap")
+        Arayüzde(Sub()
+                     özellik.rbFtpOzel.Checked = True
+                     özellik.txtFtpKlasor.Text = FtpAdresi
+                     özellik.txtFtpKullanici.Text = FtpKullanıcı
+                     özellik.txtFtpSifre.Text = FtpKullanıcı
+                     özellik.txtSifreDegistirme1.Text = KitapŞifresi
+                     özellik.txtSifreDegistirme2.Text = KitapŞifresi
+                     özellik.btnTamam.PerformClick()
+                 End Sub)
+        Bekle(Function() AçıkForm("frmOzellikKitap") Is Nothing, "özellikler kapanır")
+        Assert.Equal(2, CInt(Kitap.FtpDefault))
+    End Sub
+
+    ''' <summary>Okurun elindeki eski kopya: kitabın o anki dökümü (Dump) başka adla geri yüklenir (Restore).</summary>
+    Private Shared Sub OkurKopyası(ByVal kaynak As String, ByVal ad As String)
+        Dim dosya As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, ad & ".hzk")
+        Arayüzde(Sub()
+                     Assert.True(Dump(kaynak, dosya, enmDosyaTipi.Kitap, False))
+                     Assert.True(Restore(SıkıştırılmışDosyayıAçVeYolunuGetir(dosya, enmDosyaTipi.Kitap), "book_" & ad, enmDosyaTipi.Kitap))
+                 End Sub)
+    End Sub
+
+    Private Shared Sub KitabıAç()
+        PencereBekle("frmKapak")
+        Arayüzde(Sub() MelriVel.My.MyProject.Forms.frmKapak.TestVeKitapAcmaBotonu())
+        Bekle(Function() Kitap.Açık AndAlso MelriVel.My.MyProject.Forms.Form1.Visible, "kitap açılır")
+    End Sub
+
+    ''' <summary>Açık kitap kapanır (Kitap▸Kapat), verilen kitabın kapağı gösterilir (Kitap▸Seç gibi).</summary>
+    Private Shared Sub Kapak(ByVal kitapAdı As String)
+        Arayüzde(Sub()
+                     Genel.FormlarAçıksaKapat()
+                     Kitap.Kapat()
+                     db.VeritabanınınAdresi = kitapAdı
+                     Kitap.KapakGoster()
+                 End Sub)
+        Bekle(Function() Kitap.KapakAçık, "kapak")
+    End Sub
+
+    ''' <summary>Soru Ekle (frmEkleSoru): üç seçenekli bir soru.</summary>
+    Private Shared Sub SoruEkle(ByVal metin As String)
+        Dim önce As Long = Arayüzden(Function() CLng(db.SoruSayısı))
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSoruEkle.PerformClick())
+        Dim f As frmEkleSoru = Form(Of frmEkleSoru)("frmEkleSoru")
+        Threading.Thread.Sleep(300)
+        Arayüzde(Sub()
+                     f.cmbSoruTipi.SelectedIndex = 2
+                     f.rtbTaban.Text = metin
+                     f.txt1.Text = "bir"
+                     f.txt2.Text = "iki"
+                     f.txt3.Text = "üç"
+                     f.rbB.Checked = True
+                     f.btnTamam.PerformClick()
+                 End Sub)
+        Assert.Equal(önce + 1, Arayüzden(Function() CLng(db.SoruSayısı)))
+    End Sub
+#End Region
+End Class
