@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports MelriVel
 
@@ -80,5 +81,93 @@ Public Class OzellikTestleri
                  End Sub)
         Assert.True(Arayüzden(Function() Test.Açık))
         Assert.Equal(15, CInt(Arayüzden(Function() Test.SüreSınırıHesaplanan)))
+    End Sub
+
+    <Fact>
+    Public Sub ÜçCevapDosyasıŞifreyleAçılırToplamlarıHesaplanırTablolarıVeCevaplarYazdırılır()
+        ProgramOturumu.Çalıştır(GetType(OzellikTestleri), NameOf(Analiz), True)
+    End Sub
+
+    ''' <summary>
+    ''' Ayarlar▸Şifreler▸Test ile testin düzenleme şifresi konur; üç öğrenci testi çözer (doğrular A, B, C), cevaplarını
+    ''' .hzc olarak kaydeder, ikincisi cevaplarını yazdırır (iş 30); Test Sonuçlarını İncele üç dosyayı şifreyle açar (iş 37),
+    ''' tablolar yazdırılır.
+    ''' </summary>
+    Private Shared Sub Analiz()
+        AçılışıBekle()
+        ArayüzdeBaşlat(Sub() Ana().mAyarlarŞifreTest.PerformClick())
+        Dim özellik As frmOzellikTest = CType(PencereBekle("frmOzellikTest"), frmOzellikTest)
+        Arayüzde(Sub()
+                     Assert.Same(özellik.TabSifre, özellik.TabTaban.SelectedTab)
+                     özellik.txtSifreDegistirme1.Text = "hoca"
+                     özellik.txtSifreDegistirme2.Text = "hoca"
+                     özellik.btnTamam.PerformClick()
+                 End Sub)
+        KitapOluştur("analiz", 3)
+        TestKapağı()
+        Dim testDosyası As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "analiz.hzt")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukTestKaydetDisariya.PerformClick())
+        DosyaSeç(Function() Ana().SaveDlg, testDosyası)
+        Bekle(Function() File.Exists(testDosyası) AndAlso AçıkForm("frmGeciciMesaj") Is Nothing, "test dosyası")
+        Arayüzde(Sub() Ana().mTestKapat.PerformClick())
+        Dim dosyalar As New List(Of String)
+        For Each öğrenci In {New With {.Ad = "Ali", .Cevaplar = "ABC"}, New With {.Ad = "Cem", .Cevaplar = "AA "}, New With {.Ad = "Ece", .Cevaplar = "B C"}}
+            Arayüzde(Sub() UzantıyaGöreDosyaAç(testDosyası))
+            Bekle(Function() Test.KapakAçık, "test kapağı")
+            Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
+            Arayüzde(Sub()
+                         kapak.txtKull1.Text = öğrenci.Ad
+                         kapak.TestVeKitapAcmaBotonu()
+                         Dim sayfa As Form1 = MelriVel.My.MyProject.Forms.Form1
+                         For q As Integer = 0 To 2
+                             Dim cevap As Integer = " ABC".IndexOf(öğrenci.Cevaplar(q))
+                             If cevap > 0 Then sayfa.SoruTaslak1.rbButonlar(cevap).PerformClick()
+                             If q < 2 Then sayfa.AltlikSol.btnSag.PerformClick()
+                         Next
+                         Ana().mTestKapat.PerformClick()
+                     End Sub)
+            Dim rapor As frmIstatistikRapor = CType(PencereBekle("frmIstatistikRapor"), frmIstatistikRapor)
+            Dim dosya As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), öğrenci.Ad & ".hzc")
+            ArayüzdeBaşlat(Sub() Ana().btnCubukCevapKaydet.PerformClick())
+            DosyaSeç(Function() Ana().SaveDlg, dosya)
+            Bekle(Function() File.Exists(dosya) AndAlso AçıkForm("frmGeciciMesaj") Is Nothing, "cevap dosyası")
+            dosyalar.Add(dosya)
+            ' Bilinen hata (kayıt, iş 29): kaydın geçici veritabanı bazen silinmeden önce yok sayılır, "Silinecek veriabanı bulunamadı." çıkar; dosya yazılmıştır.
+            Threading.Thread.Sleep(1000)
+            If Arayüzden(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "MessageBoxForm" AndAlso f.Visible)) Then MesajıKapat()
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+        Next
+
+        Bekle(Function() Ana().mTestSonuclariniIncele.Enabled, "Test Sonuçlarını İncele")
+        ArayüzdeBaşlat(Sub() Ana().mTestSonuclariniIncele.PerformClick())
+        Dim sonuçlar As frmTestSonucları = CType(PencereBekle("frmTestSonucları"), frmTestSonucları)
+        ArayüzdeBaşlat(Sub() UzantıyaGöreDosyaAç(dosyalar(0)))
+        Dim giriş As frmInput = CType(PencereBekle("frmInput"), frmInput)
+        Arayüzde(Sub()
+                     Assert.Equal("Cevap dosyası şifresini girin.", giriş.lblSoru.Text)
+                     giriş.txtCevap.Text = "hoca"
+                     giriş.btnTamam.PerformClick()
+                 End Sub)
+        Bekle(Function() sonuçlar.DataGridView1.Rows.Count = 1, "ilk dosyanın satırı")
+        For i As Integer = 1 To 2
+            Dim no As Integer = i
+            ArayüzdeBaşlat(Sub() UzantıyaGöreDosyaAç(dosyalar(no)))
+            Try
+                Bekle(Function() sonuçlar.DataGridView1.Rows.Count = no + 1, "dosyanın satırı")
+            Catch ex As TimeoutException
+                Console.WriteLine("FORMLAR " & Arayüzden(Function() String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & "/" & f.GetType.Name & If(f.Visible, "+", "-")))))
+                        Throw
+            End Try
+        Next
+        Arayüzde(Sub()
+                     Assert.Equal({"Ali 3 0 0", "Cem 1 1 1", "Ece 1 1 1"}, sonuçlar.DataGridView1.Rows.Cast(Of DataGridViewRow).
+                                  Select(Function(r) String.Join(" ", {"Bilgi1", "Dogru", "Yanlis", "Bos"}.Select(Function(a) CStr(r.Cells(a).Value)))))
+                     Assert.Equal({"3", "1.67", "0.67", "0.67"}, {sonuçlar.lblDosyaSayısı, sonuçlar.lblDoğru, sonuçlar.lblYanlış, sonuçlar.lblBoş}.Select(Function(l) l.Text))
+                 End Sub)
+        Dim tablo As String = BelgeMetni(Yazdır(sonuçlar.btYazdırUst))
+        Assert.True(tablo.IndexOf("Ali") < tablo.IndexOf("Cem") AndAlso tablo.IndexOf("Cem") < tablo.IndexOf("Ece") AndAlso tablo.IndexOf("Ali") >= 0, tablo)
+
+        ' Ayarlar veritabanı bu koşunun öteki testleriyle paylaşılır: şifre kaldırılır.
+        Arayüzde(Sub() Test.SifreDegistirme = "")
     End Sub
 End Class

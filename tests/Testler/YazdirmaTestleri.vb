@@ -114,16 +114,11 @@ Public Module YazdirmaYardımcıları
         Dim seç As frmKitapAc = CType(PencereBekle("frmKitapAc"), frmKitapAc)
         Arayüzde(Sub()
                      seç.listeKitaplar.SelectedItem = ad
-                     Tıkla(seç.btnAc)
+                     seç.btnAc.PerformClick()
                  End Sub)
         Bekle(Function() Kitap.KapakAçık, "kitap kapağı")
         Return CType(PencereBekle("frmKapak"), frmKapak)
     End Function
-
-    ''' <summary>Denetimin Click olayını fareyle tıklanmış gibi doğurur (PerformClick seçilemeyen düğmede bir şey yapmaz).</summary>
-    Public Sub Tıkla(ByVal denetim As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(denetim, New Object() {EventArgs.Empty})
-    End Sub
 
     ''' <summary>Açık kitaptan Test▸Oluştur ile testin kapağını açar.</summary>
     Public Function TestKapağı() As frmKapak
@@ -142,6 +137,21 @@ Public Module YazdirmaYardımcıları
                              Return CStr(açık.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(açık))
                          End Function)
     End Function
+
+    ''' <summary>Programın açtığı dosya penceresine (Mono'nun FileDialog formu) yolu yazıp onaylar.</summary>
+    Public Sub DosyaSeç(ByVal pencere As Func(Of FileDialog), ByVal yol As String)
+        Dim bayrak As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim dlg As FileDialog = Arayüzden(pencere)
+        Bekle(Function()
+                  Dim f As Form = CType(GetType(CommonDialog).GetField("form", bayrak).GetValue(dlg), Form)
+                  Return f IsNot Nothing AndAlso f.Visible
+              End Function, "dosya penceresi")
+        Threading.Thread.Sleep(300)
+        Arayüzde(Sub()
+                     CType(GetType(FileDialog).GetField("fileNameComboBox", bayrak).GetValue(dlg), ComboBox).Text = yol
+                     CType(GetType(FileDialog).GetField("openSaveButton", bayrak).GetValue(dlg), Button).PerformClick()
+                 End Sub)
+    End Sub
 
     Private Function Belgeler() As String()
         Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "Belge*.rtf")
