@@ -99,7 +99,7 @@ Partial Public Class UC_SoruTaslak
                 Case "TipSeçenekK2"
                     DegisenVeriyiKaydetObj(Soru.id, "KlasikCevap2", Soru.Secenek.Klasik2)
                 Case "TipSeçenekKCevapVerilen2"
-                    DegisenVeriyiKaydetObj(Soru.id, "H2", Soru.Secenek.KlasikCevapVerilen2)
+                    DegisenVeriyiKaydetObj(Soru.id, "KlasikCevapVerilen2", Soru.Secenek.KlasikCevapVerilen2)
                 Case "KimlikNo"
                     DegisenVeriyiKaydetStr(Soru.id, "KimlikNo", CumleDuzelt(KimlikNo))
             End Select

@@ -355,7 +355,7 @@ Partial Public Class UC_SoruTaslak
         Else
             Dim Kabul() As String = {Soru.Secenek.A, Soru.Secenek.B, Soru.Secenek.C, Soru.Secenek.D, Soru.Secenek.E, Soru.Secenek.F, Soru.Secenek.G, Soru.Secenek.H}
             TipCevapVerilen = TipCevapDoğru + 1
-            For i As Integer = 0 To TipCevapŞekliFiltrelenmiş - 1
+            For i As Integer = 0 To Genel.TipCevapŞekliFiltrelenmiş2(TipCevapŞekli) - 1
                 If String.Compare(Kabul(i).Trim, Yazılan, True) = 0 Then TipCevapVerilen = TipCevapDoğru
             Next
         End If

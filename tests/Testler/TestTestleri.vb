@@ -334,6 +334,72 @@ Public Class TestTestleri
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ÇokluKısaVeKlasikCevaplarVerilir()
+        ProgramOturumu.Çalıştır(GetType(TestTestleri), NameOf(KarmaCevaplar), True)
+    End Sub
+
+    ''' <summary>
+    ''' İş 27, cevap türleri: çok doğrulu soruda seçenek kutuları, kısa cevapta kabul edilen cevap
+    ''' (büyük/küçük harf farkı gözetilmez), klasik soruda yazılan cevap; yazılan cevaplar sayfa
+    ''' değişince kaydedilir (metni ve biçimli hali), klasik cevap raporda ayrı sayılır.
+    ''' </summary>
+    Private Shared Sub KarmaCevaplar()
+        AçılışıBekle()
+        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
+        Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
+        Arayüzde(Sub()
+                     yeni.txtAd.Text = "Karma Kitap"
+                     yeni.btnTamam.PerformClick()
+                 End Sub)
+        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
+        Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
+        For Each tip As Integer In {3, 4, 0}
+            ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
+            Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+            Arayüzde(Sub()
+                         ekle.cmbSoruTipi.SelectedIndex = tip
+                         ekle.rtbTaban.Text = "Soru tipi " & tip
+                         ekle.txt1.Text = "Ankara"
+                         If tip = 3 Then
+                             ekle.txt2.Text = "İzmir"
+                             ekle.txt3.Text = "Bursa"
+                             ekle.chkA.Checked = True
+                             ekle.chkC.Checked = True
+                         End If
+                         ekle.btnTamam.PerformClick()
+                         ekle.Dispose()
+                     End Sub)
+        Next
+        Assert.Equal(3, db.SoruSayısı)
+        Ayarla()
+        Try
+            TestiAç(TestKapağı(), "Ayşe")
+            Dim form As Form1 = f1()
+            Dim tıkla As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Arayüzde(Sub()
+                         Dim t As UC_SoruTaslak = form.SoruTaslak1
+                         tıkla.Invoke(t.chkA, {EventArgs.Empty})
+                         tıkla.Invoke(t.chkC, {EventArgs.Empty})
+                         Assert.Equal("Doğru: 1", Ana().lblDogru.Text)
+                         form.AltlikSol.btnSag.PerformClick()
+                         t.rtbA.Text = "ankara"
+                         form.AltlikSol.btnSag.PerformClick()
+                         Assert.Equal("Doğru: 2", Ana().lblDogru.Text)
+                         t.rtbA.Text = "Başkenttir"
+                         form.AltlikSol.btnSol.PerformClick()
+                         Assert.Equal("Cevaplanan: 3", Ana().lblCozulen.Text)
+                         db.KomutX.CommandText = "SELECT CONCAT(KlasikCevapVerilen, '|', KlasikCevapVerilen2 IS NOT NULL) FROM Sorular WHERE TipCevap = 0"
+                         Assert.Equal("Başkenttir|1", CStr(db.KomutX.ExecuteScalar))
+                     End Sub)
+            Dim rapor As frmIstatistikRapor = TestiBitir()
+            Assert.Equal({"2", "0", "0", "1"}, Arayüzden(Function() {rapor.lblDoğru.Text, rapor.lblYanlış.Text, rapor.lblBoş.Text, rapor.lblKlasik.Text}))
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+        Finally
+            AyarlarıGeriAl()
+        End Try
+    End Sub
+
     ' ---- yardımcılar ----
 
     Private Const KitapAdı As String = "Test Kitabı"
