@@ -127,6 +127,11 @@ Public Class OzellikTestleri
                          Ana().mTestKapat.PerformClick()
                      End Sub)
             Dim rapor As frmIstatistikRapor = CType(PencereBekle("frmIstatistikRapor"), frmIstatistikRapor)
+            If öğrenci.Ad = "Cem" Then
+                Dim metin As String = BelgeMetni(Yazdır(Arayüzden(Function() Ana().btnCubukCevapYazdir)))
+                Assert.True(metin.IndexOf("Soru metni 1") >= 0 AndAlso metin.IndexOf("Soru metni 1") < metin.IndexOf("Soru metni 2") AndAlso
+                            metin.IndexOf("Soru metni 2") < metin.IndexOf("Soru metni 3"), metin)
+            End If
             Dim dosya As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), öğrenci.Ad & ".hzc")
             ArayüzdeBaşlat(Sub() Ana().btnCubukCevapKaydet.PerformClick())
             DosyaSeç(Function() Ana().SaveDlg, dosya)
@@ -164,6 +169,13 @@ Public Class OzellikTestleri
                                   Select(Function(r) String.Join(" ", {"Bilgi1", "Dogru", "Yanlis", "Bos"}.Select(Function(a) CStr(r.Cells(a).Value)))))
                      Assert.Equal({"3", "1.67", "0.67", "0.67"}, {sonuçlar.lblDosyaSayısı, sonuçlar.lblDoğru, sonuçlar.lblYanlış, sonuçlar.lblBoş}.Select(Function(l) l.Text))
                  End Sub)
+        ArayüzdeBaşlat(Sub() sonuçlar.btnTestEkle.PerformClick())
+        DosyaSeç(Function() Ana().dlgKitap, testDosyası)
+        Bekle(Function() sonuçlar.DataGridView2.Rows.Count = 3, "soruların satırları")
+        Arayüzde(Sub() Assert.Equal({"2 1 0", "1 1 1", "2 0 1"}, sonuçlar.DataGridView2.Rows.Cast(Of DataGridViewRow).
+                                    Select(Function(r) String.Join(" ", {"DoğruCevapSayısı", "YanlışCevapSayısı", "BoşCevapSayısı"}.Select(Function(a) CStr(r.Cells(a).Value))))))
+        Dim sorular As String = BelgeMetni(Yazdır(sonuçlar.btnYazdirAlt))
+        Assert.True(sorular.IndexOf("001") > 0 AndAlso sorular.IndexOf("001") < sorular.IndexOf("002") AndAlso sorular.IndexOf("002") < sorular.IndexOf("003"), sorular)
         Dim tablo As String = BelgeMetni(Yazdır(sonuçlar.btYazdırUst))
         Assert.True(tablo.IndexOf("Ali") < tablo.IndexOf("Cem") AndAlso tablo.IndexOf("Cem") < tablo.IndexOf("Ece") AndAlso tablo.IndexOf("Ali") >= 0, tablo)
 
