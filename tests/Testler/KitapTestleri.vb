@@ -168,6 +168,13 @@ Public Class KitapTestleri
                      Ana().butonKapat.PerformClick()
                      Assert.False(Kitap.Açık)
                      Assert.False(MelriVel.My.MyProject.Forms.Form1.Visible)
+                     Ana().mSepetAc.PerformClick()
+                 End Sub)
+        KapakBekle()
+        Arayüzde(Sub()
+                     Assert.True(SoruSepeti.Açık AndAlso Kitap.KapakAçık)
+                     Ana().mSepetKapat.PerformClick()
+                     Assert.False(SoruSepeti.Açık OrElse Kitap.KapakAçık)
                  End Sub)
     End Sub
     <Fact>
