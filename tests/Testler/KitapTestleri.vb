@@ -96,14 +96,14 @@ Public Class KitapTestleri
         ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
         Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
         Arayüzde(Sub()
-                     yeni.txtAd.Text = "Deneme"
+                     yeni.txtAd.Text = "Deneme1"
                      yeni.btnTamam.PerformClick()
                  End Sub)
         Dim kapak As frmKapak = KapakBekle()
         Arayüzde(Sub()
                      Assert.True(Kitap.KapakAçık)
-                     Assert.Equal("book_deneme", db.VeritabanınınAdresi)
-                     Assert.Equal("Deneme", kapak.Text)
+                     Assert.Equal("book_deneme1", db.VeritabanınınAdresi)
+                     Assert.Equal("Deneme1", kapak.Text)
                      Assert.Equal(New String() {Dil.TümKonular, "Genel"}, kapak.cmbKonular.Items.Cast(Of String)().ToArray())
                  End Sub)
         ' Aynı adla ikinci kitap olmaz.
@@ -111,7 +111,7 @@ Public Class KitapTestleri
         ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
         yeni = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
         ArayüzdeBaşlat(Sub()
-                           yeni.txtAd.Text = "deneme"
+                           yeni.txtAd.Text = "deneme1"
                            yeni.btnTamam.PerformClick()
                        End Sub)
         Assert.Equal(Arayüzden(Function() Dil.msjKitapZatenVar), MesajıKapat())
@@ -290,6 +290,9 @@ Public Class KitapTestleri
 
     Private Shared Sub Konular()
         AçılışıBekle()
+        ' Mono makes the menu's window when an item is first clicked, owned by the form active then (a dialog
+        ' disposed later): the menu's window is made first, as opening the menu would.
+        Arayüzde(Sub() Assert.NotEqual(IntPtr.Zero, Ana().menuKonuIslmeleri.Handle))
         KitapHazırla("konulu", 2)
         ArayüzdeBaşlat(Sub()
                            db.VeritabanınınAdresi = "book_konulu"
@@ -380,11 +383,11 @@ Public Class KitapTestleri
 
     Private Shared Sub SürüklemeHedefi()
         AçılışıBekle()
-        KitapHazırla("hedef", 0)
-        KitapHazırla("kaynak", 0)
-        Sorgula("INSERT INTO book_kaynak.altkonular (AltKonu) VALUES ('Fizik')")
+        KitapHazırla("surukhedef", 0)
+        KitapHazırla("surukkaynak", 0)
+        Sorgula("INSERT INTO book_surukkaynak.altkonular (AltKonu) VALUES ('Fizik')")
         ArayüzdeBaşlat(Sub()
-                           db.VeritabanınınAdresi = "book_kaynak"
+                           db.VeritabanınınAdresi = "book_surukkaynak"
                            Kitap.KapakGoster()
                        End Sub)
         Dim kapak As frmKapak = KapakBekle()
@@ -392,10 +395,10 @@ Public Class KitapTestleri
                      kapak.cmbKonular.SelectedItem = "Fizik"
                      Ana().menu2SeçiliKonudanSürüklemeHedefi.PerformClick()
                      Assert.Equal(1, CInt(Gonder.SuruklemeTipi))
-                     Assert.Equal("book_kaynak", Gonder.KitapAdresi)
+                     Assert.Equal("book_surukkaynak", Gonder.KitapAdresi)
                      Assert.Equal("Fizik", Gonder.AdKonu)
                  End Sub)
-        Assert.Equal("book_kaynak", Ayar(43))
+        Assert.Equal("book_surukkaynak", Ayar(43))
         Assert.Equal("Fizik", Ayar(47))
         Assert.Equal(1, CInt(Ayar(27)))
         Arayüzde(Sub()
@@ -407,13 +410,14 @@ Public Class KitapTestleri
         ArayüzdeBaşlat(Sub() Ana().mAyarlarKitapSeç.PerformClick())
         Dim liste As frmKitapAc = CType(PencereBekle("frmKitapAc"), frmKitapAc)
         Arayüzde(Sub()
-                     liste.listeKitaplar.SelectedItem = "hedef"
+                     liste.listeKitaplar.SelectedItem = "surukhedef"
                      liste.btnAc.PerformClick()
                      Assert.False(Kitap.KapakAçık)
                  End Sub)
-        Assert.Equal("book_hedef", Ayar(43))
+        Assert.Equal("book_surukhedef", Ayar(43))
         Assert.Equal("Genel", Ayar(47))
         Assert.Equal(1, CInt(Ayar(27)))
+        Arayüzde(Sub() Ana().mAyarlarSoruSepeti.PerformClick()) ' ayarlar is shared by the run's tests
     End Sub
 
     <Fact>
@@ -446,6 +450,8 @@ Public Class KitapTestleri
                  End Sub)
         KitapHazırla("ozellikli", 1)
         Assert.Equal("Öğretmen|Fizik soruları|" & kripto.ToMD5("oku"), Sorgula("SELECT CONCAT_WS('|', Olusturan, Aciklama, SifreOkuma) FROM book_ozellikli.kimlik"))
+        ' ayarlar is shared by the run's tests: the defaults go back to no author, no description, no password.
+        Sorgula("UPDATE ayarlar.kimlik SET Olusturan = '', Aciklama = '', SifreOkuma = '" & Arayüzden(Function() kripto.ToMD5("")) & "' WHERE id = 1")
         ' Komutlar▸Özellikler açık kitabın kimliğini yazar; iki farklı şifre kaydedilmez.
         ArayüzdeBaşlat(Sub()
                            db.VeritabanınınAdresi = "book_ozellikli"
