@@ -29,8 +29,8 @@ Module z_mdlDegiskenler
     Public Versiyonlar As TipVersiyon
     Public FormAçıkMı As TipFormAçıkmı
     Public YeniKitapTestAdı As TipYeniKitapTestOlusturma
-    ' 0: genel etiketler, 1: açık kitabın (özel) etiketleri.
-    Public E(1) As TipEtiketGenelOzel
+    ' 0: genel etiketler, 1: açık kitabın (özel) etiketleri, 2: bir güncelleme paketinin eklendiği kitabın etiketleri.
+    Public E(2) As TipEtiketGenelOzel
 #End Region
 
 #Region "Nesneler"

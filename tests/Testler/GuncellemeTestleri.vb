@@ -9,7 +9,7 @@ Imports MelriVel
 Public Class GuncellemeTestleri
 
     <Fact>
-    Public Sub YazarPaketYayımlar()
+    Public Sub YazarPaketYayımlarOkurİndirir()
         ProgramOturumu.Çalıştır(GetType(GuncellemeTestleri), NameOf(YayımlaVeİndir), True)
     End Sub
 
@@ -42,6 +42,22 @@ Public Class GuncellemeTestleri
         Assert.Contains("NUMBER_UPDATES=1", File.ReadAllText(Path.Combine(klasör, "index.ini")))
         Assert.Equal("1", Arayüzden(Function() Kitap.Kimlik_EklenenGuncellemeler))
 
+        OkurİndirirVeGüncelKalır()
+    End Sub
+
+    Private Shared Sub OkurİndirirVeGüncelKalır()
+        ' İş 43: eski kopyayı tutan okur yazarın paketini indirir; iki yeni soru kitabına gelir.
+        Kapak("book_okur")
+        Assert.Equal(0L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
+        Dim ekle As frmGuncellemePaketiEkle = İndir()
+        Bekle(Function() Kitap.Kimlik_EklenenGuncellemeler = "1", "paket kurulur", 120)
+        Arayüzde(Sub() ekle.Dispose())
+        Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular WHERE TipUpdate = 1 AND (Soru LIKE '%Birinci yeni soru%' OR Soru LIKE '%kinci yeni soru%')")))
+        ' Güncel okura yeni bir şey gelmez.
+        ekle = İndir()
+        Bekle(Function() ekle.pan9.Left = 18, "yeni paket yok", 60)
+        Arayüzde(Sub() ekle.Dispose())
+        Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
     End Sub
 
 #Region "Yardımcılar"
@@ -51,6 +67,16 @@ Public Class GuncellemeTestleri
     Private Shared Function KitapKlasörü() As String
         Dim gün As String = Path.Combine(Environment.GetEnvironmentVariable("MELRIVEL_FTP"), Date.Today.ToString("yyyy"), Date.Today.ToString("MM"), Date.Today.ToString("%d"))
         Return Directory.GetDirectories(gün).Single()
+    End Function
+
+    Private Shared Function Sorgula(ByVal cümle As String) As Object
+        Return Arayüzden(Function() New MySql.Data.MySqlClient.MySqlCommand(cümle, z_mdlDegiskenler.Bağlantı).ExecuteScalar())
+    End Function
+
+    ''' <summary>Kitap▸Güncelleme▸Yazarın yeni sorularını indir (frmGuncellemePaketiEkle).</summary>
+    Private Shared Function İndir() As frmGuncellemePaketiEkle
+        ArayüzdeBaşlat(Sub() Ana().mGuncelleme.PerformClick())
+        Return Form(Of frmGuncellemePaketiEkle)("frmGuncellemePaketiEkle")
     End Function
 
     Private Shared Function Form(Of T As Form)(ByVal ad As String) As T
