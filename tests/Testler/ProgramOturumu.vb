@@ -16,9 +16,11 @@ Public Class ProgramOturumu
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = klasör}
         Using süreç As Process = Process.Start(bilgi)
             Dim hata As Threading.Tasks.Task(Of String) = süreç.StandardError.ReadToEndAsync()
-            Dim çıktı As String = süreç.StandardOutput.ReadToEnd()
-            If Not süreç.WaitForExit(180000) Then süreç.Kill()
-            If süreç.ExitCode <> 0 Then Assert.Fail(yöntem & ":" & vbLf & çıktı & hata.Result)
+            Dim çıktı As Threading.Tasks.Task(Of String) = süreç.StandardOutput.ReadToEndAsync()
+            Dim bitti As Boolean = süreç.WaitForExit(180000)
+            If Not bitti Then süreç.Kill()
+            süreç.WaitForExit()
+            If Not bitti OrElse süreç.ExitCode <> 0 Then Assert.Fail(yöntem & If(bitti, ":", ": 180 s içinde bitmedi") & vbLf & çıktı.Result & hata.Result)
         End Using
     End Sub
 End Class
