@@ -9,7 +9,7 @@ Imports MelriVel
 Public Class GuncellemeTestleri
 
     <Fact>
-    Public Sub YazarPaketYayımlarOkurİndirir()
+    Public Sub YazarYayımlarOkurİndirirOkurGönderirYazarSepeteAlır()
         ProgramOturumu.Çalıştır(GetType(GuncellemeTestleri), NameOf(YayımlaVeİndir), True)
     End Sub
 
@@ -17,6 +17,10 @@ Public Class GuncellemeTestleri
         AçılışıBekle()
         YazarKitabı("Deneme")
         OkurKopyası("book_deneme", "okur")
+        Kapak("book_okur")
+        KitabıAç()
+        SoruEkle("Okurun sorusu")
+        Kapak("book_deneme")
         KitabıAç()
         SoruEkle("Birinci yeni soru")
         SoruEkle("İkinci yeni soru")
@@ -43,12 +47,13 @@ Public Class GuncellemeTestleri
         Assert.Equal("1", Arayüzden(Function() Kitap.Kimlik_EklenenGuncellemeler))
 
         OkurİndirirVeGüncelKalır()
+        OkurGönderirYazarSepeteAlır()
     End Sub
 
     Private Shared Sub OkurİndirirVeGüncelKalır()
         ' İş 43: eski kopyayı tutan okur yazarın paketini indirir; iki yeni soru kitabına gelir.
         Kapak("book_okur")
-        Assert.Equal(0L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
+        Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
         Dim ekle As frmGuncellemePaketiEkle = İndir()
         Bekle(Function() Kitap.Kimlik_EklenenGuncellemeler = "1", "paket kurulur", 120)
         Arayüzde(Sub() ekle.Dispose())
@@ -57,7 +62,31 @@ Public Class GuncellemeTestleri
         ekle = İndir()
         Bekle(Function() ekle.pan9.Left = 18, "yeni paket yok", 60)
         Arayüzde(Sub() ekle.Dispose())
-        Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
+        Assert.Equal(3L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
+    End Sub
+
+    ''' <summary>İş 44: okur kendi sorusunu yazara gönderir (user_files); iş 45: yazar onu soru sepetine alır.</summary>
+    Private Shared Sub OkurGönderirYazarSepeteAlır()
+        Kapak("book_okur")
+        ArayüzdeBaşlat(Sub() Ana().mGuncellemeYazaraSoruGonder.PerformClick())
+        Dim gönder As frmGuncellemePaketiYazari = Form(Of frmGuncellemePaketiYazari)("frmGuncellemePaketiYazari")
+        Dim kullanıcı As String = Path.Combine(KitapKlasörü(), "user_files")
+        Bekle(Function() Directory.GetFiles(kullanıcı).Length = 1 AndAlso CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular WHERE TipKullaniciEkledi = 1")) = 0, "soru yazara gönderilir", 60)
+        Arayüzde(Sub() gönder.Dispose())
+
+        Kapak("book_deneme")
+        Dim önce As Long = CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular"))
+        ArayüzdeBaşlat(Sub() Ana().mYazarKullancilarinSorulariniIndir.PerformClick())
+        Dim al As frmGuncellemeKullanicidanAl = Form(Of frmGuncellemeKullanicidanAl)("frmGuncellemeKullanicidanAl")
+        Bekle(Function() al.pan6.Left = 18, "kullanıcı paketi bulunur", 60)
+        Arayüzde(Sub()
+                     al.rbHemen.Checked = True
+                     al.btnPan6_ileri.PerformClick()
+                 End Sub)
+        Bekle(Function() Directory.GetFiles(kullanıcı).Length = 0, "depo temizlenir", 120)
+        Arayüzde(Sub() al.Dispose())
+        Assert.Equal(önce + 1, CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular")))
+        Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular WHERE Soru LIKE '%Okurun sorusu%'")))
     End Sub
 
 #Region "Yardımcılar"
@@ -126,6 +155,9 @@ Public Class GuncellemeTestleri
     Private Shared Sub Kapak(ByVal kitapAdı As String)
         Arayüzde(Sub()
                      Genel.FormlarAçıksaKapat()
+                     For Each editör As frmEkleSoru In Application.OpenForms.OfType(Of frmEkleSoru)().ToList()
+                         editör.Close()
+                     Next
                      Kitap.Kapat()
                      db.VeritabanınınAdresi = kitapAdı
                      Kitap.KapakGoster()
