@@ -9,7 +9,7 @@ Imports MelriVel
 Public Class GuncellemeTestleri
 
     <Fact>
-    Public Sub YazarYayımlarOkurİndirirOkurGönderirYazarSepeteAlır()
+    Public Sub PaketYayımlanırİndirilirSoruGönderilirSepeteAlınırDosyayaKaydedilir()
         ProgramOturumu.Çalıştır(GetType(GuncellemeTestleri), NameOf(YayımlaVeİndir), True)
     End Sub
 
@@ -17,6 +17,7 @@ Public Class GuncellemeTestleri
         AçılışıBekle()
         YazarKitabı("Deneme")
         OkurKopyası("book_deneme", "okur")
+        OkurKopyası("book_deneme", "okur2")
         Kapak("book_okur")
         KitabıAç()
         SoruEkle("Okurun sorusu")
@@ -46,8 +47,10 @@ Public Class GuncellemeTestleri
         Assert.Contains("NUMBER_UPDATES=1", File.ReadAllText(Path.Combine(klasör, "index.ini")))
         Assert.Equal("1", Arayüzden(Function() Kitap.Kimlik_EklenenGuncellemeler))
 
+        PaketDosyasıOluştur()
         OkurİndirirVeGüncelKalır()
         OkurGönderirYazarSepeteAlır()
+        PaketDosyasınıEkle()
     End Sub
 
     Private Shared Sub OkurİndirirVeGüncelKalır()
@@ -89,6 +92,31 @@ Public Class GuncellemeTestleri
         Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular WHERE Soru LIKE '%Okurun sorusu%'")))
     End Sub
 
+    ''' <summary>İş 47: yazar Kitap▸Paket▸Oluştur ile bir paketi .hzg dosyasına kaydeder, okur Kitap▸Paket▸Ekle ile ekler.</summary>
+    Private Shared Sub PaketDosyasıOluştur()
+        Kapak("book_deneme")
+        Dim dosya As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "Paket1.hzg")
+        ArayüzdeBaşlat(Sub() Ana().mKitapPaketOlustur.PerformClick())
+        Dim oluştur As frmGuncellemePaketiOLustur = Form(Of frmGuncellemePaketiOLustur)("frmGuncellemePaketiOLustur")
+        Bekle(Function() oluştur.pan4.Left = 18, "paket numarası", 30)
+        Arayüzde(Sub() oluştur.nmPaket.Value = 1)
+        Assert.Equal("2", Arayüzden(Function() oluştur.lblSoruSayısı.Text))
+        ArayüzdeBaşlat(Sub() oluştur.btnPan4_ileri.PerformClick())
+        DosyaSeç(Function() oluştur.SaveFileDialog1, dosya)
+        Bekle(Function() oluştur.pan5.Left = 18 AndAlso File.Exists(dosya), "paket dosyası", 60)
+        Arayüzde(Sub() oluştur.Dispose())
+    End Sub
+
+    Private Shared Sub PaketDosyasınıEkle()
+        Dim dosya As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "Paket1.hzg")
+        Kapak("book_okur2")
+        ArayüzdeBaşlat(Sub() Ana().mKitapPaketEkle.PerformClick())
+        DosyaSeç(Function() Ana().dlgKitap, dosya)
+        Bekle(Function() Kitap.Kimlik_EklenenGuncellemeler = "1", "paket dosyası eklenir", 60)
+        Arayüzde(Sub() AçıkForm("frmGuncellemePaketiEkle")?.Dispose())
+        Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur2.sorular WHERE TipUpdate = 1")))
+    End Sub
+
 #Region "Yardımcılar"
     Private Const FtpAdresi As String = "ftp://127.0.0.1:2121", FtpKullanıcı As String = "yazar", KitapŞifresi As String = "yazar"
 
@@ -107,6 +135,16 @@ Public Class GuncellemeTestleri
         ArayüzdeBaşlat(Sub() Ana().mGuncelleme.PerformClick())
         Return Form(Of frmGuncellemePaketiEkle)("frmGuncellemePaketiEkle")
     End Function
+
+    ''' <summary>Açık dosya penceresine (Mono'nun FileDialog formu) yolu yazar ve Aç/Kaydet'e basar.</summary>
+    Private Shared Sub DosyaSeç(ByVal pencere As Func(Of FileDialog), ByVal yol As String)
+        Dim gizli As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible), "dosya penceresi")
+        Arayüzde(Sub()
+                     CType(GetType(FileDialog).GetField("fileNameComboBox", gizli).GetValue(pencere()), ComboBox).Text = yol
+                     CType(GetType(FileDialog).GetField("openSaveButton", gizli).GetValue(pencere()), Button).PerformClick()
+                 End Sub)
+    End Sub
 
     Private Shared Function Form(Of T As Form)(ByVal ad As String) As T
         Return CType(PencereBekle(ad), T)
