@@ -51,6 +51,7 @@ Public Class GuncellemeTestleri
         OkurİndirirVeGüncelKalır()
         OkurGönderirYazarSepeteAlır()
         PaketDosyasınıEkle()
+        YanlışŞifreReddedilir()
     End Sub
 
     Private Shared Sub OkurİndirirVeGüncelKalır()
@@ -115,6 +116,34 @@ Public Class GuncellemeTestleri
         Bekle(Function() Kitap.Kimlik_EklenenGuncellemeler = "1", "paket dosyası eklenir", 60)
         Arayüzde(Sub() AçıkForm("frmGuncellemePaketiEkle")?.Dispose())
         Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur2.sorular WHERE TipUpdate = 1")))
+    End Sub
+
+    ''' <summary>Kitabın değiştirme şifresi index.ini'deki Md5'ten başkaysa eski şifre sorulur; yanlışı reddedilir.</summary>
+    Private Shared Sub YanlışŞifreReddedilir()
+        Kapak("book_deneme")
+        Arayüzde(Sub()
+                     Kitap.Kimlik_SifreDegistirme = kripto.ToMD5("yeni")
+                     Kitap.GirilenSifreyiKaydet("yeni")
+                 End Sub)
+        ArayüzdeBaşlat(Sub() Ana().mYazarGuncellemePaketiOlustur.PerformClick())
+        Dim yayım As frmGuncellemePaketiOLustur = Form(Of frmGuncellemePaketiOLustur)("frmGuncellemePaketiOLustur")
+        Bekle(Function() yayım.pan8.Left = 18, "şifre sorulur", 60)
+        Arayüzde(Sub() yayım.txtSifre.Text = "yanlış")
+        ArayüzdeBaşlat(Sub() yayım.btnPan8_ileri.PerformClick())
+        Dim gizli As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible), "mesaj kutusu")
+        Assert.Equal("Şifre yanlış", Arayüzden(Function()
+                                                   Dim kutu As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = "MessageBoxForm")
+                                                   kutu.DialogResult = DialogResult.OK
+                                                   Return CStr(kutu.GetType().GetField("msgbox_text", gizli).GetValue(kutu))
+                                               End Function))
+        Assert.Equal(18, Arayüzden(Function() yayım.pan8.Left))
+        Arayüzde(Sub()
+                     yayım.txtSifre.Text = KitapŞifresi
+                     yayım.btnPan8_ileri.PerformClick()
+                 End Sub)
+        Assert.Equal(18, Arayüzden(Function() yayım.pan3.Left))
+        Arayüzde(Sub() yayım.Dispose())
     End Sub
 
 #Region "Yardımcılar"
