@@ -12,24 +12,16 @@ Public Class ProgramOturumu
         Dim klasör As String = AppDomain.CurrentDomain.BaseDirectory
         Dim modIni As String = Path.Combine(klasör, "mod.ini")
         If öğretmen Then File.WriteAllText(modIni, "") Else File.Delete(modIni)
-        ' Mono's runtime now and then dies in a finalizer (cairo, X11 double buffer) under load: a session
-        ' that ends that way (neither 0 nor the test's own failure code 1) runs once more.
-        For deneme As Integer = 1 To 2
-            Dim bilgi As New ProcessStartInfo("mono", """" & Path.Combine(klasör, "Testler.exe") & """ " & sınıf.FullName & " " & yöntem) With {
-                .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = klasör}
-            Using süreç As Process = Process.Start(bilgi)
-                Dim hata As Threading.Tasks.Task(Of String) = süreç.StandardError.ReadToEndAsync()
-                Dim çıktı As Threading.Tasks.Task(Of String) = süreç.StandardOutput.ReadToEndAsync()
-                Dim bitti As Boolean = süreç.WaitForExit(180000)
-                If Not bitti Then süreç.Kill()
-                süreç.WaitForExit()
-                If bitti AndAlso süreç.ExitCode = 0 Then Exit Sub
-                If Not bitti OrElse süreç.ExitCode = 1 OrElse deneme = 2 Then
-                    Assert.Fail(yöntem & If(bitti, ": " & süreç.ExitCode, ": 180 s içinde bitmedi") & vbLf & çıktı.Result & hata.Result)
-                End If
-                Console.WriteLine(yöntem & ": çöktü (" & süreç.ExitCode & "), yeniden" & vbLf & hata.Result)
-            End Using
-        Next
+        Dim bilgi As New ProcessStartInfo("mono", """" & Path.Combine(klasör, "Testler.exe") & """ " & sınıf.FullName & " " & yöntem) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = klasör}
+        Using süreç As Process = Process.Start(bilgi)
+            Dim hata As Threading.Tasks.Task(Of String) = süreç.StandardError.ReadToEndAsync()
+            Dim çıktı As Threading.Tasks.Task(Of String) = süreç.StandardOutput.ReadToEndAsync()
+            Dim bitti As Boolean = süreç.WaitForExit(180000)
+            If Not bitti Then süreç.Kill()
+            süreç.WaitForExit()
+            If Not bitti OrElse süreç.ExitCode <> 0 Then Assert.Fail(yöntem & If(bitti, ":", ": 180 s içinde bitmedi") & vbLf & çıktı.Result & hata.Result)
+        End Using
     End Sub
 End Class
 
