@@ -735,7 +735,7 @@ Module Mysql_Veritabani
             VeriOkuyucu = Komut.ExecuteReader
             While VeriOkuyucu.Read
                 Okunan = VeriOkuyucu.Item("Database")
-                If Okunan.StartsWith("temp_") Then
+                If Okunan.StartsWith("temp_") AndAlso Okunan <> db.VeritabanınınAdresi Then
                     DıştanEklenenDbsayısı = DıştanEklenenDbsayısı + 1
                     ReDim Preserve VeritabanıStringKutusu(DıştanEklenenDbsayısı)
                     VeritabanıStringKutusu(DıştanEklenenDbsayısı) = Okunan

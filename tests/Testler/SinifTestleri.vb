@@ -1,0 +1,214 @@
+Imports System.IO
+Imports System.Threading
+Imports MelriVel
+
+''' <summary>
+''' Sınıf (işler 39–42): öğretmen ve iki öğrenci, stubs/sinif'in ağ ad alanlarında, her biri kendi
+''' veritabanı ve veri klasörüyle. Bilgisayarlar SINIF_KOK altındaki işaret dosyalarıyla birbirini bekler.
+''' </summary>
+Public Class SinifTestleri
+
+    ''' <summary>Sınıfı kurar, her bilgisayarda verilen yöntemi çalıştırır, hepsi bitince kaldırır.</summary>
+    Private Shared Sub SınıfıÇalıştır(ByVal öğretmen As String, ByVal ParamArray öğrenciler() As String)
+        Dim klasör As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sinif As String = Path.Combine(DepoKökü(), "stubs", "sinif")
+        Dim kök As String = Path.Combine(Path.GetTempPath(), "melrivel-sinif-" & Process.GetCurrentProcess().Id)
+        Dim ortam As New Dictionary(Of String, String) From {{"SINIF_KOK", kök}, {"MELRIVEL_EXE", Path.Combine(klasör, "MelriVel.exe")}}
+        ' Ad alanlarının adları bu testin bağlama ad alanında kalır (.ci/testler'in unshare -m'i).
+        Process.Start("bash", "-c 'mkdir -p /run/netns; mountpoint -q /run/netns || mount -t tmpfs sinif /run/netns'").WaitForExit()
+        Dim kur As Process = Başlat(sinif, "kur " & öğrenciler.Length, ortam)
+        kur.WaitForExit()
+        Assert.True(kur.ExitCode = 0, "stubs/sinif kur: " & kur.StandardError.ReadToEnd())
+        Dim süreçler As New List(Of Process)
+        Try
+            Dim adlar As New List(Of String) From {"sinif-ogretmen teacher " & öğretmen}
+            For i As Integer = 1 To öğrenciler.Length
+                adlar.Add("sinif-ogrenci" & i & " student " & öğrenciler(i - 1))
+            Next
+            For Each ad As String In adlar
+                ' Öğrenciler sırayla açılır: bir önceki açılışını bitirince (hazirN) sıradaki başlar.
+                Dim önceki As String = Path.Combine(kök, "hazir" & (süreçler.Count - 1))
+                Dim son As Date = Date.Now.AddSeconds(90)
+                While süreçler.Count > 1 AndAlso Not File.Exists(önceki) AndAlso Date.Now < son
+                    Thread.Sleep(200)
+                End While
+                süreçler.Add(Başlat(sinif, "calistir " & ad.Substring(0, ad.LastIndexOf(" ")) & " mono Testler.exe " & GetType(SinifTestleri).FullName & ad.Substring(ad.LastIndexOf(" ")), ortam))
+            Next
+            Dim çıktılar As New List(Of Threading.Tasks.Task(Of String))
+            For Each p As Process In süreçler
+                Dim süreç As Process = p
+                çıktılar.Add(Threading.Tasks.Task.Run(Function() süreç.StandardOutput.ReadToEnd() & süreç.StandardError.ReadToEnd()))
+            Next
+            ' Öğretmen bitince (ya da düşünce) öğrencilere bir dakika kalır.
+            If Not süreçler(0).WaitForExit(300000) Then süreçler(0).Kill()
+            Dim rapor As String = ""
+            For i As Integer = 0 To süreçler.Count - 1
+                If Not süreçler(i).WaitForExit(60000) Then
+                    süreçler(i).Kill()
+                End If
+                süreçler(i).WaitForExit()
+                If süreçler(i).ExitCode <> 0 Then rapor &= adlar(i) & " (" & süreçler(i).ExitCode & "):" & vbLf & çıktılar(i).Result & vbLf
+            Next
+            Assert.True(rapor = "", rapor)
+        Finally
+            For Each p As Process In süreçler
+                If Not p.HasExited Then p.Kill()
+            Next
+            Başlat(sinif, "kaldir", ortam).WaitForExit()
+        End Try
+    End Sub
+
+    Private Shared Function Başlat(ByVal sinif As String, ByVal argümanlar As String, ByVal ortam As Dictionary(Of String, String)) As Process
+        Dim bilgi As New ProcessStartInfo("bash", """" & sinif & """ " & argümanlar) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        For Each o In ortam
+            bilgi.EnvironmentVariables(o.Key) = o.Value
+        Next
+        Return Process.Start(bilgi)
+    End Function
+
+    Private Shared Function İşaret(ByVal ad As String) As String
+        Return Path.Combine(Environment.GetEnvironmentVariable("SINIF_KOK"), ad)
+    End Function
+
+    Private Shared Sub İşaretKoy(ByVal ad As String)
+        File.WriteAllText(İşaret(ad), "")
+    End Sub
+
+    Private Shared Sub İşaretBekle(ByVal ad As String, Optional ByVal saniye As Integer = 180)
+        Dim son As Date = Date.Now.AddSeconds(saniye)
+        Do Until File.Exists(İşaret(ad))
+            If Date.Now > son Then Throw New TimeoutException(ad)
+            Thread.Sleep(200)
+        Loop
+    End Sub
+
+    ''' <summary>Mono'nun dosya penceresine yolu yazar ve Kaydet/Aç'a basar.</summary>
+    Private Shared Sub DosyaPenceresi(ByVal pencere As FileDialog, ByVal yol As String)
+        Dim alan = Function(ad As String) GetType(FileDialog).GetField(ad, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(pencere)
+        Bekle(Function() CType(alan("form"), Form).Visible, "dosya penceresi " & Arayüzden(Function() String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & ":" & f.Visible & ":" & f.GetType.Name & ":" & f.Text))), 15)
+        Arayüzde(Sub()
+                     CType(alan("fileNameComboBox"), ComboBox).Text = yol
+                     CType(alan("openSaveButton"), Button).PerformClick()
+                 End Sub)
+    End Sub
+
+    Private Shared Sub DurumlaBekle(ByVal koşul As Func(Of Boolean), ByVal neyi As String, ByVal saniye As Integer, ByVal durum As Func(Of String))
+        Try
+            ProgramTarafı.Bekle(koşul, neyi, saniye)
+        Catch ex As TimeoutException
+            Throw New TimeoutException(neyi & ": " & Arayüzden(durum))
+        End Try
+    End Sub
+
+    Private Shared Function Görünenler() As String
+        Return String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name & ":" & f.Text & ":" & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))))
+    End Function
+
+    Private Shared Function Pencere() As frmSunucu
+        Return MelriVel.My.MyProject.Forms.frmSunucu
+    End Function
+
+    Private Shared Function Satır(ByVal öğrenci As String) As DataGridViewRow
+        Return Pencere().listeOgrenci.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("Bilgi1").Value) = öğrenci)
+    End Function
+
+    Private Shared Function Durum(ByVal öğrenci As String, ByVal sütun As String) As String
+        Return Arayüzden(Function() If(Satır(öğrenci) Is Nothing, "", CStr(Satır(öğrenci).Cells(sütun).Value)))
+    End Function
+
+    Private Shared Function Durumlar() As String()
+        Return Arayüzden(Function() Pencere().listeOgrenci.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Dosya").Value)).ToArray())
+    End Function
+
+    ''' <summary>Öğretmen: üç soruluk bir kitap, bu kitaptan test ayarları (öğrenci adı istenir).</summary>
+    Private Shared Function TestHazırla() As String
+        AçılışıBekle()
+        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
+        Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
+        Arayüzde(Sub()
+                     yeni.txtAd.Text = "Sinif Kitabi"
+                     yeni.btnTamam.PerformClick()
+                 End Sub)
+        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
+        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+        Bekle(Function() Kitap.Açık, "kitap açılır")
+        For i As Integer = 1 To 3
+            Dim no As Integer = i
+            ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
+            Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+            Arayüzde(Sub()
+                         ekle.cmbSoruTipi.SelectedIndex = 2
+                         ekle.rtbTaban.Text = "Soru " & no
+                         ekle.txt1.Text = "a" & no
+                         ekle.txt2.Text = "b" & no
+                         ekle.txt3.Text = "c" & no
+                         ekle.txt4.Text = "d" & no
+                         ekle.rbB.Checked = True
+                     End Sub)
+            ArayüzdeBaşlat(Sub() ekle.btnTamam.PerformClick())
+            Bekle(Function() db.SoruSayısı = no, "soru " & no & " eklenir")
+            ArayüzdeBaşlat(Sub() ekle.Dispose())
+        Next
+        Arayüzde(Sub()
+                     Test.KontrolMetin1 = "Ad Soyad"
+                     Test.KontrolGerekli1 = 1
+                 End Sub)
+        ArayüzdeBaşlat(Sub() Ana().mTestOluştur.PerformClick())
+        Bekle(Function() Test.KapakAçık, "test kapağı")
+        Dim hst As String = Arayüzden(Function() Test.KaydetTempe())
+        Dim dosya As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "Desktop", "Sinif Testi.hst")
+        File.Copy(hst, dosya)
+        ArayüzdeBaşlat(Sub() Ana().butonKapat.PerformClick())
+        Bekle(Function() Ana().mSunucuAc.Enabled, "başlangıç sayfası")
+        Return dosya
+    End Function
+
+    ''' <summary>Öğrenci: sunucuya bağlanır, gelen testin kapağında adını yazar, Teste Başla ile test açılır.</summary>
+    Private Shared Sub ÖğrenciÇözer(ByVal no As Integer, ByVal ad As String)
+        AçılışıBekle()
+        İşaretKoy("hazir" & no)
+        Bekle(Function() Ana().lblBaglantiDurumu.Text = "SUNUCUYA BAĞLANDI", "sunucuya bağlanır: " & Arayüzden(Function() Ana().lblBaglantiDurumu.Text), 120)
+        DurumlaBekle(Function() Test.KapakAçık AndAlso AçıkForm("frmKapak") IsNot Nothing, "test kapağı gelir", 120, Function() Ana().lblBaglantiDurumu.Text & " " & Test.KapakAçık & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name)))
+        Thread.Sleep(3000) ' öğrenci kapağı okur
+        Dim kapak As frmKapak = CType(AçıkForm("frmKapak"), frmKapak)
+        Arayüzde(Sub() kapak.txtKull1.Text = ad)
+        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+        DurumlaBekle(Function() Test.Açık, "Teste Başla ile test açılır", 120, Function() kapak.lblAc.Text & " " & Test.KontrolVeri1 & " " & Görünenler())
+        İşaretKoy("acik" & no)
+        İşaretBekle("bitti", 240)
+    End Sub
+
+    <Fact>
+    Public Sub ÖğretmenTestiDağıtırÖğrencilerAdınıYazıpBaşlar()
+        SınıfıÇalıştır(NameOf(DağıtanÖğretmen), NameOf(ÖğrenciAyşe), NameOf(ÖğrenciMehmet))
+    End Sub
+
+    Private Shared Sub ÖğrenciAyşe()
+        ÖğrenciÇözer(1, "Ayşe")
+    End Sub
+
+    Private Shared Sub ÖğrenciMehmet()
+        ÖğrenciÇözer(2, "Mehmet")
+    End Sub
+
+    Private Shared Sub DağıtanÖğretmen()
+        Dim dosya As String = TestHazırla()
+        İşaretBekle("hazir1")
+        İşaretBekle("hazir2")
+        ArayüzdeBaşlat(Sub() Ana().mSunucuAc.PerformClick())
+        Bekle(Function() Pencere().listeOgrenci.RowCount = 2, "iki öğrenci bağlanır", 60)
+        ArayüzdeBaşlat(Sub() Test.EklemedenGoster()) ' Sunucu ▸ Test Seç ▸ Gözat
+        DosyaPenceresi(Arayüzden(Function() Ana().dlgKitap), dosya)
+        Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestSeçildi, "test seçilir")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestDagit.PerformClick())
+        DurumlaBekle(Function() Durumlar().Count(Function(d) d = "HAZIR") = 2, "iki öğrenci testi alır ve adını yazar", 120, Function() String.Join(",", Durumlar()) & " " & CStr(GetType(ClassSunucu).GetField("GeçiciHataBulma", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Sunucu)) & " " & Sunucu.DağıtılanTest & " " & Pencere().tmrGeriSayım.Enabled & " " & Sunucu.Durum.ToString & " " & Ana().btnCubukSunucuTestDagit.Enabled & Ana().btnCubukSunucuTestDagit.Available & " " & Görünenler())
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestBaslat.PerformClick())
+        İşaretBekle("acik1", 120)
+        İşaretBekle("acik2", 120)
+        Assert.NotNull(Arayüzden(Function() Satır("Ayşe")))
+        Assert.NotNull(Arayüzden(Function() Satır("Mehmet")))
+        İşaretKoy("bitti")
+    End Sub
+End Class
