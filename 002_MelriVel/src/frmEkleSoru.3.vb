@@ -290,12 +290,23 @@ Partial Public Class frmEkleSoru
     ''' İ…) as \'131, which comes back as "1": each of them is written as \u305? instead, in the
     ''' order of the text. Mono also reads the closing \par as one more line break (an empty box
     ''' would come back holding it and count as a filled choice): it is left out.
+    ''' Mono writes a picture as the letter "I" and reads only one \pict an RTF (a second one throws), at
+    ''' the start of its line with a line break after it: the box's first picture is written at the end
+    ''' of its line in place of that line's break, the others are left out (a box with none takes the
+    ''' pasted one at its mark, see ResimYapıştır).
     ''' </summary>
     Private Function KutuRtf(ByVal Kutu As RichTextBox) As String
+        Dim Resim As Image = If(MonoResimleriniİşaretle(Kutu), PanodakiResim)
         Dim Rtf As String = Kutu.Rtf
-        Dim Yer As Integer = 0
+        Dim Yer As Integer = Rtf.IndexOf("\'FFFC", StringComparison.Ordinal)
+        If Yer >= 0 Then
+            Rtf = Rtf.Replace("\'FFFC", "")
+            Dim Son As System.Text.RegularExpressions.Match = New System.Text.RegularExpressions.Regex("\\par\b\s*|\}\s*$").Match(Rtf, Yer)
+            Rtf = Rtf.Remove(Son.Index, If(Son.Value.StartsWith("}"), 0, Son.Length)).Insert(Son.Index, ResimRtf(Resim))
+        End If
+        Yer = 0
         For Each Harf As Char In Kutu.Text
-            If AscW(Harf) > 255 Then
+            If AscW(Harf) > 255 AndAlso Harf <> ChrW(&HFFFC) Then
                 Dim Eski As String = "\'" & Hex(AscW(Harf))
                 Yer = Rtf.IndexOf(Eski, Yer, StringComparison.Ordinal)
                 If Yer < 0 Then Exit For
@@ -304,6 +315,62 @@ Partial Public Class frmEkleSoru
         Next
         Return System.Text.RegularExpressions.Regex.Replace(Rtf, "\\par(\s*\}\s*)$", "$1")
     End Function
+
+    ''' <summary>
+    ''' Under Mono: each picture of the box (a PictureTag of its document, written as "I") is marked
+    ''' U+FFFC, and the first one is returned. Nothing elsewhere.
+    ''' </summary>
+    Private Function MonoResimleriniİşaretle(ByVal Kutu As RichTextBox) As Image
+        Dim Üye As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        Dim Alan As Reflection.FieldInfo = GetType(TextBoxBase).GetField("document", Üye)
+        If Alan Is Nothing Then Return Nothing
+        Dim Belge As Object = Alan.GetValue(Kutu)
+        Dim Resim As Image = Nothing
+        Dim No As Integer = 1
+        Dim Satır As Object = Belge.GetType().GetMethod("GetLine", Üye).Invoke(Belge, {No})
+        Do While Satır IsNot Nothing
+            Dim Etiket As Object = Satır.GetType().GetField("tags", Üye).GetValue(Satır)
+            Do While Etiket IsNot Nothing
+                If Etiket.GetType().Name = "PictureTag" Then
+                    If Resim Is Nothing Then Resim = Etiket.GetType().GetField("picture", Üye).GetValue(Etiket).ToImage()
+                    CType(Satır.GetType().GetField("text", Üye).GetValue(Satır), System.Text.StringBuilder)(Etiket.Start - 1) = ChrW(&HFFFC)
+                End If
+                Etiket = Etiket.Next
+            Loop
+            No += 1
+            Satır = Belge.GetType().GetMethod("GetLine", Üye).Invoke(Belge, {No})
+        Loop
+        Return Resim
+    End Function
+
+    Private Shared Function ResimRtf(ByVal Resim As Image) As String
+        Using Hafıza As New IO.MemoryStream
+            Resim.Save(Hafıza, Imaging.ImageFormat.Png)
+            Return "{\pict\pngblip\picw" & Resim.Width & "\pich" & Resim.Height & "\picwgoal" & Resim.Width * 15 & "\pichgoal" & Resim.Height * 15 & " " & BitConverter.ToString(Hafıza.ToArray()).Replace("-", "") & "}"
+        End Using
+    End Function
+
+    ''' <summary>Mono'nun panosu resmi geri vermez (GetImage Nothing döner): programın panoya koyduğu resim burada da durur.</summary>
+    Private Shared PanodakiResim As Image
+
+    Public Shared Sub ResmiPanoyaKoy(ByVal Resim As Image)
+        Clipboard.SetImage(Resim)
+        PanodakiResim = Resim
+    End Sub
+
+    ''' <summary>
+    ''' Panodaki resmi kutuya yapıştırır. Mono'nun Paste'i panodan yalnız yazı alır: resim orada PNG
+    ''' \pict grubu olarak girer: imlecin yerine bir işaret (U+FFFC) yazılır, kutu KutuRtf'ten yeniden
+    ''' okunur (Mono'nun yazının içine koyduğu resim ardındaki biçimleri bir harf kaydırır).
+    ''' </summary>
+    Private Sub ResimYapıştır(ByVal Kutu As RichTextBox)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse PanodakiResim Is Nothing OrElse Not Clipboard.ContainsImage() Then
+            Kutu.Paste()
+        Else
+            Kutu.SelectedText = ChrW(&HFFFC)
+            Kutu.Rtf = KutuRtf(Kutu)
+        End If
+    End Sub
 
     Private Sub HafızayaKaydet(ByVal No As Byte)
         EklenenSoru.Secenekler2(No).Flush()
@@ -598,7 +665,7 @@ Partial Public Class frmEkleSoru
     Public Sub EkleVeDuzenleİşlemBitti()
         If Clipboard.ContainsImage() = True Then
             If TypeOf Me.ActiveControl Is RichTextBox Then
-                DirectCast(Me.ActiveControl, RichTextBox).Paste()
+                ResimYapıştır(Me.ActiveControl)
             Else
                 MsgBox("Öncelikle işlem yapmak yeri seçin veya tıklayın.")
             End If
@@ -618,10 +685,10 @@ Partial Public Class frmEkleSoru
                     ' The image goes through the clipboard, replacing whatever the user had
                     ' copied. A file that cannot be loaded ends in the error box below.
                     Clipboard.Clear()
-                    Clipboard.SetImage(Image.FromFile(opf.FileName, True))
+                    ResmiPanoyaKoy(Image.FromFile(opf.FileName, True))
 
                     If Clipboard.ContainsImage() Then
-                        DirectCast(Me.ActiveControl, RichTextBox).Paste()
+                        ResimYapıştır(Me.ActiveControl)
                     End If
                 End If
             Catch ex As Exception

@@ -323,7 +323,7 @@ Partial Public Class frmEkleSoru
         ' The clipboard is replaced by the formula image, and ÇizilmişMatResminiEkle pastes it
         ' from there.
         Clipboard.Clear()
-        Clipboard.SetImage(picMat.Image)
+        ResmiPanoyaKoy(picMat.Image)
         ÇizilmişMatResminiEkle()
     End Sub
 
@@ -333,25 +333,25 @@ Partial Public Class frmEkleSoru
             ' had focus.
             Select Case SonTıklananTextKutusu
                 Case "rtbTaban"
-                    Me.rtbTaban.Paste()
+                    ResimYapıştır(Me.rtbTaban)
                 Case "txt1"
-                    Me.txt1.Paste()
+                    ResimYapıştır(Me.txt1)
                 Case "txt2"
-                    Me.txt2.Paste()
+                    ResimYapıştır(Me.txt2)
                 Case "txt3"
-                    Me.txt3.Paste()
+                    ResimYapıştır(Me.txt3)
                 Case "txt4"
-                    Me.txt4.Paste()
+                    ResimYapıştır(Me.txt4)
                 Case "txt5"
-                    Me.txt5.Paste()
+                    ResimYapıştır(Me.txt5)
                 Case "txt6"
-                    Me.txt6.Paste()
+                    ResimYapıştır(Me.txt6)
                 Case "txt7"
-                    Me.txt7.Paste()
+                    ResimYapıştır(Me.txt7)
                 Case "txt8"
-                    Me.txt8.Paste()
+                    ResimYapıştır(Me.txt8)
                 Case Else
-                    Me.rtbTaban.Paste()
+                    ResimYapıştır(Me.rtbTaban)
             End Select
         End If
     End Sub

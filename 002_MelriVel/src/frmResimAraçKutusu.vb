@@ -21,7 +21,7 @@ Public Class frmResimAraçKutusu
             Using Çizim As Graphics = Graphics.FromImage(Resim)
                 Çizim.CopyFromScreen(Alan.Location, Point.Empty, Alan.Size)
             End Using
-            Clipboard.SetImage(Resim)
+            frmEkleSoru.ResmiPanoyaKoy(Resim)
         Catch ex As Exception
             GeçiciMesaj.Göster(ex.Message, 2)
         End Try

@@ -105,7 +105,7 @@ Public Class frmResimEkleme
     End Sub
 
     Private Sub tsEkle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsEkle.Click
-        Clipboard.SetImage(picResim.Image)
+        frmEkleSoru.ResmiPanoyaKoy(picResim.Image)
         Me.Close()
         frmEkleSoru.EkleVeDuzenleİşlemBitti()
     End Sub

@@ -45,6 +45,11 @@ Partial Public Class EditorTestleri
                          End Function)
     End Function
 
+    ''' <summary>Kutunun kaydedilecek RTF'i (frmEkleSoru.KutuRtf).</summary>
+    Private Shared Function KaydedilecekRtf(ByVal f As frmEkleSoru, ByVal kutu As RichTextBox) As String
+        Return Arayüzden(Function() CStr(GetType(frmEkleSoru).GetMethod("KutuRtf", Gizli).Invoke(f, {kutu})))
+    End Function
+
     ''' <summary>RTF metninin düz hali.</summary>
     Private Shared Function Düz(ByVal rtf As Object) As String
         Using r As New RichTextBox
@@ -151,11 +156,11 @@ Partial Public Class EditorTestleri
     Private Shared Sub Biçimlendir()
         Dim f As frmEkleSoru = Düzenleyici("bicim")
         Arayüzde(Sub()
-                     f.rtbTaban.Text = "Kalın ve kırmızı"
+                     f.rtbTaban.Text = "Kalın ve renkli"
                      f.rtbTaban.Select(0, 5)
                      Ana().bKalın.PerformClick()
                      Assert.True(f.rtbTaban.SelectionFont.Bold)
-                     f.rtbTaban.Select(9, 7)
+                     f.rtbTaban.Select(9, 6)
                      Assert.False(f.rtbTaban.SelectionFont.Bold)
                      f.ColorDialog1.Color = Drawing.Color.Red
                  End Sub)
@@ -170,7 +175,7 @@ Partial Public Class EditorTestleri
                      Assert.Equal(Drawing.Color.Black.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
                  End Sub)
 
-        ' Dosyadan resim: seçilen dosyanın resmi panoya alınıp soru kutusuna yapıştırılır.
+        ' Dosyadan resim: seçilen dosyanın resmi soru kutusuna girer.
         Dim png As String = Path.Combine(Path.GetTempPath(), "resim.png")
         Using b As New Drawing.Bitmap(30, 20)
             b.Save(png, Drawing.Imaging.ImageFormat.Png)
@@ -178,6 +183,7 @@ Partial Public Class EditorTestleri
         ArayüzdeBaşlat(Sub()
                            Clipboard.Clear()
                            f.ActiveControl = f.rtbTaban
+                           f.rtbTaban.Select(15, 0)
                            Ana().bresimDosyadan.PerformClick()
                        End Sub)
         Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(d) d.GetType().Name = "DialogForm" AndAlso d.Visible), "resim dosyası penceresi")
@@ -186,7 +192,26 @@ Partial Public Class EditorTestleri
                                                   Return CType(d.GetType().GetFields(Gizli).First(Function(a) GetType(CommonDialog).IsAssignableFrom(a.FieldType)).GetValue(d), FileDialog)
                                               End Function)
         DosyaSeç(pencere, png)
-        Bekle(Function() Clipboard.ContainsImage(), "resim panoda")
+        Bekle(Function() Arayüzden(Function() f.rtbTaban.TextLength > 15), "resim soruya girer")
+
+        ' Kaydedilen soruda kalın, kırmızı ve resim kalır.
+        Arayüzde(Sub()
+                     f.cmbSoruTipi.SelectedIndex = 0
+                     f.txt1.Text = "cevap"
+                     f.btnTamam.PerformClick()
+                 End Sub)
+        Dim soru As String = Text.Encoding.ASCII.GetString(CType(Satırlar("SELECT Soru2 FROM sorular").Rows(0)("Soru2"), Byte()))
+        Assert.Contains("\pict\pngblip\picw30\pich20", soru)
+        Arayüzde(Sub()
+                     Using r As New RichTextBox
+                         r.Rtf = soru
+                         r.Select(r.Text.IndexOf("Kalın"), 5)
+                         Assert.True(r.SelectionFont.Bold)
+                         r.Select(r.Text.IndexOf("renkli"), 6)
+                         Assert.False(r.SelectionFont.Bold)
+                         Assert.Equal(Drawing.Color.Red.ToArgb(), r.SelectionColor.ToArgb())
+                     End Using
+                 End Sub)
     End Sub
 
     <Fact>
@@ -209,8 +234,8 @@ Partial Public Class EditorTestleri
                      formül.Controls(0).Text = "x^2 + 1"
                      f.btnÇiz.PerformClick()
                      Assert.True(f.picMat.Image.Width > 20)
-                     Assert.True(Clipboard.ContainsImage())
                  End Sub)
+        Assert.Contains("\pict\pngblip\picw" & Arayüzden(Function() f.picMat.Image.Width), KaydedilecekRtf(f, f.rtbTaban))
 
         ' Kurulu olmayan program: "bulunamadı" yolu; kurulu olan (stubs'taki Graph.exe) başlatılır.
         Arayüzde(Sub()
@@ -223,14 +248,15 @@ Partial Public Class EditorTestleri
         Assert.Contains("Graph.exe", File.ReadAllText(kayıt))
         Assert.NotNull(AçıkForm("frmResimDikdörtgeni"))
 
-        ' Ekran görüntüsü: açık çerçevenin altındaki alan çekilip panoya alınır, çerçeve kapanır.
+        ' Ekran görüntüsü: açık çerçevenin altındaki alan çekilip soruya girer, çerçeve kapanır.
         Arayüzde(Sub()
                      Clipboard.Clear()
+                     f.rtbTaban.Clear()
                      f.ActiveControl = f.rtbTaban
                      Ana().bresimCek.PerformClick()
                  End Sub)
         Bekle(Function() AçıkForm("frmResimDikdörtgeni") Is Nothing, "çerçeve kapanır")
-        Assert.True(Arayüzden(Function() Clipboard.ContainsImage()))
+        Assert.Contains("\pict\pngblip", KaydedilecekRtf(f, f.rtbTaban))
 
         ' ▸Siteler: adres açıcıya gider.
         Dim adresler As String = "/usr/share/Talvolix/MelriVel/acilan-adresler.txt"
