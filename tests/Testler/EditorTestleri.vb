@@ -60,7 +60,7 @@ Partial Public Class EditorTestleri
 #End Region
 
     <Fact>
-    Public Sub PdfTaranırİkiSoruŞıklarıVeCevaplarıylaKitabaGirer()
+    Public Sub PdfİkiSayfasıDörtSoruŞıklarıVeCevaplarıylaKitabaGirer()
         ProgramOturumu.Çalıştır(GetType(EditorTestleri), NameOf(PdfTara), True)
     End Sub
 
@@ -70,23 +70,27 @@ Partial Public Class EditorTestleri
         Dim pdf As String = Path.Combine(Path.GetTempPath(), "tarama.pdf")
         Dim yapıcı As New PdfDocumentBuilder()
         Dim yazı As PdfDocumentBuilder.AddedFont = yapıcı.AddStandard14Font(Standard14Font.Helvetica)
-        Dim sayfa As PdfPageBuilder = yapıcı.AddPage(PageSize.A4)
-        Dim y As Double = 780
-        For Each satır As String In {"1. Baskent neresidir?", "A) Ankara", "B) Izmir", "C) Bursa",
-                                      "2. Hangisi bir renktir?", "A) Masa", "B) Mavi", "C) Kalem"}
-            sayfa.AddText(satır, 12, New PdfPoint(50, y), yazı)
-            y -= 20
+        For Each sayfaSatırları As String() In {New String() {"1. Baskent neresidir?", "A) Ankara", "B) Izmir", "C) Bursa",
+                                                                "2. Hangisi bir renktir?", "A) Masa", "B) Mavi", "C) Kalem"},
+                                                 New String() {"3. Hangisi bir sayidir?", "A) Bes", "B) Ev", "C) Yol",
+                                                                "4. Hangisi bir meyvedir?", "A) Kapi", "B) Cam", "C) Elma"}}
+            Dim sayfa As PdfPageBuilder = yapıcı.AddPage(PageSize.A4)
+            Dim y As Double = 780
+            For Each satır As String In sayfaSatırları
+                sayfa.AddText(satır, 12, New PdfPoint(50, y), yazı)
+                y -= 20
+            Next
         Next
-        yapıcı.AddPage(PageSize.A4).AddText("1. A   2. B", 12, New PdfPoint(50, 780), yazı)
+        yapıcı.AddPage(PageSize.A4).AddText("1. A   2. B   3. A   4. C", 12, New PdfPoint(50, 780), yazı)
         File.WriteAllBytes(pdf, yapıcı.Build())
 
         ArayüzdeBaşlat(Sub() Ana().mKitapTara.PerformClick())
         DosyaSeç(Arayüzden(Function() Ana().dlgKitap), pdf)
         Dim ayar As frmPdfDocKitaptanSoruAl2 = CType(PencereBekle("frmPdfDocKitaptanSoruAl2"), frmPdfDocKitaptanSoruAl2)
         Arayüzde(Sub()
-                     Assert.Equal(2, TarananKitap.SayfaNoMax)
-                     ayar.nmSayfaSon.Value = 1
-                     ayar.nmSoruSon.Value = 2
+                     Assert.Equal(3, TarananKitap.SayfaNoMax)
+                     ayar.nmSayfaSon.Value = 2
+                     ayar.nmSoruSon.Value = 4
                      ayar.nmSecenekSayisi.Value = 3
                      ayar.rbOtomatik.Checked = True
                      ayar.chkCevap.Checked = True
@@ -94,15 +98,17 @@ Partial Public Class EditorTestleri
                      ayar.btnTamam.PerformClick()
                  End Sub)
         Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
-        Bekle(Function() db.SoruSayısı >= 2, "iki soru eklenir", 60)
+        Bekle(Function() db.SoruSayısı >= 4, "dört soru eklenir", 60)
         Dim sorular As DataTable = Satırlar("SELECT Soru, A, B, C, TipDogruCevap FROM sorular ORDER BY Yer")
-        Assert.Equal(2, sorular.Rows.Count)
+        Assert.Equal(4, sorular.Rows.Count)
         Assert.Equal("Baskent neresidir?", Düz(sorular.Rows(0)("Soru")))
         Assert.Equal({"Ankara", "Izmir", "Bursa"}, {Düz(sorular.Rows(0)("A")), Düz(sorular.Rows(0)("B")), Düz(sorular.Rows(0)("C"))})
         Assert.Equal("Hangisi bir renktir?", Düz(sorular.Rows(1)("Soru")))
         Assert.Equal({"Masa", "Mavi", "Kalem"}, {Düz(sorular.Rows(1)("A")), Düz(sorular.Rows(1)("B")), Düz(sorular.Rows(1)("C"))})
         Assert.Equal(1, CInt(sorular.Rows(0)("TipDogruCevap")))
         Assert.Equal(2, CInt(sorular.Rows(1)("TipDogruCevap")))
+        Assert.Equal({"Hangisi bir meyvedir?", "Kapi", "Cam", "Elma"}, {Düz(sorular.Rows(3)("Soru")), Düz(sorular.Rows(3)("A")), Düz(sorular.Rows(3)("B")), Düz(sorular.Rows(3)("C"))})
+        Assert.Equal({1, 3}, {CInt(sorular.Rows(2)("TipDogruCevap")), CInt(sorular.Rows(3)("TipDogruCevap"))})
     End Sub
 End Class
 
