@@ -42,17 +42,13 @@ Public Class FiltreTestleri
         Bekle(Function() Not Filtre().FKitap.Aktif AndAlso db.SoruSayısı = 6, "süzgeç kalkar")
     End Sub
 
-    Private Shared Sub Tıkla(ByVal denetim As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(denetim, New Object() {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Tuş(ByVal kutu As Control, ByVal tuş As Keys)
         Arayüzde(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kutu, New Object() {New KeyEventArgs(tuş)}))
     End Sub
 
     ''' <summary>Altı soruluk kitabı açar ve Komutlar▸Ara ile paneli gösterir.</summary>
     Private Shared Sub AltıSoruylaAç(ByVal ad As String)
-        Açılış()
+        AçılışıBekle()
         GenelEtiketOluştur("sınav")
         KitapHazırla(ad, {}, {Soru("ışığın hızı", "Genel", 2, 9, 0, "§sınav§"), Soru("sesin hızı", "Genel", 2, 10, 4),
                               Soru("kütle çekimi", "Genel", 0, 9, 1, "§sınav§"), Soru("hız ve ivme", "Genel", 2, 9, 0),
@@ -171,7 +167,7 @@ Public Class FiltreTestleri
                      Filtre().chkCoktanSecmeliCokDogru.Checked = False
                  End Sub)
         ArayüzdeBaşlat(Sub() Filtre().btnTamam.PerformClick())
-        Assert.Equal("Cevap tipi seçilmemiş...", İletiyiYanıtla("OK"))
+        Assert.Equal("Cevap tipi seçilmemiş...", MesajıKapat())
         SüzgeçKalkar()
     End Sub
 
@@ -188,7 +184,7 @@ Public Class FiltreTestleri
         Assert.Equal("sesin hızı,basınç", Gösterilenler())
         Yalnız("chkSinif", 15)
         ArayüzdeBaşlat(Sub() Filtre().btnTamam.PerformClick())
-        Assert.Equal("Sınıf tipi seçilmemiş...", İletiyiYanıtla("OK"))
+        Assert.Equal("Sınıf tipi seçilmemiş...", MesajıKapat())
         SüzgeçKalkar()
 
         Yalnız("chkSinif", 15, Enumerable.Range(1, 15).ToArray())
@@ -197,7 +193,7 @@ Public Class FiltreTestleri
         Assert.Equal("kütle çekimi,basınç", Gösterilenler())
         Yalnız("chkZorluk", 5)
         ArayüzdeBaşlat(Sub() Filtre().btnTamam.PerformClick())
-        Assert.Equal("Zorluk tipi seçilmemiş...", İletiyiYanıtla("OK"))
+        Assert.Equal("Zorluk tipi seçilmemiş...", MesajıKapat())
         SüzgeçKalkar()
     End Sub
 
@@ -273,7 +269,7 @@ Public Class FiltreTestleri
 
     ' Test açıkken panel yalnız cevap durumunu gösterir; iki soru cevaplanıp süzülür.
     Private Shared Sub CevapDurumu()
-        Açılış()
+        AçılışıBekle()
         KitapHazırla("cevapdurumu", {}, {Soru("s1", "Genel", cevapTipi:=4, a:="x"), Soru("s2", "Genel", cevapTipi:=4, a:="x"),
                                          Soru("s3", "Genel", cevapTipi:=4, a:="x"), Soru("s4", "Genel", cevapTipi:=4, a:="x")})
         KitabıAç()

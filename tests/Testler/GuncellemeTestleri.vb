@@ -19,10 +19,10 @@ Public Class GuncellemeTestleri
         OkurKopyası("book_deneme", "okur")
         OkurKopyası("book_deneme", "okur2")
         Kapak("book_okur")
-        KitabıAç()
+        KapaktanAç()
         SoruEkle("Okurun sorusu")
         Kapak("book_deneme")
-        KitabıAç()
+        KapaktanAç()
         SoruEkle("Birinci yeni soru")
         SoruEkle("İkinci yeni soru")
 
@@ -155,25 +155,11 @@ Public Class GuncellemeTestleri
         Return Directory.GetDirectories(gün).Single()
     End Function
 
-    Private Shared Function Sorgula(ByVal cümle As String) As Object
-        Return Arayüzden(Function() New MySql.Data.MySqlClient.MySqlCommand(cümle, z_mdlDegiskenler.Bağlantı).ExecuteScalar())
-    End Function
-
     ''' <summary>Kitap▸Güncelleme▸Yazarın yeni sorularını indir (frmGuncellemePaketiEkle).</summary>
     Private Shared Function İndir() As frmGuncellemePaketiEkle
         ArayüzdeBaşlat(Sub() Ana().mGuncelleme.PerformClick())
         Return Form(Of frmGuncellemePaketiEkle)("frmGuncellemePaketiEkle")
     End Function
-
-    ''' <summary>Açık dosya penceresine (Mono'nun FileDialog formu) yolu yazar ve Aç/Kaydet'e basar.</summary>
-    Private Shared Sub DosyaSeç(ByVal pencere As Func(Of FileDialog), ByVal yol As String)
-        Dim gizli As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible), "dosya penceresi")
-        Arayüzde(Sub()
-                     CType(GetType(FileDialog).GetField("fileNameComboBox", gizli).GetValue(pencere()), ComboBox).Text = yol
-                     CType(GetType(FileDialog).GetField("openSaveButton", gizli).GetValue(pencere()), Button).PerformClick()
-                 End Sub)
-    End Sub
 
     Private Shared Function Form(Of T As Form)(ByVal ad As String) As T
         Return CType(PencereBekle(ad), T)
@@ -181,13 +167,7 @@ Public Class GuncellemeTestleri
 
     ''' <summary>Kitap▸Yeni (frmKitapOlustur), sonra kapaktan Özellikler (frmOzellikKitap): FTP alanları ve değiştirme şifresi.</summary>
     Private Shared Sub YazarKitabı(ByVal ad As String)
-        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
-        Dim oluştur As frmKitapOlustur = Form(Of frmKitapOlustur)("frmKitapOlustur")
-        Arayüzde(Sub()
-                     oluştur.txtAd.Text = ad
-                     oluştur.btnTamam.PerformClick()
-                 End Sub)
-        PencereBekle("frmKapak")
+        YeniKitapOluştur(ad)
         ArayüzdeBaşlat(Sub() Ana().btnCubukÖzellikler.PerformClick())
         Dim özellik As frmOzellikKitap = Form(Of frmOzellikKitap)("frmOzellikKitap")
         Arayüzde(Sub()
@@ -210,12 +190,6 @@ Public Class GuncellemeTestleri
                      Assert.True(Dump(kaynak, dosya, enmDosyaTipi.Kitap, False))
                      Assert.True(Restore(SıkıştırılmışDosyayıAçVeYolunuGetir(dosya, enmDosyaTipi.Kitap), "book_" & ad, enmDosyaTipi.Kitap))
                  End Sub)
-    End Sub
-
-    Private Shared Sub KitabıAç()
-        PencereBekle("frmKapak")
-        Arayüzde(Sub() MelriVel.My.MyProject.Forms.frmKapak.TestVeKitapAcmaBotonu())
-        Bekle(Function() Kitap.Açık AndAlso MelriVel.My.MyProject.Forms.Form1.Visible, "kitap açılır")
     End Sub
 
     ''' <summary>Açık kitap kapanır (Kitap▸Kapat), verilen kitabın kapağı gösterilir (Kitap▸Seç gibi).</summary>

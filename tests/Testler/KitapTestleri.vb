@@ -9,30 +9,6 @@ Public Class KitapTestleri
 #Region "Yardımcılar"
     Private Const Gizli As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ''' <summary>Mono'nun MsgBox penceresi (MessageBoxForm).</summary>
-    Private Shared Function MesajKutusu() As Form
-        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
-    End Function
-
-    ''' <summary>Açılan MsgBox'ı bekler, metnini döner ve verilen sonuçla kapatır.</summary>
-    Private Shared Function MesajıKapat(Optional ByVal sonuç As DialogResult = DialogResult.OK) As String
-        Bekle(Function() MesajKutusu() IsNot Nothing, "mesaj kutusu")
-        Dim metin As String = Arayüzden(Function()
-                                            Dim kutu As Form = MesajKutusu()
-                                            kutu.DialogResult = sonuç
-                                            Return CStr(kutu.GetType().GetField("msgbox_text", Gizli).GetValue(kutu))
-                                        End Function)
-        ' Kutunun döngüsü bir ileti daha işleyip biter; sonraki iletiler MsgBox'ı açan işin bitiminden sonra gelir.
-        Arayüzde(Sub() Return)
-        Arayüzde(Sub() Return)
-        Return metin
-    End Function
-
-    ''' <summary>Denetimin Click olayını fareyle tıklanmış gibi doğurur.</summary>
-    Private Shared Sub Tıkla(ByVal denetim As Control)
-        GetType(Control).GetMethod("OnClick", Gizli).Invoke(denetim, New Object() {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Boş bir kitap (book_ad) ve sırayla numaralı sayıda soru.</summary>
     Private Shared Sub KitapHazırla(ByVal ad As String, ByVal soruSayısı As Integer)
         Arayüzde(Sub()
@@ -72,18 +48,6 @@ Public Class KitapTestleri
         Arayüzde(Sub() GetType(Control).GetMethod("OnPreviewKeyDown", Gizli).Invoke(Ana().btnFocus, New Object() {New PreviewKeyDownEventArgs(tuş)}))
     End Sub
 
-    ''' <summary>Açık dosya penceresine (Mono'nun FileDialog formu) yolu yazar ve Aç/Kaydet'e basar.</summary>
-    Private Shared Sub DosyaSeç(ByVal pencere As Func(Of FileDialog), ByVal yol As String)
-        Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible), "dosya penceresi")
-        Arayüzde(Sub()
-                     CType(GetType(FileDialog).GetField("fileNameComboBox", Gizli).GetValue(pencere()), ComboBox).Text = yol
-                     CType(GetType(FileDialog).GetField("openSaveButton", Gizli).GetValue(pencere()), Button).PerformClick()
-                 End Sub)
-    End Sub
-
-    Private Shared Function Sorgula(ByVal cümle As String) As Object
-        Return Arayüzden(Function() New MySql.Data.MySqlClient.MySqlCommand(cümle, z_mdlDegiskenler.Bağlantı).ExecuteScalar())
-    End Function
 #End Region
 
     <Fact>

@@ -91,6 +91,8 @@ Public Module ProgramTarafı
         iş.SetApartmentState(ApartmentState.STA)
         iş.Start()
         hazır.WaitOne()
+        ' Programın Startup'ı (MyApplication_Startup): Mono düzeltmeleri Idle'a bağlanır.
+        Arayüzde(Sub() GetType(MelriVel.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New MelriVel.My.MyApplication(), {Nothing, Nothing}))
         ArayüzdeBaşlat(Sub() Ana().Show())
     End Sub
 

@@ -4,23 +4,6 @@ Imports MelriVel
 ''' gönder (18), sepet (25), yeni soru varsayılanları (35), editörün ekleri (58), soru taslağı UC_SoruTaslak (59).</summary>
 Public Class SoruTestleri
 
-    ''' <summary>Kitap▸Yeni Kitap Oluştur (frmKitapOlustur) ile boş kitap, kapaktan AÇ.</summary>
-    Friend Shared Sub YeniKitapAç(ByVal ad As String)
-        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
-        Dim oluştur As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
-        Arayüzde(Sub()
-                     oluştur.txtAd.Text = ad
-                     oluştur.btnTamam.PerformClick()
-                 End Sub)
-        KapaktanAç()
-    End Sub
-
-    Friend Shared Sub KapaktanAç()
-        PencereBekle("frmKapak")
-        Arayüzde(Sub() MelriVel.My.MyProject.Forms.frmKapak.TestVeKitapAcmaBotonu())
-        Bekle(Function() Kitap.Açık AndAlso Sayfa().Visible, "kitap açılır")
-    End Sub
-
     ''' <summary>Sayfa penceresi; varsayılan örnekler iş parçacığına bağlı olduğundan arayüzde alınır.</summary>
     Friend Shared Function Sayfa() As Form1
         Return Arayüzden(Function() MelriVel.My.MyProject.Forms.Form1)
@@ -31,24 +14,6 @@ Public Class SoruTestleri
         Dim f As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
         Threading.Thread.Sleep(300)
         Return f
-    End Function
-
-    ''' <summary>Kullanıcının tıklaması: denetimin Click olayı.</summary>
-    Friend Shared Sub Tıkla(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Açık ileti kutusunu (MsgBox) verilen düğmeyle kapatır, metnini döner.</summary>
-    Friend Shared Function İletiyiYanıtla(ByVal yanıt As DialogResult) As String
-        Bekle(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name.Contains("MessageBox")), "ileti kutusu")
-        Return Arayüzden(Function()
-                             Dim kutu As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType.Name.Contains("MessageBox"))
-                             ' Mono'nun ileti kutusu metni kendi alanında tutup kendisi çizer.
-                             Dim metin As String = String.Join(" ", kutu.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                                 Where(Function(a) a.FieldType Is GetType(String)).Select(Function(a) CStr(a.GetValue(kutu))))
-                             kutu.DialogResult = yanıt
-                             Return metin
-                         End Function)
     End Function
 
     ''' <summary>Taslaktaki kutunun yazısı (Mono'nun RTF okuyucusu sona satır ve boş karakter bırakır).</summary>
@@ -65,7 +30,8 @@ Public Class SoruTestleri
     ''' sepeti açıp gör, bir soru sil.</summary>
     Private Shared Sub YeniKullanıcı()
         AçılışıBekle()
-        YeniKitapAç("deneme")
+        YeniKitapOluştur("deneme")
+        KapaktanAç()
         Dim F1 As Form1 = Sayfa()
         Dim f As frmEkleSoru = EkleFormu()
         Arayüzde(Sub()
@@ -132,7 +98,7 @@ Public Class SoruTestleri
                      Tıkla(F1.SoruTaslak1.rtbTaban)
                  End Sub)
         ArayüzdeBaşlat(Sub() Ana().mSeciliSoruSil.PerformClick())
-        İletiyiYanıtla(DialogResult.Yes)
+        MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 0, "sepetteki soru silinir")
         Assert.False(Arayüzden(Function() F1.SoruTaslak1.Visible))
     End Sub
@@ -171,7 +137,8 @@ Public Class SoruTestleri
                      v.listEtiket.SetItemChecked(0, True)
                      v.btnTamam.PerformClick()
                  End Sub)
-        YeniKitapAç("ayrinti")
+        YeniKitapOluştur("ayrinti")
+        KapaktanAç()
         Dim F1 As Form1 = Sayfa()
         Dim f As frmEkleSoru = EkleFormu()
         Arayüzde(Sub()
@@ -302,7 +269,8 @@ Public Class SoruTestleri
                      Assert.Equal(1, Gonder.SuruklemeTipi)
                      Ana().mKitapKapat.PerformClick()
                  End Sub)
-        YeniKitapAç("kaynak")
+        YeniKitapOluştur("kaynak")
+        KapaktanAç()
         Dim F1 As Form1 = Sayfa()
         Dim f As frmEkleSoru = EkleFormu()
         Arayüzde(Sub()
@@ -345,7 +313,7 @@ Public Class SoruTestleri
                      SağTık(F1.SoruTaslak1, F1.SoruTaslak1.AltSoruSepeti)
                  End Sub)
         ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak1, F1.SoruTaslak1.AltSoruSepeti))
-        Assert.Contains("zaten var", İletiyiYanıtla(DialogResult.No))
+        Assert.Contains("zaten var", MesajıKapat(DialogResult.No))
         Arayüzde(Sub()
                      Ana().mKitapKapat.PerformClick()
                      Ana().btnCubukSoruSepeti.PerformClick()
@@ -356,7 +324,7 @@ Public Class SoruTestleri
                      Assert.Equal("Birinci", Metin(F1.SoruTaslak1.rtbTaban))
                  End Sub)
         ArayüzdeBaşlat(Sub() Ana().mSepetBosalt.PerformClick())
-        İletiyiYanıtla(DialogResult.Yes)
+        MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 0, "sepet boşalır")
         Arayüzde(Sub()
                      Assert.Equal(1, db.AltkonuSayısı)
@@ -378,7 +346,8 @@ Public Class SoruTestleri
                      GenelEtiketEkle("Tarih")
                      GenelEtiketleriYukle()
                  End Sub)
-        YeniKitapAç("sagtik")
+        YeniKitapOluştur("sagtik")
+        KapaktanAç()
         Dim F1 As Form1 = Sayfa()
         Dim f As frmEkleSoru = EkleFormu()
         ' Boş soru ve işaretlenmemiş doğru cevap eklenmez.
@@ -386,7 +355,7 @@ Public Class SoruTestleri
                            f.rtbTaban.Text = ""
                            f.btnTamam.PerformClick()
                        End Sub)
-        Assert.Contains("Boş soru giremezsiniz", İletiyiYanıtla(DialogResult.OK))
+        Assert.Contains("Boş soru giremezsiniz", MesajıKapat(DialogResult.OK))
         ArayüzdeBaşlat(Sub()
                            f.cmbSoruTipi.SelectedIndex = 2
                            f.rtbTaban.Text = "Doğrusu işaretlenmemiş"
@@ -428,9 +397,9 @@ Public Class SoruTestleri
                  End Sub)
         ' Çoğalt sorar: Hayır'da değişmez, Evet'te soru çoğalır.
         ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuCogalt))
-        İletiyiYanıtla(DialogResult.No)
+        MesajıKapat(DialogResult.No)
         ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuCogalt))
-        İletiyiYanıtla(DialogResult.Yes)
+        MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 3, "soru çoğalır")
         ' Düzenle taslaktaki soruyu açar.
         ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak4, F1.SoruTaslak4.tsMenuDuzenle))
@@ -450,7 +419,7 @@ Public Class SoruTestleri
                  End Sub)
         ' Sil sorar; Evet'te soru silinir.
         ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak1, F1.SoruTaslak1.tsMenuSil))
-        İletiyiYanıtla(DialogResult.Yes)
+        MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 2, "soru silinir")
         Assert.Equal("Klasik", Arayüzden(Function() Metin(F1.SoruTaslak1.rtbTaban)))
     End Sub

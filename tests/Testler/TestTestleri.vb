@@ -31,7 +31,7 @@ Public Class TestTestleri
                          Assert.Equal("Ad Soyad (*) ", kapak.LblKull1.Text)
                      End Sub)
             ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
-            Assert.Equal("Ad Soyad alanına bilgi girin.", Mesaj())
+            Assert.Equal("Ad Soyad alanına bilgi girin.", MesajıKapat())
             Assert.True(Test.KapakAçık, "kapak açık kalır")
             Assert.False(Test.Açık)
 
@@ -141,7 +141,7 @@ Public Class TestTestleri
             TestiBitir()
             Dim dosya As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ayse.hzc")
             ArayüzdeBaşlat(Sub() Ana().btnCubukCevapKaydet.PerformClick())
-            DosyaSeç(Function(t) t.SaveDlg, dosya)
+            DosyaSeç(Function() Ana().SaveDlg, dosya)
             Bekle(Function() File.Exists(dosya) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmGeciciMesaj" AndAlso f.Visible), "cevap dosyası")
             Assert.Equal("7z", Text.Encoding.ASCII.GetString(File.ReadAllBytes(dosya), 0, 2))
             Arayüzde(Sub() CType(AçıkForm("frmIstatistikRapor"), frmIstatistikRapor).btnKapat.PerformClick())
@@ -243,7 +243,7 @@ Public Class TestTestleri
             Arayüzde(Sub() kapak.txtKull1.Text = "Ayşe")
             Arayüzde(Sub() kapak.txtSifre.Text = "1234")
             ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
-            Assert.Contains("tarihinde çözülmüştür", Mesaj())
+            Assert.Contains("tarihinde çözülmüştür", MesajıKapat())
             Assert.False(Test.Açık)
         Finally
             posta.Kill()
@@ -277,7 +277,7 @@ Public Class TestTestleri
             Dim hst As String = DışarıyaKaydet("eklenecek.hst")
 
             ArayüzdeBaşlat(Sub() Ana().mTestEkle.PerformClick())
-            DosyaSeç(Function(t) t.dlgKitap, hst)
+            DosyaSeç(Function() Ana().dlgKitap, hst)
             Dim ekle As frmDosyaAdiGetir = CType(PencereBekle("frmDosyaAdiGetir"), frmDosyaAdiGetir)
             Arayüzde(Sub()
                          Assert.Equal("eklenecek", ekle.txtAd.Text)
@@ -416,15 +416,9 @@ Public Class TestTestleri
                          Kitap.KapakGoster()
                      End Sub)
         Else
-            ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
-            Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
-            Arayüzde(Sub()
-                         yeni.txtAd.Text = KitapAdı
-                         yeni.btnTamam.PerformClick()
-                     End Sub)
+            YeniKitapOluştur(KitapAdı)
         End If
-        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
-        Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
+        KapaktanAç()
         For i As Integer = db.SoruSayısı + 1 To 4
             Dim no As Integer = i
             ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
@@ -482,12 +476,6 @@ Public Class TestTestleri
         Next
     End Sub
 
-    ''' <summary>Test▸Oluştur: açık kitaptan test kapağı.</summary>
-    Private Shared Function TestKapağı() As frmKapak
-        Arayüzde(Sub() Ana().mTestOluştur.PerformClick())
-        Return CType(PencereBekle("frmKapak"), frmKapak)
-    End Function
-
     Private Shared Sub TestiAç(ByVal kapak As frmKapak, ByVal ad As String, Optional ByVal şifre As String = "")
         Arayüzde(Sub()
                      kapak.txtKull1.Text = ad
@@ -501,7 +489,7 @@ Public Class TestTestleri
     Private Shared Function DışarıyaKaydet(ByVal ad As String) As String
         Dim yol As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, ad)
         ArayüzdeBaşlat(Sub() Ana().btnCubukTestKaydetDisariya.PerformClick())
-        DosyaSeç(Function(t) t.SaveDlg, yol)
+        DosyaSeç(Function() Ana().SaveDlg, yol)
         Bekle(Function() File.Exists(yol) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal), "test kaydedilir")
         Thread.Sleep(500)
         Return yol
@@ -510,7 +498,7 @@ Public Class TestTestleri
     ''' <summary>Test▸Aç▸Gözat: dosyayı eklemeden açar, kapağını döndürür.</summary>
     Private Shared Function DosyadanAç(ByVal yol As String) As frmKapak
         ArayüzdeBaşlat(Sub() Ana().mTestAcDisaridan.PerformClick())
-        DosyaSeç(Function(t) t.dlgKitap, yol)
+        DosyaSeç(Function() Ana().dlgKitap, yol)
         Bekle(Function() Test.KapakAçık AndAlso Test.DisaridanAcildi AndAlso AçıkForm("frmKapak") IsNot Nothing, "dışarıdan test kapağı")
         Thread.Sleep(500)
         Return CType(PencereBekle("frmKapak"), frmKapak)
@@ -535,30 +523,4 @@ Public Class TestTestleri
         Next
     End Sub
 
-    ''' <summary>Programın açtığı dosya penceresine (Mono'nun FileDialog formu) adı yazıp onaylar.</summary>
-    Private Shared Sub DosyaSeç(ByVal hangisi As Func(Of frmTaban, FileDialog), ByVal yol As String)
-        Dim pencere As FileDialog = Arayüzden(Function() hangisi(Ana()))
-        Dim tip As Type = GetType(FileDialog)
-        Dim bayrak As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        Bekle(Function()
-                  Dim f As Form = CType(GetType(CommonDialog).GetField("form", bayrak).GetValue(pencere), Form)
-                  Return f IsNot Nothing AndAlso f.Visible
-              End Function, "dosya penceresi")
-        Thread.Sleep(300)
-        Arayüzde(Sub()
-                     CType(tip.GetField("fileNameComboBox", bayrak).GetValue(pencere), ComboBox).Text = yol
-                     CType(tip.GetField("openSaveButton", bayrak).GetValue(pencere), Button).PerformClick()
-                 End Sub)
-    End Sub
-
-    ''' <summary>Açılan mesaj kutusunun metnini döndürür ve kutuyu kapatır.</summary>
-    Private Shared Function Mesaj() As String
-        Bekle(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "MessageBoxForm"), "mesaj kutusu")
-        Return Arayüzden(Function()
-                             Dim kutu As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.GetType.Name = "MessageBoxForm")
-                             Dim metin As String = CStr(kutu.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(kutu))
-                             kutu.Close()
-                             Return metin
-                         End Function)
-    End Function
 End Class

@@ -11,7 +11,7 @@ Public Class TopluIslemTestleri
     ' Beş soru iki konuda; bir konu açılır; gösterilenler etiketlenir, işaretlenir, zorluğu 3 olur;
     ' hepsinden yeni kitap yapılır, hepsi sepete gider, kopyada hepsi silinir (önce Hayır, sonra Evet).
     Private Shared Sub YeniKullanıcıGibi()
-        Açılış()
+        AçılışıBekle()
         KitapHazırla("toplu", {"Cebir", "Geometri"},
                      {Soru("birinci", "Cebir"), Soru("ikinci", "Cebir"), Soru("üçüncü", "Cebir"), Soru("dördüncü", "Geometri"), Soru("beşinci", "Geometri")})
         KitabıAç("Cebir")
@@ -42,10 +42,10 @@ Public Class TopluIslemTestleri
         KitabıAç()
         Assert.Equal(3, Arayüzden(Function() db.SoruSayısı))
         ArayüzdeBaşlat(Sub() Ana().mTumSorulariSil.PerformClick())
-        İletiyiYanıtla("No")
+        MesajıKapat(DialogResult.No)
         Assert.Equal(3, Say("1"))
         ArayüzdeBaşlat(Sub() Ana().mTumSorulariSil.PerformClick())
-        İletiyiYanıtla("Yes")
+        MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 0, "kitap boşalır")
         Assert.Equal(0, Say("1"))
         Assert.Equal(5, Say("1", "book_toplu.Sorular"))
@@ -60,7 +60,7 @@ Public Class TopluIslemTestleri
     ' hedefine gidenler hedefin konusuna (Genel) düşer, hedefte kimliği olan soru yenilenir; aynı kitaba
     ' gönderme reddedilir.
     Private Shared Sub KitabaVeHedefe()
-        Açılış()
+        AçılışıBekle()
         KitapHazırla("hedef", {}, {})
         KitapHazırla("kaynak", {"Tarih"}, {Soru("bir", "Tarih"), Soru("iki", "Tarih"), Soru("üç", "Genel")})
         KitabıAç()
@@ -90,7 +90,7 @@ Public Class TopluIslemTestleri
     End Sub
 
     Private Shared Sub EtiketVeİşaretKaldır()
-        Açılış()
+        AçılışıBekle()
         KitapHazırla("etiket", {}, {Soru("bir", "Genel", etiket:="§ödev§sınav§"), Soru("iki", "Genel", etiket:="§sınav§"), Soru("üç", "Genel")})
         KitabıAç()
         GenelEtiketOluştur("sınav")
@@ -119,7 +119,7 @@ Public Class TopluIslemTestleri
 
     ' Konu seçilip süzgeç uygulanınca işaret, özellik ve silme yalnız gösterilen sorulara gider.
     Private Shared Sub KonudaSüzülen()
-        Açılış()
+        AçılışıBekle()
         KitapHazırla("suzulen", {"Cebir"}, {Soru("denklem bir", "Cebir"), Soru("denklem iki", "Cebir"), Soru("oran", "Cebir"), Soru("denklem üç", "Genel")})
         KitabıAç("Cebir")
         Arayüzde(Sub()
@@ -133,7 +133,7 @@ Public Class TopluIslemTestleri
         Assert.Equal(2, Say("TipOnemli > 0 AND TipSinif = 5"))
         Assert.Equal(2, Say("TipOnemli = 0 AND TipSinif <> 5"))
         ArayüzdeBaşlat(Sub() Ana().mTumSorulariSil.PerformClick())
-        İletiyiYanıtla("Yes")
+        MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 0, "gösterilenler silinir")
         Assert.Equal(2, Say("Soru IN ('oran', 'denklem üç')"))
         Assert.Equal(2, Say("1"))
@@ -145,7 +145,7 @@ Public Class TopluIslemTestleri
     End Sub
 
     Private Shared Sub Özellikler()
-        Açılış()
+        AçılışıBekle()
         KitapHazırla("ozellik", {"Fizik"}, {Soru("bir", "Genel"), Soru("iki", "Genel")})
         KitabıAç()
         ÖzellikDeğiştir(Arayüzden(Function() Ana().mDeğiştirAltKonu), Sub(f) f.cmbDeger.SelectedItem = "Fizik")
@@ -180,16 +180,6 @@ End Class
 ''' <summary>Testlerin kitabı programın yaptığı gibi kurulur: Kitap▸Yeni, Konu▸Yeni, soru ekleme (ClassSoru.Ekle).</summary>
 Friend Module KitapHazırlığı
 
-    ''' <summary>
-    ''' Açılışı bekler ve programın Startup'ını (MyApplication_Startup) çalıştırır: ProgramOturumu
-    ''' frmTaban'ı MyApplication'sız açar; kendini Dispose ile kapatan pencerelerin (ShowDialog) kapattığı
-    ''' formları Mono'da yeniden etkinleştiren Idle işi ancak orada bağlanır.
-    ''' </summary>
-    Public Sub Açılış()
-        AçılışıBekle()
-        Arayüzde(Sub() GetType(MelriVel.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New MelriVel.My.MyApplication(), {Nothing, Nothing}))
-    End Sub
-
     Public Function F1() As MelriVel.Form1
         Return MelriVel.My.MyProject.Forms.Form1
     End Function
@@ -208,13 +198,7 @@ Friend Module KitapHazırlığı
     ''' <summary>Kitap▸Yeni ile kitabı, Konu▸Yeni ile konularını oluşturur; soruları ClassSoru.Ekle ile ekler; kapak açık kalır.</summary>
     Public Sub KitapHazırla(ByVal ad As String, ByVal konular As String(), ByVal sorular As YeniSoru())
         If Arayüzden(Function() Kitap.KapakAçık Or Kitap.Açık) Then Arayüzde(Sub() Ana().mKitapKapat.PerformClick())
-        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
-        Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
-        Arayüzde(Sub()
-                     yeni.txtAd.Text = ad
-                     yeni.btnTamam.PerformClick()
-                 End Sub)
-        Bekle(Function() Kitap.KapakAçık AndAlso AçıkForm("frmKitapOlustur") Is Nothing, "kapak")
+        YeniKitapOluştur(ad)
         For Each konu As String In konular
             ArayüzdeBaşlat(Sub() Ana().menu2YeniKonu.PerformClick())
             Dim k As frmKonuIsleri = CType(PencereBekle("frmKonuIsleri"), frmKonuIsleri)
@@ -311,17 +295,6 @@ Friend Module KitapHazırlığı
                        End Sub)
         Bekle(Function() AçıkForm("frmKitapAc") Is Nothing, "kitap seçilir")
     End Sub
-
-    ''' <summary>Açık ileti kutusunda (MsgBox) verilen düğmeye basar; iletinin metnini döner.</summary>
-    Public Function İletiyiYanıtla(ByVal düğme As String) As String
-        Dim ileti As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
-        Bekle(Function() ileti() IsNot Nothing, "ileti kutusu")
-        Threading.Thread.Sleep(300)
-        Dim metin As String = Arayüzden(Function() CStr(ileti().GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ileti())))
-        Arayüzde(Sub() ileti().Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = düğme).PerformClick())
-        Bekle(Function() ileti() Is Nothing, "ileti kutusu kapanır")
-        Return metin
-    End Function
 
     Public Sub ÖzellikDeğiştir(ByVal menü As ToolStripMenuItem, ByVal doldur As Action(Of frmOzellikDegistir))
         ArayüzdeBaşlat(Sub() menü.PerformClick())

@@ -80,15 +80,8 @@ Public Module YazdirmaYardımcıları
     ''' "Soru metni n", seçenekleri "Seçenek na", "nb", "nc", doğru cevabı (n - 1) Mod 3 + 1 (A, B, C, A, ...), zorluğu n Mod 2 (Kolay, Çok Kolay, ...).
     ''' </summary>
     Public Sub KitapOluştur(ByVal ad As String, ByVal soruSayısı As Integer)
-        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
-        Dim oluştur As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
-        Arayüzde(Sub()
-                     oluştur.txtAd.Text = ad
-                     oluştur.btnTamam.PerformClick()
-                 End Sub)
-        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
-        Arayüzde(Sub() kapak.TestVeKitapAcmaBotonu())
-        Assert.True(Arayüzden(Function() Kitap.Açık))
+        YeniKitapOluştur(ad)
+        KapaktanAç()
         Arayüzde(Sub() Ana().btnCubukSoruEkle.PerformClick())
         Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
         For n As Integer = 1 To soruSayısı
@@ -126,32 +119,6 @@ Public Module YazdirmaYardımcıları
         Bekle(Function() Test.KapakAçık, "test kapağı")
         Return CType(PencereBekle("frmKapak"), frmKapak)
     End Function
-
-    ''' <summary>Açılan MsgBox'ı (Mono'nun MessageBoxForm'u) bekler, Tamam'la kapatır ve metnini döner.</summary>
-    Public Function MesajıKapat() As String
-        Dim kutu = Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
-        Bekle(Function() kutu() IsNot Nothing, "mesaj kutusu")
-        Return Arayüzden(Function()
-                             Dim açık As Form = kutu()
-                             açık.DialogResult = DialogResult.OK
-                             Return CStr(açık.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(açık))
-                         End Function)
-    End Function
-
-    ''' <summary>Programın açtığı dosya penceresine (Mono'nun FileDialog formu) yolu yazıp onaylar.</summary>
-    Public Sub DosyaSeç(ByVal pencere As Func(Of FileDialog), ByVal yol As String)
-        Dim bayrak As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        Dim dlg As FileDialog = Arayüzden(pencere)
-        Bekle(Function()
-                  Dim f As Form = CType(GetType(CommonDialog).GetField("form", bayrak).GetValue(dlg), Form)
-                  Return f IsNot Nothing AndAlso f.Visible
-              End Function, "dosya penceresi")
-        Threading.Thread.Sleep(300)
-        Arayüzde(Sub()
-                     CType(GetType(FileDialog).GetField("fileNameComboBox", bayrak).GetValue(dlg), ComboBox).Text = yol
-                     CType(GetType(FileDialog).GetField("openSaveButton", bayrak).GetValue(dlg), Button).PerformClick()
-                 End Sub)
-    End Sub
 
     Private Function Belgeler() As String()
         Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "Belge*.rtf")
