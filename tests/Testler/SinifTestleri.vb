@@ -165,8 +165,11 @@ Public Class SinifTestleri
         Return dosya
     End Function
 
-    ''' <summary>Öğrenci: sunucuya bağlanır, gelen testin kapağında adını yazar, Teste Başla ile test açılır.</summary>
-    Private Shared Sub ÖğrenciÇözer(ByVal no As Integer, ByVal ad As String)
+    ''' <summary>
+    ''' Öğrenci: sunucuya bağlanır, gelen testin kapağında adını yazar, Teste Başla ile test açılır; sorulara
+    ''' cevap verir, Testi Bitir ile raporu açılır (cevap dosyasını sunucu ister).
+    ''' </summary>
+    Private Shared Sub ÖğrenciÇözer(ByVal no As Integer, ByVal ad As String, ByVal ParamArray cevaplar() As String)
         AçılışıBekle()
         İşaretKoy("hazir" & no)
         Bekle(Function() Ana().lblBaglantiDurumu.Text = "SUNUCUYA BAĞLANDI", "sunucuya bağlanır: " & Arayüzden(Function() Ana().lblBaglantiDurumu.Text), 120)
@@ -177,20 +180,32 @@ Public Class SinifTestleri
         ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
         DurumlaBekle(Function() Test.Açık, "Teste Başla ile test açılır", 120, Function() kapak.lblAc.Text & " " & Test.KontrolVeri1 & " " & Görünenler())
         İşaretKoy("acik" & no)
+        ' Sorulara sırayla cevap verir ("" boş bırakır), ">" ile sonraki sayfaya geçer.
+        For q As Integer = 0 To cevaplar.Length - 1
+            Dim c As String = cevaplar(q), son As Boolean = (q = cevaplar.Length - 1), sayfa As Integer = q + 1
+            ' Test.Açık, Test.Aç'ın ilk sayfayı yüklemesinden önce True olur (arada DoEvents): sayfa beklenir.
+            Bekle(Function() db.GeçerliYaprak = sayfa AndAlso Not B.ProgramYükleniyor AndAlso MelriVel.My.MyProject.Forms.Form1.SoruTaslak1.Visible, "sayfa " & sayfa)
+            Arayüzde(Sub()
+                         Dim f As Form1 = MelriVel.My.MyProject.Forms.Form1
+                         If c <> "" Then f.SoruTaslak1.rbButonlar(" ABCDEFGH".IndexOf(c)).PerformClick()
+                         If Not son Then f.AltlikSol.btnSag.PerformClick()
+                     End Sub)
+        Next
+        PencereBekle("frmIstatistikRapor", 120) ' Testi Bitir
         İşaretBekle("bitti", 240)
     End Sub
 
     <Fact>
-    Public Sub ÖğretmenTestiDağıtırÖğrencilerAdınıYazıpBaşlar()
+    Public Sub ÖğretmenTestiDağıtırÖğrencilerÇözerCevaplarToplanır()
         SınıfıÇalıştır(NameOf(DağıtanÖğretmen), NameOf(ÖğrenciAyşe), NameOf(ÖğrenciMehmet))
     End Sub
 
     Private Shared Sub ÖğrenciAyşe()
-        ÖğrenciÇözer(1, "Ayşe")
+        ÖğrenciÇözer(1, "Ayşe", "B", "B", "")
     End Sub
 
     Private Shared Sub ÖğrenciMehmet()
-        ÖğrenciÇözer(2, "Mehmet")
+        ÖğrenciÇözer(2, "Mehmet", "A", "B", "B")
     End Sub
 
     Private Shared Sub DağıtanÖğretmen()
@@ -207,8 +222,21 @@ Public Class SinifTestleri
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestBaslat.PerformClick())
         İşaretBekle("acik1", 120)
         İşaretBekle("acik2", 120)
-        Assert.NotNull(Arayüzden(Function() Satır("Ayşe")))
-        Assert.NotNull(Arayüzden(Function() Satır("Mehmet")))
+        ' Her cevaptan sonra gelen "Netler|…" satırı: çözülen, boş, doğru, yanlış.
+        Dim netler = Function(ad As String) String.Join(" ", {"Cozulen", "Bos", "Dogru", "Yanlis"}.Select(Function(s) Durum(ad, s)))
+        DurumlaBekle(Function() netler("Ayşe") = "2 1 2 0" AndAlso netler("Mehmet") = "3 0 2 1", "netler", 120, Function() netler("Ayşe") & " / " & netler("Mehmet") & " " & CStr(GetType(ClassSunucu).GetField("GeçiciHataBulma", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Sunucu)))
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiBitir.PerformClick())
+        DurumlaBekle(Function() Durumlar().Count(Function(d) d = "BİTTİ") = 2, "iki öğrenci testi bitirir", 60, Function() String.Join(",", Durumlar()))
+        Dim htc As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "Desktop", "Sinif.htc")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukCevapKaydet.PerformClick())
+        DosyaPenceresi(Arayüzden(Function() Ana().SaveDlg), htc)
+        DurumlaBekle(Function() File.Exists(htc) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmGeciciMesaj" AndAlso f.Visible), "cevaplar toplanır", 120, Function() String.Join(",", Durumlar()) & " " & Sunucu.CevapDosyaları.Sayı & " " & Görünenler())
         İşaretKoy("bitti")
+        ' Sonuç analizinde .htc: her öğrencinin .hzc'si bir satır.
+        ArayüzdeBaşlat(Sub() UzantıyaGöreDosyaAç(htc))
+        Dim sonuçlar As frmTestSonucları = CType(PencereBekle("frmTestSonucları"), frmTestSonucları)
+        Bekle(Function() sonuçlar.DataGridView1.Rows.Count = 2, "iki öğrencinin satırı")
+        Assert.Equal({"Ayşe 2 0 1", "Mehmet 2 1 0"}, Arayüzden(Function() sonuçlar.DataGridView1.Rows.Cast(Of DataGridViewRow).
+                         Select(Function(r) String.Join(" ", {"Bilgi1", "Dogru", "Yanlis", "Bos"}.Select(Function(a) CStr(r.Cells(a).Value)))).OrderBy(Function(x) x).ToArray()))
     End Sub
 End Class
