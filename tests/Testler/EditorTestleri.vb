@@ -218,6 +218,18 @@ Partial Public Class EditorTestleri
                          Assert.Equal(Drawing.Color.Red.ToArgb(), r.SelectionColor.ToArgb())
                      End Using
                  End Sub)
+
+        ' Sayfada gösterilen soru resmi tutar; düzenlenip yeniden kaydedilen soru aynı kalır.
+        Arayüzde(Sub() f.btnIptal.PerformClick())
+        Assert.Contains("\pict\pngblip\picw30\pich20", KaydedilecekRtf(f, Arayüzden(Function() SoruTestleri.Sayfa().SoruTaslak1.rtbTaban)))
+        Dim d As frmEkleSoru = SoruTestleri.EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
+        Arayüzde(Sub()
+                     Assert.Equal("Değiştir", d.btnTamam.Text)
+                     d.txt1.Text = "yeni cevap"
+                     d.btnTamam.PerformClick()
+                 End Sub)
+        Assert.Equal("yeni cevap", Düz(Satırlar("SELECT A FROM sorular").Rows(0)("A")))
+        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Satırlar("SELECT Soru2 FROM sorular").Rows(0)("Soru2"), Byte())))
     End Sub
 
     <Fact>
