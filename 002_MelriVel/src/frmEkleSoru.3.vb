@@ -287,9 +287,12 @@ Partial Public Class frmEkleSoru
 
     ''' <summary>
     ''' The box's RTF as it reads back into the same text. Mono writes a letter above 255 (ı, ğ, ş,
-    ''' İ…) as \'131, which comes back as "1": each of them is written as \u305? instead, in the
-    ''' order of the text. Mono also reads the closing \par as one more line break (an empty box
-    ''' would come back holding it and count as a filled choice): it is left out.
+    ''' İ…) as \'131, which comes back as "1": each of them is written in the order of the text as
+    ''' \'fd of the Turkish code page (\ansicpg1254, whose Ð Ý Þ ð ý þ are written as \u253? and so
+    ''' on), or as \u8730? where that page lacks it (Mono reads a \u right after one letter that
+    ''' follows a format change, "\cf1 k\u305?", with that letter in the format before). Mono also
+    ''' reads the closing \par as one more line break (an empty box would come back holding it and
+    ''' count as a filled choice): it is left out.
     ''' Mono writes a picture as the letter "I" and reads only one \pict an RTF (a second one throws), at
     ''' the start of its line with a line break after it: the box's first picture is written at the end
     ''' of its line in place of that line's break, the others are left out (a box with none takes the
@@ -305,12 +308,14 @@ Partial Public Class frmEkleSoru
             Rtf = Rtf.Remove(Son.Index, If(Son.Value.StartsWith("}"), 0, Son.Length)).Insert(Son.Index, ResimRtf(Resim))
         End If
         Yer = 0
+        Dim Türkçe As System.Text.Encoding = System.Text.Encoding.GetEncoding(1254)
         For Each Harf As Char In Kutu.Text
-            If AscW(Harf) > 255 AndAlso Harf <> ChrW(&HFFFC) Then
+            If (AscW(Harf) > 255 OrElse "ÐÝÞðýþ".Contains(Harf)) AndAlso Harf <> ChrW(&HFFFC) Then
                 Dim Eski As String = "\'" & Hex(AscW(Harf))
                 Yer = Rtf.IndexOf(Eski, Yer, StringComparison.Ordinal)
                 If Yer < 0 Then Exit For
-                Rtf = Rtf.Remove(Yer, Eski.Length).Insert(Yer, "\u" & AscW(Harf) & "?")
+                Dim Kod As Byte = Türkçe.GetBytes({Harf})(0)
+                Rtf = Rtf.Remove(Yer, Eski.Length).Insert(Yer, If(Türkçe.GetChars({Kod})(0) = Harf, "\'" & LCase(Hex(Kod)), "\u" & AscW(Harf) & "?")).Replace("\ansicpg1252", "\ansicpg1254")
             End If
         Next
         Return System.Text.RegularExpressions.Regex.Replace(Rtf, "\\par(\s*\}\s*)$", "$1")

@@ -162,11 +162,11 @@ Partial Public Class EditorTestleri
     Private Shared Sub Biçimlendir()
         Dim f As frmEkleSoru = Düzenleyici("bicim")
         Arayüzde(Sub()
-                     f.rtbTaban.Text = "Kalın ve renkli"
+                     f.rtbTaban.Text = "Kalın ve kırmızı"
                      f.rtbTaban.Select(0, 5)
                      Ana().bKalın.PerformClick()
                      Assert.True(f.rtbTaban.SelectionFont.Bold)
-                     f.rtbTaban.Select(9, 6)
+                     f.rtbTaban.Select(9, 7)
                      Assert.False(f.rtbTaban.SelectionFont.Bold)
                      f.ColorDialog1.Color = Drawing.Color.Red
                  End Sub)
@@ -189,7 +189,7 @@ Partial Public Class EditorTestleri
         ArayüzdeBaşlat(Sub()
                            Clipboard.Clear()
                            f.ActiveControl = f.rtbTaban
-                           f.rtbTaban.Select(15, 0)
+                           f.rtbTaban.Select(16, 0)
                            Ana().bresimDosyadan.PerformClick()
                        End Sub)
         Bekle(Function() Application.OpenForms.Cast(Of Form)().Any(Function(d) d.GetType().Name = "DialogForm" AndAlso d.Visible), "resim dosyası penceresi")
@@ -198,7 +198,7 @@ Partial Public Class EditorTestleri
                                                   Return CType(d.GetType().GetFields(Gizli).First(Function(a) GetType(CommonDialog).IsAssignableFrom(a.FieldType)).GetValue(d), FileDialog)
                                               End Function)
         DosyaSeç(pencere, png)
-        Bekle(Function() Arayüzden(Function() f.rtbTaban.TextLength > 15), "resim soruya girer")
+        Bekle(Function() Arayüzden(Function() f.rtbTaban.TextLength > 16), "resim soruya girer")
 
         ' Kaydedilen soruda kalın, kırmızı ve resim kalır.
         Arayüzde(Sub()
@@ -213,23 +213,27 @@ Partial Public Class EditorTestleri
                          r.Rtf = soru
                          r.Select(r.Text.IndexOf("Kalın"), 5)
                          Assert.True(r.SelectionFont.Bold)
-                         r.Select(r.Text.IndexOf("renkli"), 6)
+                         r.Select(r.Text.IndexOf("kırmızı"), 7)
                          Assert.False(r.SelectionFont.Bold)
                          Assert.Equal(Drawing.Color.Red.ToArgb(), r.SelectionColor.ToArgb())
                      End Using
                  End Sub)
 
         ' Sayfada gösterilen soru resmi tutar; düzenlenip yeniden kaydedilen soru aynı kalır.
-        Arayüzde(Sub() f.btnIptal.PerformClick())
-        Assert.Contains("\pict\pngblip\picw30\pich20", KaydedilecekRtf(f, Arayüzden(Function() SoruTestleri.Sayfa().SoruTaslak1.rtbTaban)))
-        Dim d As frmEkleSoru = SoruTestleri.EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
+        Dim taslak As RichTextBox = Arayüzden(Function() SoruTestleri.Sayfa().SoruTaslak1.rtbTaban)
         Arayüzde(Sub()
-                     Assert.Equal("Değiştir", d.btnTamam.Text)
-                     d.txt1.Text = "yeni cevap"
-                     d.btnTamam.PerformClick()
+                     f.btnIptal.PerformClick()
+                     SoruTestleri.Tıkla(taslak)
                  End Sub)
-        Assert.Equal("yeni cevap", Düz(Satırlar("SELECT A FROM sorular").Rows(0)("A")))
-        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Satırlar("SELECT Soru2 FROM sorular").Rows(0)("Soru2"), Byte())))
+        Assert.Contains("\pict\pngblip\picw30\pich20", KaydedilecekRtf(f, taslak))
+        Dim düzenle As frmEkleSoru = SoruTestleri.EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
+        Arayüzde(Sub()
+                     Assert.Equal("Değiştir", düzenle.btnTamam.Text)
+                     düzenle.txt1.Text = "yeni cevap"
+                     düzenle.btnTamam.PerformClick()
+                 End Sub)
+        Assert.Equal("yeni cevap", Düz(Satırlar("SELECT KlasikCevap FROM sorular").Rows(0)("KlasikCevap")))
+        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Satırlar("SELECT Soru2 FROM sorular").Rows(0)("Soru2"), Byte())).TrimEnd(ChrW(0)))
     End Sub
 
     <Fact>
