@@ -13,16 +13,6 @@ Partial Public Class EditorTestleri
 #Region "Yardımcılar"
     Private Const Gizli As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ''' <summary>Açık dosya penceresine (Mono'nun FileDialog formu) yolu yazar ve Aç'a basar.</summary>
-    Private Shared Sub DosyaSeç(ByVal pencere As FileDialog, ByVal yol As String)
-        Dim form As FieldInfo = GetType(FileDialog).GetField("form", Gizli)
-        Bekle(Function() form.GetValue(pencere) IsNot Nothing AndAlso CType(form.GetValue(pencere), Form).Visible, "dosya penceresi")
-        Arayüzde(Sub()
-                     CType(GetType(FileDialog).GetField("fileNameComboBox", Gizli).GetValue(pencere), ComboBox).Text = yol
-                     CType(GetType(FileDialog).GetField("openSaveButton", Gizli).GetValue(pencere), Button).PerformClick()
-                 End Sub)
-    End Sub
-
     ''' <summary>Boş bir kitap (book_ad, altkonu Genel) oluşturup kapağından açar.</summary>
     Private Shared Sub BoşKitabıAç(ByVal ad As String)
         ArayüzdeBaşlat(Sub()
@@ -30,9 +20,7 @@ Partial Public Class EditorTestleri
                            db.VeritabanınınAdresi = "book_" & ad
                            Kitap.KapakGoster()
                        End Sub)
-        PencereBekle("frmKapak")
-        Arayüzde(Sub() MelriVel.My.MyProject.Forms.frmKapak.TestVeKitapAcmaBotonu())
-        Bekle(Function() Kitap.Açık, "kitap açılır")
+        KapaktanAç()
     End Sub
 
     Private Shared Function Satırlar(ByVal cümle As String) As DataTable
@@ -85,7 +73,7 @@ Partial Public Class EditorTestleri
         File.WriteAllBytes(pdf, yapıcı.Build())
 
         ArayüzdeBaşlat(Sub() Ana().mKitapTara.PerformClick())
-        DosyaSeç(Arayüzden(Function() Ana().dlgKitap), pdf)
+        DosyaSeç(Function() Ana().dlgKitap, pdf)
         Dim ayar As frmPdfDocKitaptanSoruAl2 = CType(PencereBekle("frmPdfDocKitaptanSoruAl2"), frmPdfDocKitaptanSoruAl2)
         Arayüzde(Sub()
                      Assert.Equal(3, TarananKitap.SayfaNoMax)
@@ -127,7 +115,7 @@ Partial Public Class EditorTestleri
         Dim doc As String = Path.Combine(Path.GetTempPath(), "tarama.doc")
         File.WriteAllText(doc, String.Join(vbCrLf, {"1. Baskent neresidir?", "A) Ankara", "B) Izmir", "2. Hangisi bir renktir?", "A) Masa", "B) Mavi", vbFormFeed & "Son sayfa"}))
         ArayüzdeBaşlat(Sub() Ana().mKitapTara.PerformClick())
-        DosyaSeç(Arayüzden(Function() Ana().dlgKitap), doc)
+        DosyaSeç(Function() Ana().dlgKitap, doc)
         Dim ayar As frmPdfDocKitaptanSoruAl2 = CType(PencereBekle("frmPdfDocKitaptanSoruAl2"), frmPdfDocKitaptanSoruAl2)
         Arayüzde(Sub()
                      ayar.nmSoruSon.Value = 2
@@ -197,7 +185,7 @@ Partial Public Class EditorTestleri
                                                   Dim d As Form = Application.OpenForms.Cast(Of Form)().First(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
                                                   Return CType(d.GetType().GetFields(Gizli).First(Function(a) GetType(CommonDialog).IsAssignableFrom(a.FieldType)).GetValue(d), FileDialog)
                                               End Function)
-        DosyaSeç(pencere, png)
+        DosyaSeç(Function() pencere, png)
         Bekle(Function() Arayüzden(Function() f.rtbTaban.TextLength > 16), "resim soruya girer")
 
         ' Kaydedilen soruda kalın, kırmızı ve resim kalır.
@@ -206,7 +194,7 @@ Partial Public Class EditorTestleri
                      f.txt1.Text = "cevap"
                      f.btnTamam.PerformClick()
                  End Sub)
-        Dim soru As String = Text.Encoding.ASCII.GetString(CType(Satırlar("SELECT Soru2 FROM sorular").Rows(0)("Soru2"), Byte()))
+        Dim soru As String = Text.Encoding.ASCII.GetString(CType(Sorgula("SELECT Soru2 FROM sorular"), Byte()))
         Assert.Contains("\pict\pngblip\picw30\pich20", soru)
         Arayüzde(Sub()
                      Using r As New RichTextBox
@@ -223,7 +211,7 @@ Partial Public Class EditorTestleri
         Dim taslak As RichTextBox = Arayüzden(Function() SoruTestleri.Sayfa().SoruTaslak1.rtbTaban)
         Arayüzde(Sub()
                      f.btnIptal.PerformClick()
-                     SoruTestleri.Tıkla(taslak)
+                     Tıkla(taslak)
                  End Sub)
         Assert.Contains("\pict\pngblip\picw30\pich20", KaydedilecekRtf(f, taslak))
         Dim düzenle As frmEkleSoru = SoruTestleri.EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
@@ -232,8 +220,8 @@ Partial Public Class EditorTestleri
                      düzenle.txt1.Text = "yeni cevap"
                      düzenle.btnTamam.PerformClick()
                  End Sub)
-        Assert.Equal("yeni cevap", Düz(Satırlar("SELECT KlasikCevap FROM sorular").Rows(0)("KlasikCevap")))
-        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Satırlar("SELECT Soru2 FROM sorular").Rows(0)("Soru2"), Byte())).TrimEnd(ChrW(0)))
+        Assert.Equal("yeni cevap", Düz(Sorgula("SELECT KlasikCevap FROM sorular")))
+        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Sorgula("SELECT Soru2 FROM sorular"), Byte())).TrimEnd(ChrW(0)))
     End Sub
 
     <Fact>
