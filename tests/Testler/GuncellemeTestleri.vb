@@ -18,9 +18,6 @@ Public Class GuncellemeTestleri
         YazarKitabı("Deneme")
         OkurKopyası("book_deneme", "okur")
         OkurKopyası("book_deneme", "okur2")
-        Kapak("book_okur")
-        KapaktanAç()
-        SoruEkle("Okurun sorusu")
         Kapak("book_deneme")
         KapaktanAç()
         SoruEkle("Birinci yeni soru")
@@ -46,6 +43,11 @@ Public Class GuncellemeTestleri
         Assert.True(File.Exists(Path.Combine(klasör, "updates", "Paket1.hzg")))
         Assert.Contains("NUMBER_UPDATES=1", File.ReadAllText(Path.Combine(klasör, "index.ini")))
         Assert.Equal("1", Arayüzden(Function() Kitap.Kimlik_EklenenGuncellemeler))
+        ' Yayımdan sonra okur kendi kopyasını açıp soru ekler: Dispose ile biten yayım diyalogları Mono'da
+        ' pencereleri kapalı (Enabled = False) bırakmaz (programın Startup'ındaki MonoDüzeltmeleri).
+        Kapak("book_okur")
+        KapaktanAç()
+        SoruEkle("Okurun sorusu")
 
         PaketDosyasıOluştur()
         OkurİndirirVeGüncelKalır()
