@@ -363,6 +363,12 @@ Partial Public Class frmEkleSoru
         PanodakiResim = Resim
     End Sub
 
+    Public Shared Function PanodakiResmiAl() As Image
+        Dim Resim As Image = Clipboard.GetImage()
+        If Resim Is Nothing AndAlso PanodakiResim IsNot Nothing AndAlso Clipboard.ContainsImage() Then Resim = PanodakiResim.Clone()
+        Return Resim
+    End Function
+
     ''' <summary>
     ''' Panodaki resmi kutuya yapıştırır. Mono'nun Paste'i panodan yalnız yazı alır: resim orada PNG
     ''' \pict grubu olarak girer: imlecin yerine bir işaret (U+FFFC) yazılır, kutu KutuRtf'ten yeniden

@@ -58,11 +58,9 @@ Public Class frmResimEkleme
     End Sub
 
     Private Sub tsYapistir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsYapistir.Click
-        If Clipboard.ContainsImage Then
-            Using Kaynak As Image = Clipboard.GetImage()
-                YeniResim(Kaynak)
-            End Using
-        End If
+        Using Kaynak As Image = frmEkleSoru.PanodakiResmiAl()
+            If Kaynak IsNot Nothing Then YeniResim(Kaynak)
+        End Using
     End Sub
 
     Private Sub tsRenk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsRenk.Click

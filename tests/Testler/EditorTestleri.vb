@@ -266,7 +266,22 @@ Partial Public Class EditorTestleri
                      Ana().bresimCek.PerformClick()
                  End Sub)
         Bekle(Function() AçıkForm("frmResimDikdörtgeni") Is Nothing, "çerçeve kapanır")
-        Assert.Contains("\pict\pngblip", KaydedilecekRtf(f, f.rtbTaban))
+        Dim çekilen As String = Text.RegularExpressions.Regex.Match(KaydedilecekRtf(f, f.rtbTaban), "\\pict\\pngblip\\picw\d+\\pich\d+").Value
+        Assert.NotEqual("", çekilen)
+
+        ' Resim düzenleyici: panodaki çekilen resim yapıştırılır (boş tuvalin yerine), Ekle ile soruya girer.
+        Arayüzde(Sub()
+                     f.rtbTaban.Clear()
+                     f.ActiveControl = f.rtbTaban
+                     Ana().bresimDuzenle.PerformClick()
+                 End Sub)
+        Dim resimAracı As frmResimEkleme = CType(PencereBekle("frmResimEkleme"), frmResimEkleme)
+        Arayüzde(Sub()
+                     resimAracı.tsYapistir.PerformClick()
+                     resimAracı.tsEkle.PerformClick()
+                 End Sub)
+        Assert.NotEqual("\pict\pngblip\picw400\pich300", çekilen)
+        Assert.Contains(çekilen, KaydedilecekRtf(f, f.rtbTaban))
 
         ' ▸Siteler: adres açıcıya gider.
         Dim adresler As String = "/usr/share/Talvolix/MelriVel/acilan-adresler.txt"
