@@ -293,10 +293,10 @@ Partial Public Class frmEkleSoru
     ''' follows a format change, "\cf1 k\u305?", with that letter in the format before). Mono also
     ''' reads the closing \par as one more line break (an empty box would come back holding it and
     ''' count as a filled choice): it is left out.
-    ''' Mono writes a picture as the letter "I" and reads only one \pict an RTF (a second one throws), at
-    ''' the start of its line with a line break after it: the box's first picture is written at the end
-    ''' of its line in place of that line's break, the others are left out (a box with none takes the
-    ''' pasted one at its mark, see ResimYapıştır).
+    ''' Mono keeps a picture it reads, but shows and writes it as the letter "I"; it reads only one
+    ''' \pict an RTF (a second one throws), at the start of its line with a line break after it: the
+    ''' box's first picture is written at the end of its line in place of that line's break, the others
+    ''' are left out (a box with none takes the pasted one at its mark, see ResimYapıştır).
     ''' </summary>
     Private Function KutuRtf(ByVal Kutu As RichTextBox) As String
         Dim Resim As Image = If(MonoResimleriniİşaretle(Kutu), PanodakiResim)
@@ -372,7 +372,8 @@ Partial Public Class frmEkleSoru
     ''' <summary>
     ''' Panodaki resmi kutuya yapıştırır. Mono'nun Paste'i panodan yalnız yazı alır: resim orada PNG
     ''' \pict grubu olarak girer: imlecin yerine bir işaret (U+FFFC) yazılır, kutu KutuRtf'ten yeniden
-    ''' okunur (Mono'nun yazının içine koyduğu resim ardındaki biçimleri bir harf kaydırır).
+    ''' okunur (Mono'nun yazının içine koyduğu resim ardındaki biçimleri bir harf kaydırır). Mono resmi
+    ''' kutuda çizmez (yerinde "I" görünür); kaydedilen soruda resim durur.
     ''' </summary>
     Private Sub ResimYapıştır(ByVal Kutu As RichTextBox)
         If Type.GetType("Mono.Runtime") Is Nothing OrElse PanodakiResim Is Nothing OrElse Not Clipboard.ContainsImage() Then
