@@ -765,7 +765,7 @@ Module z_mdlVeritabanıAyarları
     Public Sub DegisenVeriyiKaydetObj(ByVal id As String, ByVal AlanAdi As String, ByVal Veri As MemoryStream)
         Err.Clear()
         Try
-            Dim imgByteDizi(Veri.Length) As Byte
+            Dim imgByteDizi(Veri.Length - 1) As Byte
             If Veri.Length > 1 Then
                 ' The stream is rewound so that reading starts at the beginning wherever the
                 ' writer left it. A stream of one byte or less is stored as a single zero byte.
@@ -794,7 +794,7 @@ Module z_mdlVeritabanıAyarları
     End Sub
 
     Public Sub DegisenVeriyiKaydetObjKimlikNoIle(ByVal id As String, ByVal AlanAdi As String, ByVal Veri As MemoryStream)
-        Dim imgByteDizi(Veri.Length) As Byte
+        Dim imgByteDizi(Veri.Length - 1) As Byte
         ' As in DegisenVeriyiKaydetObj, a stream of one byte or less is stored as a single zero
         ' byte, and this method does not catch errors.
         If Veri.Length > 1 Then

@@ -221,7 +221,7 @@ Partial Public Class EditorTestleri
                      düzenle.btnTamam.PerformClick()
                  End Sub)
         Assert.Equal("yeni cevap", Düz(Sorgula("SELECT KlasikCevap FROM sorular")))
-        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Sorgula("SELECT Soru2 FROM sorular"), Byte())).TrimEnd(ChrW(0)))
+        Assert.Equal(soru, Text.Encoding.ASCII.GetString(CType(Sorgula("SELECT Soru2 FROM sorular"), Byte())))
     End Sub
 
     <Fact>
