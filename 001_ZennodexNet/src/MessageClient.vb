@@ -254,7 +254,9 @@ Public Class MessageClient
                         DosyayaEkle(buffer, byteCount)
                     End If
                 Case Else
-                    CevapVer(MesajıGetir(stream, buffer, byteCount))
+                    For Each Mesaj As String In Mesajlar(MesajıGetir(stream, buffer, byteCount))
+                        CevapVer(Mesaj)
+                    Next
             End Select
         Catch ex As Exception
             Console.WriteLine("Exception caught in process: {0}", ex.ToString())

@@ -275,7 +275,9 @@ Public Class MessageServer
                         DosyayaEkle(clients(clienta), buffera, byteCount)
                     End If
                 Case Else
-                    CevapVer(clients(clienta), MesajıGetir(streama, clienta, buffera, byteCount))
+                    For Each Mesaj As String In Mesajlar(MesajıGetir(streama, clienta, buffera, byteCount))
+                        CevapVer(clients(clienta), Mesaj)
+                    Next
             End Select
             ' The same buffer is reused for the next read of this client.
             streama.BeginRead(buffer:=buffera, offset:=0, size:=BufferSize, callback:=New AsyncCallback(AddressOf Read), state:=New ReadAsyncState With {.Client = clienta, .Buffer = buffera})

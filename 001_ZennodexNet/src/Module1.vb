@@ -150,6 +150,14 @@ Module Module1
 #End Region
 
 #Region "Genel Kullanım Yapacak Fonksiyonlar"
+    ''' <summary>
+    ''' TCP, arka arkaya yazılan mesajları tek okumada birleştirebilir. Her mesaj yedi haneli bir komut
+    ''' koduyla başlar (metinler kmtMesaj ile): her mesaj, kodundan bir sonraki koda kadardır.
+    ''' </summary>
+    Public Function Mesajlar(ByVal Okunan As String) As String()
+        Return System.Text.RegularExpressions.Regex.Matches(Okunan, "00000\d\d((?!00000\d\d).)*", System.Text.RegularExpressions.RegexOptions.Singleline).Cast(Of System.Text.RegularExpressions.Match).Select(Function(m) m.Value).ToArray()
+    End Function
+
     Function GetTempDirectory() As String
         Dim path As String
 

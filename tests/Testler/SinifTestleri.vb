@@ -174,7 +174,8 @@ Public Class SinifTestleri
         İşaretKoy("hazir" & no)
         Bekle(Function() Ana().lblBaglantiDurumu.Text = "SUNUCUYA BAĞLANDI", "sunucuya bağlanır: " & Arayüzden(Function() Ana().lblBaglantiDurumu.Text), 120)
         DurumlaBekle(Function() Test.KapakAçık AndAlso AçıkForm("frmKapak") IsNot Nothing, "test kapağı gelir", 120, Function() Ana().lblBaglantiDurumu.Text & " " & Test.KapakAçık & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name)))
-        Thread.Sleep(3000) ' öğrenci kapağı okur
+        ' Adı, öğretmen kapağın açıldığını görünce yazar (kapak açılırken DoEvents'te yazılan ad, TestKapağıAçıldı'dan önce gider).
+        İşaretBekle("kapak", 120)
         Dim kapak As frmKapak = CType(AçıkForm("frmKapak"), frmKapak)
         Arayüzde(Sub() kapak.txtKull1.Text = ad)
         ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
@@ -218,6 +219,8 @@ Public Class SinifTestleri
         DosyaPenceresi(Arayüzden(Function() Ana().dlgKitap), dosya)
         Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestSeçildi, "test seçilir")
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestDagit.PerformClick())
+        DurumlaBekle(Function() Durumlar().Count(Function(d) d = "KAPAK AÇIK") = 2, "iki öğrencide test kapağı açılır", 120, Function() String.Join(",", Durumlar()))
+        İşaretKoy("kapak")
         DurumlaBekle(Function() Durumlar().Count(Function(d) d = "HAZIR") = 2, "iki öğrenci testi alır ve adını yazar", 120, Function() String.Join(",", Durumlar()) & " " & CStr(GetType(ClassSunucu).GetField("GeçiciHataBulma", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Sunucu)) & " " & Sunucu.DağıtılanTest & " " & Pencere().tmrGeriSayım.Enabled & " " & Sunucu.Durum.ToString & " " & Ana().btnCubukSunucuTestDagit.Enabled & Ana().btnCubukSunucuTestDagit.Available & " " & Görünenler())
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestBaslat.PerformClick())
         İşaretBekle("acik1", 120)

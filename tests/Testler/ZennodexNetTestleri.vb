@@ -177,6 +177,7 @@ Public Class ZennodexNetTestleri
     Public Sub YolİçerenDosyaAdıReddedilirMeşgulVeİptalYanıtlanır()
         Using ham As New TcpClient("127.0.0.1", server.Port)
             Dim akış As NetworkStream = ham.GetStream()
+            akış.ReadTimeout = 20000
             Dim cevap = Function(komut As String) As String
                             Dim giden As Byte() = Encoding.Unicode.GetBytes(komut)
                             akış.Write(giden, 0, giden.Length)
@@ -190,9 +191,10 @@ Public Class ZennodexNetTestleri
             ' Durum sıfırlandı: yeni bir gönderme isteği yeniden kabul edilir.
             Assert.Equal("0000002", cevap("0000001"))
             Assert.Equal("0000008", cevap("10:dogru.hst"))
-            ' Aktarım sürerken ikinci istek "meşgul" alır; iptal sıfırlar.
+            ' Aktarım sürerken ikinci istek "meşgul" alır; iptal sıfırlar. Tek okumada birleşen mesajlar ayrı ayrı işlenir.
             Assert.Equal("0000009", cevap("0000001"))
-            Assert.Equal("0000011", cevap("0000010"))
+            Assert.Equal("0000011", cevap("0000010" & "0000014BİTTİ" & "0000014Netler|3|0|2|1|1.75|43.75"))
+            Bekle(Function() SunucuAldı("BİTTİ") AndAlso SunucuAldı("Netler|3|0|2|1|1.75|43.75"), "birleşik mesajlar")
             Assert.Equal("0000002", cevap("0000001"))
         End Using
     End Sub
