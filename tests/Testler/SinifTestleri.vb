@@ -8,8 +8,11 @@ Imports MelriVel
 ''' </summary>
 Public Class SinifTestleri
 
-    ''' <summary>Sınıfı kurar, her bilgisayarda verilen yöntemi çalıştırır, hepsi bitince kaldırır.</summary>
-    Private Shared Sub SınıfıÇalıştır(ByVal öğretmen As String, ByVal ParamArray öğrenciler() As String)
+    ''' <summary>
+    ''' Sınıfı kurar, her bilgisayarda verilen yöntemi çalıştırır, hepsi bitince kaldırır. geçKalan. öğrencinin
+    ''' bilgisayarı, öğretmen "gec" işaretini koyunca açılır.
+    ''' </summary>
+    Private Shared Sub SınıfıÇalıştır(ByVal öğretmen As String, ByVal öğrenciler() As String, Optional ByVal geçKalan As Integer = 0)
         Dim klasör As String = AppDomain.CurrentDomain.BaseDirectory
         Dim sinif As String = Path.Combine(DepoKökü(), "stubs", "sinif")
         Dim kök As String = Path.Combine(Path.GetTempPath(), "melrivel-sinif-" & Process.GetCurrentProcess().Id)
@@ -28,8 +31,8 @@ Public Class SinifTestleri
             For Each ad As String In adlar
                 ' Öğrenciler sırayla açılır: bir önceki açılışını bitirince (hazirN) sıradaki başlar.
                 Dim önceki As String = Path.Combine(kök, "hazir" & (süreçler.Count - 1))
-                Dim son As Date = Date.Now.AddSeconds(90)
-                While süreçler.Count > 1 AndAlso Not File.Exists(önceki) AndAlso Date.Now < son
+                Dim son As Date = Date.Now.AddSeconds(180)
+                While (süreçler.Count > 1 AndAlso Not File.Exists(önceki) OrElse geçKalan > 0 AndAlso süreçler.Count = geçKalan AndAlso Not File.Exists(Path.Combine(kök, "gec"))) AndAlso Date.Now < son
                     Thread.Sleep(200)
                 End While
                 süreçler.Add(Başlat(sinif, "calistir " & ad.Substring(0, ad.LastIndexOf(" ")) & " mono Testler.exe " & GetType(SinifTestleri).FullName & ad.Substring(ad.LastIndexOf(" ")), ortam))
@@ -170,15 +173,7 @@ Public Class SinifTestleri
     ''' cevap verir, Testi Bitir ile raporu açılır (cevap dosyasını sunucu ister).
     ''' </summary>
     Private Shared Sub ÖğrenciÇözer(ByVal no As Integer, ByVal ad As String, ByVal ParamArray cevaplar() As String)
-        AçılışıBekle()
-        İşaretKoy("hazir" & no)
-        Bekle(Function() Ana().lblBaglantiDurumu.Text = "SUNUCUYA BAĞLANDI", "sunucuya bağlanır: " & Arayüzden(Function() Ana().lblBaglantiDurumu.Text), 120)
-        DurumlaBekle(Function() Test.KapakAçık AndAlso AçıkForm("frmKapak") IsNot Nothing, "test kapağı gelir", 120, Function() Ana().lblBaglantiDurumu.Text & " " & Test.KapakAçık & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name)))
-        ' Adı, öğretmen kapağın açıldığını görünce yazar (kapak açılırken DoEvents'te yazılan ad, TestKapağıAçıldı'dan önce gider).
-        İşaretBekle("kapak", 120)
-        Dim kapak As frmKapak = CType(AçıkForm("frmKapak"), frmKapak)
-        Arayüzde(Sub() kapak.txtKull1.Text = ad)
-        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+        Dim kapak As frmKapak = ÖğrenciKapaktaAdınıYazar(no, ad)
         DurumlaBekle(Function() Test.Açık, "Teste Başla ile test açılır", 120, Function() kapak.lblAc.Text & " " & Test.KontrolVeri1 & " " & Görünenler())
         İşaretKoy("acik" & no)
         ' Sorulara sırayla cevap verir ("" boş bırakır), ">" ile sonraki sayfaya geçer.
@@ -196,9 +191,38 @@ Public Class SinifTestleri
         İşaretBekle("bitti", 240)
     End Sub
 
+    ''' <summary>Sunucudan gelen metinler (SunucuClient'ın MessageClient'ından), bağlandıktan sonra.</summary>
+    Private Shared ReadOnly Gelenler As New List(Of String)
+
+    Private Shared Function Geldi(ByVal mesaj As String) As Boolean
+        SyncLock Gelenler
+            Return Gelenler.Contains(mesaj)
+        End SyncLock
+    End Function
+
+    ''' <summary>Öğrenci: sunucuya bağlanır, gelen testin kapağında adını yazıp Teste Başla'ya basar.</summary>
+    Private Shared Function ÖğrenciKapaktaAdınıYazar(ByVal no As Integer, ByVal ad As String) As frmKapak
+        AçılışıBekle()
+        İşaretKoy("hazir" & no)
+        Bekle(Function() Ana().lblBaglantiDurumu.Text = "SUNUCUYA BAĞLANDI", "sunucuya bağlanır: " & Arayüzden(Function() Ana().lblBaglantiDurumu.Text), 120)
+        Dim istemci As Zennodex.Net.MessageClient = CType(GetType(ClassSunucuClient).GetProperty("client", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(SunucuClient), Zennodex.Net.MessageClient)
+        AddHandler istemci.MessageReceived, Sub(g, e)
+                                                SyncLock Gelenler
+                                                    Gelenler.Add(e.Message)
+                                                End SyncLock
+                                            End Sub
+        DurumlaBekle(Function() Test.KapakAçık AndAlso AçıkForm("frmKapak") IsNot Nothing, "test kapağı gelir", 120, Function() Ana().lblBaglantiDurumu.Text & " " & Test.KapakAçık & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name)))
+        ' Adı, öğretmen kapağın açıldığını görünce yazar (kapak açılırken DoEvents'te yazılan ad, TestKapağıAçıldı'dan önce gider).
+        İşaretBekle("kapak" & no, 120)
+        Dim kapak As frmKapak = CType(AçıkForm("frmKapak"), frmKapak)
+        Arayüzde(Sub() kapak.txtKull1.Text = ad)
+        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
+        Return kapak
+    End Function
+
     <Fact>
     Public Sub ÖğretmenTestiDağıtırÖğrencilerÇözerCevaplarToplanır()
-        SınıfıÇalıştır(NameOf(DağıtanÖğretmen), NameOf(ÖğrenciAyşe), NameOf(ÖğrenciMehmet))
+        SınıfıÇalıştır(NameOf(DağıtanÖğretmen), {NameOf(ÖğrenciAyşe), NameOf(ÖğrenciMehmet)})
     End Sub
 
     Private Shared Sub ÖğrenciAyşe()
@@ -220,7 +244,8 @@ Public Class SinifTestleri
         Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestSeçildi, "test seçilir")
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestDagit.PerformClick())
         DurumlaBekle(Function() Durumlar().Count(Function(d) d = "KAPAK AÇIK") = 2, "iki öğrencide test kapağı açılır", 120, Function() String.Join(",", Durumlar()))
-        İşaretKoy("kapak")
+        İşaretKoy("kapak1")
+        İşaretKoy("kapak2")
         DurumlaBekle(Function() Durumlar().Count(Function(d) d = "HAZIR") = 2, "iki öğrenci testi alır ve adını yazar", 120, Function() String.Join(",", Durumlar()) & " " & CStr(GetType(ClassSunucu).GetField("GeçiciHataBulma", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Sunucu)) & " " & Sunucu.DağıtılanTest & " " & Pencere().tmrGeriSayım.Enabled & " " & Sunucu.Durum.ToString & " " & Ana().btnCubukSunucuTestDagit.Enabled & Ana().btnCubukSunucuTestDagit.Available & " " & Görünenler())
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestBaslat.PerformClick())
         İşaretBekle("acik1", 120)
@@ -241,5 +266,78 @@ Public Class SinifTestleri
         Bekle(Function() sonuçlar.DataGridView1.Rows.Count = 2, "iki öğrencinin satırı")
         Assert.Equal({"Ayşe 2 0 1", "Mehmet 2 1 0"}, Arayüzden(Function() sonuçlar.DataGridView1.Rows.Cast(Of DataGridViewRow).
                          Select(Function(r) String.Join(" ", {"Bilgi1", "Dogru", "Yanlis", "Bos"}.Select(Function(a) CStr(r.Cells(a).Value)))).OrderBy(Function(x) x).ToArray()))
+    End Sub
+
+    ''' <summary>
+    ''' Test başladıktan sonra bağlanan öğrenciye (Öğrenci Ekle) geri sayım testi gönderir; Duraklat herkese,
+    ''' Devam Et yalnız seçili satıra gider; Sunucu▸Kapat sunucuyu kapatır, öğrencinin testi kapanır.
+    ''' </summary>
+    <Fact>
+    Public Sub GeçKatılanaTestGiderSeçiliSatırDevamEderSunucuKapanır()
+        SınıfıÇalıştır(NameOf(DuraklatanÖğretmen), {NameOf(DuraklatılanAyşe), NameOf(GeçKatılanMehmet)}, 2)
+    End Sub
+
+    Private Shared Sub DuraklatılanAyşe()
+        Dim kapak As frmKapak = ÖğrenciKapaktaAdınıYazar(1, "Ayşe")
+        DurumlaBekle(Function() Test.Açık, "Teste Başla ile test açılır", 120, Function() kapak.lblAc.Text & " " & Görünenler())
+        İşaretKoy("acik1")
+        Bekle(Function() Geldi("Testi Duraklat"), "Testi Duraklat", 120)
+        İşaretKoy("duraklat1")
+        İşaretBekle("devam")
+        Assert.False(Geldi("Teste Devam"), "Devam Et yalnız seçili satıra")
+        Bekle(Function() Geldi("Raporu Kapat") AndAlso Not Test.Açık, "sunucu kapanınca test kapanır", 60)
+        İşaretKoy("kapandi1")
+        İşaretBekle("bitti")
+    End Sub
+
+    Private Shared Sub GeçKatılanMehmet()
+        ÖğrenciKapaktaAdınıYazar(2, "Mehmet")
+        Bekle(Function() Geldi("Testi Duraklat"), "Testi Duraklat", 120)
+        İşaretKoy("duraklat2")
+        Bekle(Function() Geldi("Teste Devam"), "Teste Devam (seçili satır)", 60)
+        İşaretKoy("devam2")
+        İşaretBekle("bitti")
+    End Sub
+
+    Private Shared Sub DuraklatanÖğretmen()
+        Dim dosya As String = TestHazırla()
+        İşaretBekle("hazir1")
+        ArayüzdeBaşlat(Sub() Ana().mSunucuAc.PerformClick())
+        Bekle(Function() Pencere().listeOgrenci.RowCount = 1, "öğrenci bağlanır", 60)
+        ArayüzdeBaşlat(Sub() Test.EklemedenGoster())
+        DosyaPenceresi(Arayüzden(Function() Ana().dlgKitap), dosya)
+        Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestSeçildi, "test seçilir")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestDagit.PerformClick())
+        DurumlaBekle(Function() Durumlar().SequenceEqual({"KAPAK AÇIK"}), "test kapağı açılır", 120, Function() String.Join(",", Durumlar()))
+        İşaretKoy("kapak1")
+        DurumlaBekle(Function() Durumlar().SequenceEqual({"HAZIR"}), "öğrenci adını yazar", 120, Function() String.Join(",", Durumlar()))
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestBaslat.PerformClick())
+        İşaretBekle("acik1", 120)
+        ' Geç gelen: bilgisayarı şimdi açılır, Öğrenci Ekle BAGLAN'ı yineler; geri sayım ona da dağıtılan testi gönderir.
+        İşaretKoy("gec")
+        İşaretBekle("hazir2")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuRefresh.PerformClick())
+        Bekle(Function() Pencere().listeOgrenci.RowCount = 2, "geç gelen bağlanır", 60)
+        DurumlaBekle(Function() Durumlar()(1) = "KAPAK AÇIK", "geri sayım geç gelene testi gönderir", 60, Function() String.Join(",", Durumlar()))
+        İşaretKoy("kapak2")
+        DurumlaBekle(Function() Durum("Mehmet", "Dosya") = "HAZIR", "geç gelen adını yazar", 60, Function() String.Join(",", Durumlar()))
+        ' Duraklat herkese gider; Devam Et seçili satıra (Mehmet).
+        Arayüzde(Sub() Pencere().listeOgrenci.CurrentCell = Satır("Mehmet").Cells("Bilgi1"))
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiDuraklat.PerformClick())
+        İşaretBekle("duraklat1", 60)
+        İşaretBekle("duraklat2", 60)
+        Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestDuraklatıldı AndAlso Ana().btnCubukSunucuTestiDuraklat.Text = "Devam Et", "düğme Devam Et olur")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiDuraklat.PerformClick())
+        İşaretBekle("devam2", 60)
+        Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestBaşlatıldı AndAlso Ana().btnCubukSunucuTestiDuraklat.Text = "Duraklat", "düğme Duraklat olur")
+        İşaretKoy("devam")
+        ' Sunucu ▸ Kapat, test sürerken kapalıdır (MenüGörünümleriniAyarlaSunucuTestBaşlatıldı): önce Testi Bitir.
+        Assert.False(Arayüzden(Function() Ana().mSunucuKapat.Enabled))
+        ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiBitir.PerformClick())
+        Bekle(Function() Ana().mSunucuKapat.Enabled, "Testi Bitir'den sonra Sunucu ▸ Kapat açılır")
+        ArayüzdeBaşlat(Sub() Ana().mSunucuKapat.PerformClick())
+        Bekle(Function() Not Sunucu.Açık, "Sunucu ▸ Kapat sunucuyu kapatır")
+        İşaretBekle("kapandi1", 60)
+        İşaretKoy("bitti")
     End Sub
 End Class
