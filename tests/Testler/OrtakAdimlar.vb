@@ -71,4 +71,25 @@ Public Module OrtakAdımlar
         Arayüzde(Sub() MelriVel.My.MyProject.Forms.frmKapak.TestVeKitapAcmaBotonu())
         Bekle(Function() Kitap.Açık AndAlso MelriVel.My.MyProject.Forms.Form1.Visible, "kitap açılır")
     End Sub
+
+    ''' <summary>Açık kitaba Seçili Soru▸Ekle ile sayı kadar soru olana dek dört seçenekli sorular: "Soru n", a n … d n, doğru cevap B.</summary>
+    Public Sub SorularıEkle(ByVal sayı As Integer)
+        For i As Integer = Arayüzden(Function() db.SoruSayısı) + 1 To sayı
+            Dim no As Integer = i
+            ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
+            Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
+            Arayüzde(Sub()
+                         ekle.cmbSoruTipi.SelectedIndex = 2
+                         ekle.rtbTaban.Text = "Soru " & no
+                         ekle.txt1.Text = "a" & no
+                         ekle.txt2.Text = "b" & no
+                         ekle.txt3.Text = "c" & no
+                         ekle.txt4.Text = "d" & no
+                         ekle.rbB.Checked = True
+                     End Sub)
+            ArayüzdeBaşlat(Sub() ekle.btnTamam.PerformClick())
+            Bekle(Function() db.SoruSayısı = no, "soru " & no & " eklenir")
+            ArayüzdeBaşlat(Sub() ekle.Dispose())
+        Next
+    End Sub
 End Module

@@ -87,16 +87,6 @@ Public Class SinifTestleri
         Loop
     End Sub
 
-    ''' <summary>Mono'nun dosya penceresine yolu yazar ve Kaydet/Aç'a basar.</summary>
-    Private Shared Sub DosyaPenceresi(ByVal pencere As FileDialog, ByVal yol As String)
-        Dim alan = Function(ad As String) GetType(FileDialog).GetField(ad, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(pencere)
-        Bekle(Function() CType(alan("form"), Form).Visible, "dosya penceresi " & Arayüzden(Function() String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & ":" & f.Visible & ":" & f.GetType.Name & ":" & f.Text))), 15)
-        Arayüzde(Sub()
-                     CType(alan("fileNameComboBox"), ComboBox).Text = yol
-                     CType(alan("openSaveButton"), Button).PerformClick()
-                 End Sub)
-    End Sub
-
     Private Shared Sub DurumlaBekle(ByVal koşul As Func(Of Boolean), ByVal neyi As String, ByVal saniye As Integer, ByVal durum As Func(Of String))
         Try
             ProgramTarafı.Bekle(koşul, neyi, saniye)
@@ -128,32 +118,9 @@ Public Class SinifTestleri
     ''' <summary>Öğretmen: üç soruluk bir kitap, bu kitaptan test ayarları (öğrenci adı istenir).</summary>
     Private Shared Function TestHazırla() As String
         AçılışıBekle()
-        ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
-        Dim yeni As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
-        Arayüzde(Sub()
-                     yeni.txtAd.Text = "Sinif Kitabi"
-                     yeni.btnTamam.PerformClick()
-                 End Sub)
-        Dim kapak As frmKapak = CType(PencereBekle("frmKapak"), frmKapak)
-        ArayüzdeBaşlat(Sub() kapak.TestVeKitapAcmaBotonu())
-        Bekle(Function() Kitap.Açık, "kitap açılır")
-        For i As Integer = 1 To 3
-            Dim no As Integer = i
-            ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
-            Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
-            Arayüzde(Sub()
-                         ekle.cmbSoruTipi.SelectedIndex = 2
-                         ekle.rtbTaban.Text = "Soru " & no
-                         ekle.txt1.Text = "a" & no
-                         ekle.txt2.Text = "b" & no
-                         ekle.txt3.Text = "c" & no
-                         ekle.txt4.Text = "d" & no
-                         ekle.rbB.Checked = True
-                     End Sub)
-            ArayüzdeBaşlat(Sub() ekle.btnTamam.PerformClick())
-            Bekle(Function() db.SoruSayısı = no, "soru " & no & " eklenir")
-            ArayüzdeBaşlat(Sub() ekle.Dispose())
-        Next
+        YeniKitapOluştur("Sinif Kitabi")
+        KapaktanAç()
+        SorularıEkle(3)
         Arayüzde(Sub()
                      Test.KontrolMetin1 = "Ad Soyad"
                      Test.KontrolGerekli1 = 1
@@ -240,7 +207,7 @@ Public Class SinifTestleri
         ArayüzdeBaşlat(Sub() Ana().mSunucuAc.PerformClick())
         Bekle(Function() Pencere().listeOgrenci.RowCount = 2, "iki öğrenci bağlanır", 60)
         ArayüzdeBaşlat(Sub() Test.EklemedenGoster()) ' Sunucu ▸ Test Seç ▸ Gözat
-        DosyaPenceresi(Arayüzden(Function() Ana().dlgKitap), dosya)
+        DosyaSeç(Function() Ana().dlgKitap, dosya)
         Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestSeçildi, "test seçilir")
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestDagit.PerformClick())
         DurumlaBekle(Function() Durumlar().Count(Function(d) d = "KAPAK AÇIK") = 2, "iki öğrencide test kapağı açılır", 120, Function() String.Join(",", Durumlar()))
@@ -257,7 +224,7 @@ Public Class SinifTestleri
         DurumlaBekle(Function() Durumlar().Count(Function(d) d = "BİTTİ") = 2, "iki öğrenci testi bitirir", 60, Function() String.Join(",", Durumlar()))
         Dim htc As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "Desktop", "Sinif.htc")
         ArayüzdeBaşlat(Sub() Ana().btnCubukCevapKaydet.PerformClick())
-        DosyaPenceresi(Arayüzden(Function() Ana().SaveDlg), htc)
+        DosyaSeç(Function() Ana().SaveDlg, htc)
         DurumlaBekle(Function() File.Exists(htc) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmGeciciMesaj" AndAlso f.Visible), "cevaplar toplanır", 120, Function() String.Join(",", Durumlar()) & " " & Sunucu.CevapDosyaları.Sayı & " " & Görünenler())
         İşaretKoy("bitti")
         ' Sonuç analizinde .htc: her öğrencinin .hzc'si bir satır.
@@ -305,7 +272,7 @@ Public Class SinifTestleri
         ArayüzdeBaşlat(Sub() Ana().mSunucuAc.PerformClick())
         Bekle(Function() Pencere().listeOgrenci.RowCount = 1, "öğrenci bağlanır", 60)
         ArayüzdeBaşlat(Sub() Test.EklemedenGoster())
-        DosyaPenceresi(Arayüzden(Function() Ana().dlgKitap), dosya)
+        DosyaSeç(Function() Ana().dlgKitap, dosya)
         Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestSeçildi, "test seçilir")
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestDagit.PerformClick())
         DurumlaBekle(Function() Durumlar().SequenceEqual({"KAPAK AÇIK"}), "test kapağı açılır", 120, Function() String.Join(",", Durumlar()))

@@ -419,23 +419,7 @@ Public Class TestTestleri
             YeniKitapOluştur(KitapAdı)
         End If
         KapaktanAç()
-        For i As Integer = db.SoruSayısı + 1 To 4
-            Dim no As Integer = i
-            ArayüzdeBaşlat(Sub() Ana().mSeciliSoruEkle.PerformClick())
-            Dim ekle As frmEkleSoru = CType(PencereBekle("frmEkleSoru"), frmEkleSoru)
-            Arayüzde(Sub()
-                         ekle.cmbSoruTipi.SelectedIndex = 2
-                         ekle.rtbTaban.Text = "Soru " & no
-                         ekle.txt1.Text = "a" & no
-                         ekle.txt2.Text = "b" & no
-                         ekle.txt3.Text = "c" & no
-                         ekle.txt4.Text = "d" & no
-                         ekle.rbB.Checked = True
-                         ekle.btnTamam.PerformClick()
-                         ekle.Dispose()
-                     End Sub)
-            Bekle(Function() db.SoruSayısı = no, "soru eklenir")
-        Next
+        SorularıEkle(4)
     End Sub
 
     ''' <summary>Varsayılan test özellikleri: 2 dakika, şifre, zorunlu ad, soru başına 25 puan, 4 yanlış 1 doğruyu götürür.</summary>
