@@ -309,15 +309,18 @@ Partial Public Class frmEkleSoru
         End If
         Yer = 0
         Dim Türkçe As System.Text.Encoding = System.Text.Encoding.GetEncoding(1254)
+        Dim KodSayfası As Boolean = False
         For Each Harf As Char In Kutu.Text
             If (AscW(Harf) > 255 OrElse "ÐÝÞðýþ".Contains(Harf)) AndAlso Harf <> ChrW(&HFFFC) Then
                 Dim Eski As String = "\'" & Hex(AscW(Harf))
                 Yer = Rtf.IndexOf(Eski, Yer, StringComparison.Ordinal)
                 If Yer < 0 Then Exit For
                 Dim Kod As Byte = Türkçe.GetBytes({Harf})(0)
-                Rtf = Rtf.Remove(Yer, Eski.Length).Insert(Yer, If(Türkçe.GetChars({Kod})(0) = Harf, "\'" & LCase(Hex(Kod)), "\u" & AscW(Harf) & "?")).Replace("\ansicpg1252", "\ansicpg1254")
+                Rtf = Rtf.Remove(Yer, Eski.Length).Insert(Yer, If(Türkçe.GetChars({Kod})(0) = Harf, "\'" & LCase(Hex(Kod)), "\u" & AscW(Harf) & "?"))
+                KodSayfası = True
             End If
         Next
+        If KodSayfası Then Rtf = Rtf.Replace("\ansicpg1252", "\ansicpg1254")
         Return System.Text.RegularExpressions.Regex.Replace(Rtf, "\\par(\s*\}\s*)$", "$1")
     End Function
 
@@ -384,14 +387,19 @@ Partial Public Class frmEkleSoru
         End If
     End Sub
 
+    ''' <summary>The box's RTF (KutuRtf) in place of what the stream held: a shorter RTF must not keep the end of the one before.</summary>
+    Private Sub RtfYaz(ByVal Akım As IO.MemoryStream, ByVal Kutu As RichTextBox)
+        Akım.SetLength(0)
+        Dim Rtf() As Byte = System.Text.Encoding.ASCII.GetBytes(KutuRtf(Kutu))
+        Akım.Write(Rtf, 0, Rtf.Length)
+    End Sub
+
     Private Sub HafızayaKaydet(ByVal No As Byte)
         EklenenSoru.Secenekler2(No).Flush()
         ' The stream is rewound so the RTF is written from its start, and Secenekler keeps the
         ' plain text beside it. Slots 0–8 follow the box indices.
         EklenenSoru.Secenekler2(No).Position = 0
-        EklenenSoru.Secenekler2(No).SetLength(0) ' a shorter RTF must not keep the end of the one before
-        Dim Rtf() As Byte = System.Text.Encoding.ASCII.GetBytes(KutuRtf(Cevaplar(No)))
-        EklenenSoru.Secenekler2(No).Write(Rtf, 0, Rtf.Length)
+        RtfYaz(EklenenSoru.Secenekler2(No), Cevaplar(No))
         Application.DoEvents()
         EklenenSoru.Secenekler(No) = Cevaplar(No).Text
     End Sub
@@ -401,9 +409,7 @@ Partial Public Class frmEkleSoru
         Dim No As Integer = 9
         EklenenSoru.Secenekler2(No).Flush()
         EklenenSoru.Secenekler2(No).Position = 0
-        EklenenSoru.Secenekler2(No).SetLength(0) ' a shorter RTF must not keep the end of the one before
-        Dim Rtf() As Byte = System.Text.Encoding.ASCII.GetBytes(KutuRtf(Cevaplar(1)))
-        EklenenSoru.Secenekler2(No).Write(Rtf, 0, Rtf.Length)
+        RtfYaz(EklenenSoru.Secenekler2(No), Cevaplar(1))
         Application.DoEvents()
         EklenenSoru.Secenekler(No) = Cevaplar(1).Text
     End Sub
