@@ -301,10 +301,14 @@ Public Class frmOzellikTest
         Test.CevaplarıEpostaylaGönder = CByte(Math.Abs(CInt(rbEpostaEvet.Checked)))
         Test.EpostaAdresiGönderilecek = txtEposta.Text
 
+        ' DialogResult ends ShowDialog first: under Mono a dialog disposed inside its loop left
+        ' the main window disabled.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Dispose()
     End Sub
 
     Private Sub btnÇık_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnÇık.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Dispose()
     End Sub
 

@@ -25,8 +25,12 @@ Public Class frmYazdir
         End If
         ' Disposed rather than hidden, so the next ShowDialog gets a new form and Shown again.
         ' Disposed once ShowDialog's loop runs: Mono raises Shown before that loop, which then
-        ' fails on the disposed form and ends the program.
-        Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+        ' fails on the disposed form and ends the program. DialogResult ends the loop first: a
+        ' dialog disposed inside it left the main window disabled under Mono.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.DialogResult = Windows.Forms.DialogResult.OK
+                                             Me.Dispose()
+                                         End Sub))
     End Sub
 
     Private Sub WordeYaz()
