@@ -2300,6 +2300,8 @@ Public Class ClassTest
 
         If Test.YanlislarDogruSilsin Then
             db.NetDogruSayısı = db.DogruCevapSayisi - (db.YanlisCevapSayisi / Test.KacYanlisBirDogruSilsin)
+        Else
+            db.NetDogruSayısı = db.DogruCevapSayisi
         End If
 
 

@@ -75,9 +75,9 @@ Public Class frmIstatistikSoru
 
         Komut = db.StrKomutSoruSayısı
         ' Each category query appends its condition straight onto Komut, so Komut must end in "
-        ' where " or " and ". Only this exact unfiltered text gets a WHERE added; any other base
-        ' query is taken to already have one.
-        If Komut = "Select count(id) from sorular" Then
+        ' where " or " and ". The unfiltered text (a book's or a test's, in either case) gets a WHERE
+        ' added; any other base query is taken to already have one.
+        If String.Equals(Trim(Komut), "Select count(id) from sorular", StringComparison.OrdinalIgnoreCase) Then
             Komut = "Select count(id) from sorular where "
 
         Else

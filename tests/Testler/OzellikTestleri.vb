@@ -23,6 +23,13 @@ Public Class OzellikTestleri
         Assert.Equal({Dil.ÇokKolay & "=1", Dil.Kolay & "=2"}, dilimler())
         Assert.NotNull(Arayüzden(Function() form.PictureBox1.Image))
         Arayüzde(Sub() form.btnTamam.PerformClick())
+        ' Testin kapağında da: süzgeçsiz testin sorguları aynı sayar.
+        KapaktanAç()
+        TestKapağı()
+        ArayüzdeBaşlat(Sub() Ana().mKomutlarIstatistikler.PerformClick())
+        form = CType(PencereBekle("frmIstatistikSoru"), frmIstatistikSoru)
+        Assert.Equal({Dil.soruTipiÇoktanSeçmeli & "=3"}, dilimler())
+        Arayüzde(Sub() form.btnTamam.PerformClick())
     End Sub
 
     <Fact>
@@ -101,6 +108,7 @@ Public Class OzellikTestleri
                      Assert.Same(özellik.TabSifre, özellik.TabTaban.SelectedTab)
                      özellik.txtSifreDegistirme1.Text = "hoca"
                      özellik.txtSifreDegistirme2.Text = "hoca"
+                     özellik.nmYanlisCevap.Value = 0 ' yanlışlar doğruları götürmez (TestÖzellikleri ayarlara 4 yazar)
                      özellik.btnTamam.PerformClick()
                  End Sub)
         KitapOluştur("analiz", 3)
@@ -165,9 +173,10 @@ Public Class OzellikTestleri
             End Try
         Next
         Arayüzde(Sub()
-                     Assert.Equal({"Ali 3 0 0", "Cem 1 1 1", "Ece 1 1 1"}, sonuçlar.DataGridView1.Rows.Cast(Of DataGridViewRow).
-                                  Select(Function(r) String.Join(" ", {"Bilgi1", "Dogru", "Yanlis", "Bos"}.Select(Function(a) CStr(r.Cells(a).Value)))))
-                     Assert.Equal({"3", "1.67", "0.67", "0.67"}, {sonuçlar.lblDosyaSayısı, sonuçlar.lblDoğru, sonuçlar.lblYanlış, sonuçlar.lblBoş}.Select(Function(l) l.Text))
+                     ' Yanlışlar doğruları götürmez: net, doğru sayısıdır.
+                     Assert.Equal({"Ali 3 0 0 3", "Cem 1 1 1 1", "Ece 1 1 1 1"}, sonuçlar.DataGridView1.Rows.Cast(Of DataGridViewRow).
+                                  Select(Function(r) String.Join(" ", {"Bilgi1", "Dogru", "Yanlis", "Bos", "Net"}.Select(Function(a) CStr(r.Cells(a).Value)))))
+                     Assert.Equal({"3", "1.67", "0.67", "0.67", "1.67"}, {sonuçlar.lblDosyaSayısı, sonuçlar.lblDoğru, sonuçlar.lblYanlış, sonuçlar.lblBoş, sonuçlar.lblNet}.Select(Function(l) l.Text))
                  End Sub)
         ArayüzdeBaşlat(Sub() sonuçlar.btnTestEkle.PerformClick())
         DosyaSeç(Function() Ana().dlgKitap, testDosyası)
