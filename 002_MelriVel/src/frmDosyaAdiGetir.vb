@@ -32,7 +32,7 @@ Public Class frmDosyaAdiGetir
             Ad = "test_" & Ad
         End If
         If VetitabanıMevcutMu(Ad) Then
-            MsgBox(Dil.msjDosyaZatenMevcut)
+            MsgBox(Dil.msjDosyaZatenMevcut.Replace("%S", lblBaslik.Text))
             Exit Sub
         End If
         YeniKitapTestAdı.Adı = Ad

@@ -22,7 +22,7 @@ Public Class frmTestOlustur
         End If
         Ad = "test_" & Ad
         If VetitabanıMevcutMu(Ad) Then
-            MsgBox(Dil.msjDosyaZatenMevcut)
+            MsgBox(Dil.msjDosyaZatenMevcut.Replace("%S", Dil.Test))
             Exit Sub
         End If
         Test.YeniTestAdı = Ad
