@@ -465,6 +465,9 @@ Public Class ClassEklenecekSoru
                 .ResetText()
                 frmEkleSoru.tmpTxtKatar(I) = ""
             End With
+            ' The last question's options and classic answer go too: a type that saves fewer slots must not keep them.
+            Secenekler(I + 1) = ""
+            Secenekler2(I + 1) = New IO.MemoryStream
         Next
         ' Short-answer and fill-in types get 0, so IsaretleDogruCevap leaves marks as they are.
         ' The other types get -1, which clears them.

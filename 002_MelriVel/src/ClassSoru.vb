@@ -677,10 +677,9 @@ Public Class ClassSoru
             Return DegerHafizaDolu
         End Get
         Set(ByVal value As Boolean)
-            If value <> DegerHafizaDolu Then
-                DegerHafizaDolu = value
-                Gorunum.SimgeAktifYapistir(value)
-            End If
+            ' Every set refreshes the paste items: a menu reset (GorunumSıfırla) may have disabled them.
+            DegerHafizaDolu = value
+            Gorunum.SimgeAktifYapistir(value)
         End Set
     End Property
     ''' <summary>

@@ -59,6 +59,7 @@ Partial Public Class frmEkleSoru
     Private Sub frmEkleSoru_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         TarananKitap.KitapEkleniyor = False
         MenüGörünümleriniAyarlaKitapAçılmış()
+        GenelSoru.KesKopyaYapistirIsleriniHazirla()
         FareYuvarlamaİçinUygun = True
     End Sub
 

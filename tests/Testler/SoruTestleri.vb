@@ -314,6 +314,16 @@ Public Class SoruTestleri
                  End Sub)
         ArayüzdeBaşlat(Sub() SağTık(F1.SoruTaslak1, F1.SoruTaslak1.AltSoruSepeti))
         Assert.Contains("zaten var", MesajıKapat(DialogResult.No))
+        ' Soru düzenleyicisi kapandıktan sonra da Seçili Soru ▸ Kopyala, Yapıştır'ı açar.
+        Dim ek As frmEkleSoru = EkleFormu()
+        Arayüzde(Sub()
+                     ek.btnIptal.PerformClick()
+                     Tıkla(F1.SoruTaslak1.rtbTaban)
+                     Ana().mSeciliSoruKopyala.PerformClick()
+                     Assert.True(Ana().mSeciliSoruYapıştır.Enabled)
+                     Ana().mSeciliSoruYapıştır.PerformClick()
+                     Assert.Equal(5, db.SoruSayısı)
+                 End Sub)
         Arayüzde(Sub()
                      Ana().mKitapKapat.PerformClick()
                      Ana().btnCubukSoruSepeti.PerformClick()
@@ -422,5 +432,22 @@ Public Class SoruTestleri
         MesajıKapat(DialogResult.Yes)
         Bekle(Function() db.SoruSayısı = 2, "soru silinir")
         Assert.Equal("Klasik", Arayüzden(Function() Metin(F1.SoruTaslak1.rtbTaban)))
+
+        ' Kısa cevaplı sorudan sonra aynı editörde eklenen klasik soru yalnız kendi cevabını tutar.
+        Dim k As frmEkleSoru = EkleFormu()
+        Arayüzde(Sub()
+                     k.cmbSoruTipi.SelectedIndex = 4
+                     k.rtbTaban.Text = "Suyun formulu nedir?"
+                     k.txt1.Text = "H2O"
+                     k.txt2.Text = "h2o"
+                     k.btnTamam.PerformClick()
+                     k.cmbSoruTipi.SelectedIndex = 0
+                     k.rtbTaban.Text = "Fotosentezi aciklayiniz."
+                     k.txt1.Text = "Bitkiler isikla besin yapar."
+                     k.btnTamam.PerformClick()
+                     k.btnIptal.PerformClick()
+                 End Sub)
+        Assert.Equal("H2O|h2o|17", Sorgula("SELECT CONCAT(A, '|', B, '|', TipCevap) FROM book_sagtik.sorular WHERE Soru LIKE '%Suyun%'"))
+        Assert.Equal("Bitkiler isikla besin yapar.|0|0", Sorgula("SELECT CONCAT(KlasikCevap, '|', A, B, C, D, E, F, G, H, IFNULL(LENGTH(A2), 0) > 1, '|', TipCevap) FROM book_sagtik.sorular WHERE Soru LIKE '%Fotosentez%'"))
     End Sub
 End Class
