@@ -279,8 +279,14 @@ Public Class TestTestleri
             ArayüzdeBaşlat(Sub() Ana().mTestEkle.PerformClick())
             DosyaSeç(Function() Ana().dlgKitap, hst)
             Dim ekle As frmDosyaAdiGetir = CType(PencereBekle("frmDosyaAdiGetir"), frmDosyaAdiGetir)
+            Assert.Equal("eklenecek", Arayüzden(Function() ekle.txtAd.Text))
+            ' Alınmış ad reddedilir; ileti neyin alındığını söyler.
+            ArayüzdeBaşlat(Sub()
+                               ekle.txtAd.Text = "Ara Sınav"
+                               ekle.btnTamam.PerformClick()
+                           End Sub)
+            Assert.Equal("Test zaten var.", MesajıKapat())
             Arayüzde(Sub()
-                         Assert.Equal("eklenecek", ekle.txtAd.Text)
                          ekle.txtAd.Text = "Eklenen"
                          ekle.btnTamam.PerformClick()
                      End Sub)
