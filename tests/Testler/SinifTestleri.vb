@@ -10,9 +10,9 @@ Public Class SinifTestleri
 
     ''' <summary>
     ''' Sınıfı kurar, her bilgisayarda verilen yöntemi çalıştırır, hepsi bitince kaldırır. geçKalan. öğrencinin
-    ''' bilgisayarı, öğretmen "gec" işaretini koyunca açılır.
+    ''' bilgisayarı, öğretmen "gec" işaretini koyunca açılır. başlatmaKomutuyla: önce iki öğrencide programın kendisi açılır.
     ''' </summary>
-    Private Shared Sub SınıfıÇalıştır(ByVal öğretmen As String, ByVal öğrenciler() As String, Optional ByVal geçKalan As Integer = 0)
+    Private Shared Sub SınıfıÇalıştır(ByVal öğretmen As String, ByVal öğrenciler() As String, Optional ByVal geçKalan As Integer = 0, Optional ByVal başlatmaKomutuyla As Boolean = False)
         Dim klasör As String = AppDomain.CurrentDomain.BaseDirectory
         Dim sinif As String = Path.Combine(DepoKökü(), "stubs", "sinif")
         Dim kök As String = Path.Combine(Path.GetTempPath(), "melrivel-sinif-" & Process.GetCurrentProcess().Id)
@@ -24,6 +24,7 @@ Public Class SinifTestleri
         Assert.True(kur.ExitCode = 0, "stubs/sinif kur: " & kur.StandardError.ReadToEnd())
         Dim süreçler As New List(Of Process)
         Try
+            If başlatmaKomutuyla Then ÖğrenciProgramlarıAçılır(sinif, ortam)
             Dim adlar As New List(Of String) From {"sinif-ogretmen teacher " & öğretmen}
             For i As Integer = 1 To öğrenciler.Length
                 adlar.Add("sinif-ogrenci" & i & " student " & öğrenciler(i - 1))
@@ -59,6 +60,30 @@ Public Class SinifTestleri
             Next
             Başlat(sinif, "kaldir", ortam).WaitForExit()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' README'nin başlatma komutu (stubs/melrivel, MelriVel.exe) iki öğrencinin ad alanında sırayla: ikinci program da
+    ''' açılıp BAGLAN'ı beklemeye başlar (UDP soketi); birincinin tek kopya borusunu bulup kapanmaz. Sonra kapatılırlar.
+    ''' </summary>
+    Private Shared Sub ÖğrenciProgramlarıAçılır(ByVal sinif As String, ByVal ortam As Dictionary(Of String, String))
+        Dim bekliyor = Function(i As Integer)
+                           Dim ss As Process = Process.Start("bash", "-c 'ip netns exec sinif-ogrenci" & i & " ss -Hlun | grep -q .'")
+                           ss.WaitForExit()
+                           Return ss.ExitCode = 0
+                       End Function
+        Dim programlar As New List(Of Process)
+        For i As Integer = 1 To 2
+            Dim p As Process = Başlat(sinif, "calistir sinif-ogrenci" & i & " student", ortam)
+            programlar.Add(p)
+            Dim son As Date = Date.Now.AddSeconds(120)
+            Do Until p.HasExited OrElse bekliyor(i) OrElse Date.Now > son
+                Thread.Sleep(500)
+            Loop
+            Assert.True(bekliyor(i), "öğrenci" & i & ": " & If(p.HasExited, "program kapandı (" & p.ExitCode & ") " & p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd(), "120 s içinde açılmadı"))
+        Next
+        Process.Start("bash", "-c 'for p in $(ip netns pids sinif-ogrenci1) $(ip netns pids sinif-ogrenci2); do grep -qx mono /proc/$p/comm && kill $p; done'").WaitForExit()
+        programlar.ForEach(Sub(p) p.WaitForExit())
     End Sub
 
     Private Shared Function Başlat(ByVal sinif As String, ByVal argümanlar As String, ByVal ortam As Dictionary(Of String, String)) As Process
@@ -189,7 +214,7 @@ Public Class SinifTestleri
 
     <Fact>
     Public Sub ÖğretmenTestiDağıtırÖğrencilerÇözerCevaplarToplanır()
-        SınıfıÇalıştır(NameOf(DağıtanÖğretmen), {NameOf(ÖğrenciAyşe), NameOf(ÖğrenciMehmet)})
+        SınıfıÇalıştır(NameOf(DağıtanÖğretmen), {NameOf(ÖğrenciAyşe), NameOf(ÖğrenciMehmet)}, başlatmaKomutuyla:=True)
     End Sub
 
     Private Shared Sub ÖğrenciAyşe()
