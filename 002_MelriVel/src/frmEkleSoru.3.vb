@@ -296,7 +296,9 @@ Partial Public Class frmEkleSoru
     ''' Mono keeps a picture it reads, but shows and writes it as the letter "I"; it reads only one
     ''' \pict an RTF (a second one throws), at the start of its line with a line break after it: the
     ''' box's first picture is written at the end of its line in place of that line's break, the others
-    ''' are left out (a box with none takes the pasted one at its mark, see ResimYapıştır).
+    ''' are left out (a box with none takes the pasted one at its mark, see ResimYapıştır). An empty group
+    ''' goes before it: Mono takes in the text it holds at a group's end, and a picture read while its
+    ''' line's text is still held puts its PictureTag on that text's last letter, not on its "I".
     ''' </summary>
     Private Function KutuRtf(ByVal Kutu As RichTextBox) As String
         Dim Resim As Image = If(MonoResimleriniİşaretle(Kutu), PanodakiResim)
@@ -305,7 +307,7 @@ Partial Public Class frmEkleSoru
         If Yer >= 0 Then
             Rtf = Rtf.Replace("\'FFFC", "")
             Dim Son As System.Text.RegularExpressions.Match = New System.Text.RegularExpressions.Regex("\\par\b\s*|\}\s*$").Match(Rtf, Yer)
-            Rtf = Rtf.Remove(Son.Index, If(Son.Value.StartsWith("}"), 0, Son.Length)).Insert(Son.Index, ResimRtf(Resim))
+            Rtf = Rtf.Remove(Son.Index, If(Son.Value.StartsWith("}"), 0, Son.Length)).Insert(Son.Index, "{}" & ResimRtf(Resim))
         End If
         Yer = 0
         Dim Türkçe As System.Text.Encoding = System.Text.Encoding.GetEncoding(1254)

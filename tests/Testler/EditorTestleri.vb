@@ -258,15 +258,19 @@ Partial Public Class EditorTestleri
         Assert.Contains("Graph.exe", File.ReadAllText(kayıt))
         Assert.NotNull(AçıkForm("frmResimDikdörtgeni"))
 
-        ' Ekran görüntüsü: açık çerçevenin altındaki alan çekilip soruya girer, çerçeve kapanır.
+        ' Ekran görüntüsü: açık çerçevenin altındaki alan çekilip biçimsiz bir satırın sonuna girer, çerçeve kapanır;
+        ' kaydedilen RTF'te yazı yazıldığı gibi kalır, resim ardından gelir.
         Arayüzde(Sub()
                      Clipboard.Clear()
-                     f.rtbTaban.Clear()
+                     f.rtbTaban.Text = "Ekran goruntusu ABCDEFGHIJ 012345678"
+                     f.rtbTaban.Select(36, 0)
                      f.ActiveControl = f.rtbTaban
                      Ana().bresimCek.PerformClick()
                  End Sub)
         Bekle(Function() AçıkForm("frmResimDikdörtgeni") Is Nothing, "çerçeve kapanır")
-        Dim çekilen As String = Text.RegularExpressions.Regex.Match(KaydedilecekRtf(f, f.rtbTaban), "\\pict\\pngblip\\picw\d+\\pich\d+").Value
+        Dim rtf As String = KaydedilecekRtf(f, f.rtbTaban)
+        Assert.Equal("Ekran goruntusu ABCDEFGHIJ 012345678", Düz(rtf.Remove(rtf.IndexOf("{\pict")) & "}"))
+        Dim çekilen As String = Text.RegularExpressions.Regex.Match(rtf, "\\pict\\pngblip\\picw\d+\\pich\d+").Value
         Assert.NotEqual("", çekilen)
 
         ' Resim düzenleyici: panodaki çekilen resim yapıştırılır (boş tuvalin yerine), Ekle ile soruya girer.
