@@ -392,11 +392,14 @@ Public Class ClassEklenecekSoru
                     frmEkleSoru.txt1.ScrollBars = RichTextBoxScrollBars.None
                     frmEkleSoru.tblCevaplar.AutoSize = True
                 Case Else
+                    ' Only the type's own marks are visible: under Mono a mark squeezed into a
+                    ' 0-wide column can take back its old size unseen (its window stays unmapped),
+                    ' so widening the column again would not show it; showing it does.
                     For I = 1 To 8
                         frmEkleSoru.tblCevaplar.RowStyles(I - 1) = New RowStyle(SizeType.AutoSize)
                         frmEkleSoru.Cevaplar(I).Visible = True
-                        frmEkleSoru.chkCevaplar(I).Visible = True
-                        frmEkleSoru.rbCevaplar(I).Visible = True
+                        frmEkleSoru.chkCevaplar(I).Visible = (SeçiliSoruTipi = SoruTipleri.btnÇoktanSeçmeli_ÇokDoğru)
+                        frmEkleSoru.rbCevaplar(I).Visible = (SeçiliSoruTipi = SoruTipleri.btnÇoktanSeçmeli_TekDoğru)
                     Next
                     frmEkleSoru.lblCevapH.Visible = True
                     frmEkleSoru.TableKaydirma.ColumnStyles.Item(1) = New ColumnStyle(SizeType.Absolute, 20)

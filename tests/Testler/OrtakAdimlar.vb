@@ -48,6 +48,12 @@ Public Module OrtakAdımlar
         GetType(Control).GetMethod("OnClick", Gizli).Invoke(denetim, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Denetimin ortasına gerçek fare tıklaması (xdotool): ekranda görünmeyen denetim tıklamayı almaz.</summary>
+    Public Sub FareyleTıkla(ByVal denetim As Control)
+        Dim yer As Drawing.Point = Arayüzden(Function() denetim.PointToScreen(New Drawing.Point(denetim.Width \ 2, denetim.Height \ 2)))
+        Process.Start("xdotool", "mousemove " & yer.X & " " & yer.Y & " click 1").WaitForExit()
+    End Sub
+
     ''' <summary>Programın bağlantısıyla tek değerlik bir sorgu.</summary>
     Public Function Sorgula(ByVal cümle As String) As Object
         Return Arayüzden(Function() New MySql.Data.MySqlClient.MySqlCommand(cümle, z_mdlDegiskenler.Bağlantı).ExecuteScalar())

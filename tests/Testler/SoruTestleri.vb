@@ -232,6 +232,45 @@ Public Class SoruTestleri
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ÇokDoğruluSoruOnayKutularıTıklanarakEklenirDüzenlenir()
+        ProgramOturumu.Çalıştır(GetType(SoruTestleri), NameOf(ÇokDoğruluSoru), True)
+    End Sub
+
+    ''' <summary>Açık düzenleyicide Soru Tipi "Çoktan Seçmeli - Çok doğru" seçilir: onay kutuları ekranda görünür,
+    ''' fareyle işaretlenir, Ekle doğruları (etiketlerin toplamı) kaydeder; düzenlemede de tıklanır.</summary>
+    Private Shared Sub ÇokDoğruluSoru()
+        AçılışıBekle()
+        YeniKitapOluştur("cokdogru")
+        KapaktanAç()
+        Dim F1 As Form1 = Sayfa()
+        Dim f As frmEkleSoru = EkleFormu()
+        Arayüzde(Sub()
+                     f.cmbSoruTipi.SelectedIndex = 3
+                     f.rtbTaban.Text = "Hangileri asal?"
+                     f.txt1.Text = "2"
+                     f.txt2.Text = "4"
+                     f.txt3.Text = "5"
+                 End Sub)
+        FareyleTıkla(f.chkA)
+        FareyleTıkla(f.chkC)
+        Bekle(Function() Arayüzden(Function() f.chkA.Checked AndAlso f.chkC.Checked), "A ve C işaretlenir")
+        Arayüzde(Sub()
+                     f.btnTamam.PerformClick()
+                     f.btnIptal.PerformClick()
+                     Assert.Equal(1 + 4, F1.SoruTaslak1.TipCevapDoğru)
+                     Tıkla(F1.SoruTaslak1.rtbTaban)
+                 End Sub)
+        Dim d As frmEkleSoru = EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
+        FareyleTıkla(d.chkC)
+        Bekle(Function() Arayüzden(Function() d.chkA.Checked AndAlso Not d.chkC.Checked), "düzenlemede C kaldırılır")
+        Arayüzde(Sub()
+                     d.btnTamam.PerformClick()
+                     d.btnIptal.PerformClick()
+                     Assert.Equal(1, F1.SoruTaslak1.TipCevapDoğru)
+                 End Sub)
+    End Sub
+
     ''' <summary>Soru taslağının sağ tık menüsünü açar (CMenu1.Opened soruyu seçer), öğeye tıklar.</summary>
     Friend Shared Sub SağTık(ByVal taslak As UC_SoruTaslak, ByVal öğe As ToolStripItem)
         taslak.CMenu1.Show(taslak, New Drawing.Point(5, 5))
