@@ -38,7 +38,7 @@ Public Class GuncellemeTestleri
         Assert.Equal("2", Arayüzden(Function() yayım.lblSoruSayısı.Text))
         ArayüzdeBaşlat(Sub() yayım.btnPan4_ileri.PerformClick())
         Bekle(Function() Kitap.Update = 2, "paket yüklenir", 120)
-        Arayüzde(Sub() yayım.Dispose())
+        Tamam(yayım, yayım.btnPan6_tamam)
         Dim klasör As String = KitapKlasörü()
         Assert.True(File.Exists(Path.Combine(klasör, "updates", "Paket1.hzg")))
         Assert.Contains("NUMBER_UPDATES=1", File.ReadAllText(Path.Combine(klasör, "index.ini")))
@@ -62,12 +62,12 @@ Public Class GuncellemeTestleri
         Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
         Dim ekle As frmGuncellemePaketiEkle = İndir()
         Bekle(Function() Kitap.Kimlik_EklenenGuncellemeler = "1", "paket kurulur", 120)
-        Arayüzde(Sub() ekle.Dispose())
+        Tamam(ekle, ekle.btnPan8_tamam)
         Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular WHERE TipUpdate = 1 AND (Soru LIKE '%Birinci yeni soru%' OR Soru LIKE '%kinci yeni soru%')")))
-        ' Güncel okura yeni bir şey gelmez.
+        ' Komut ikinci kez: güncel okura yeni bir şey gelmez.
         ekle = İndir()
         Bekle(Function() ekle.pan9.Left = 18, "yeni paket yok", 60)
-        Arayüzde(Sub() ekle.Dispose())
+        Tamam(ekle, ekle.btnPan9_ileri)
         Assert.Equal(3L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
     End Sub
 
@@ -78,7 +78,7 @@ Public Class GuncellemeTestleri
         Dim gönder As frmGuncellemePaketiYazari = Form(Of frmGuncellemePaketiYazari)("frmGuncellemePaketiYazari")
         Dim kullanıcı As String = Path.Combine(KitapKlasörü(), "user_files")
         Bekle(Function() Directory.GetFiles(kullanıcı).Length = 1 AndAlso CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular WHERE TipKullaniciEkledi = 1")) = 0, "soru yazara gönderilir", 60)
-        Arayüzde(Sub() gönder.Dispose())
+        Tamam(gönder, gönder.btn_tamam)
 
         Kapak("book_deneme")
         Dim önce As Long = CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular"))
@@ -90,7 +90,7 @@ Public Class GuncellemeTestleri
                      al.btnPan6_ileri.PerformClick()
                  End Sub)
         Bekle(Function() Directory.GetFiles(kullanıcı).Length = 0, "depo temizlenir", 120)
-        Arayüzde(Sub() al.Dispose())
+        Tamam(al, al.btnPan8_tamam)
         Assert.Equal(önce + 1, CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular")))
         Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular WHERE Soru LIKE '%Okurun sorusu%'")))
     End Sub
@@ -107,7 +107,7 @@ Public Class GuncellemeTestleri
         ArayüzdeBaşlat(Sub() oluştur.btnPan4_ileri.PerformClick())
         DosyaSeç(Function() oluştur.SaveFileDialog1, dosya)
         Bekle(Function() oluştur.pan5.Left = 18 AndAlso File.Exists(dosya), "paket dosyası", 60)
-        Arayüzde(Sub() oluştur.Dispose())
+        Tamam(oluştur, oluştur.btnPan5_tamam)
     End Sub
 
     Private Shared Sub PaketDosyasınıEkle()
@@ -116,7 +116,8 @@ Public Class GuncellemeTestleri
         ArayüzdeBaşlat(Sub() Ana().mKitapPaketEkle.PerformClick())
         DosyaSeç(Function() Ana().dlgKitap, dosya)
         Bekle(Function() Kitap.Kimlik_EklenenGuncellemeler = "1", "paket dosyası eklenir", 60)
-        Arayüzde(Sub() AçıkForm("frmGuncellemePaketiEkle")?.Dispose())
+        Dim ekle As frmGuncellemePaketiEkle = Form(Of frmGuncellemePaketiEkle)("frmGuncellemePaketiEkle")
+        Tamam(ekle, ekle.btnPan5_tamam)
         Assert.Equal(2L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur2.sorular WHERE TipUpdate = 1")))
     End Sub
 
@@ -162,6 +163,13 @@ Public Class GuncellemeTestleri
         ArayüzdeBaşlat(Sub() Ana().mGuncelleme.PerformClick())
         Return Form(Of frmGuncellemePaketiEkle)("frmGuncellemePaketiEkle")
     End Function
+
+    ''' <summary>Sihirbazın son Tamam'ı, basılabilir olunca: sihirbaz kapanır, ana pencere yeniden kullanılabilir.</summary>
+    Private Shared Sub Tamam(ByVal sihirbaz As Form, ByVal düğme As Button)
+        Bekle(Function() düğme.Enabled, sihirbaz.Name & " Tamam basılabilir")
+        Arayüzde(Sub() düğme.PerformClick())
+        Bekle(Function() sihirbaz.IsDisposed AndAlso Ana().Enabled, sihirbaz.Name & " kapanır")
+    End Sub
 
     Private Shared Function Form(Of T As Form)(ByVal ad As String) As T
         Return CType(PencereBekle(ad), T)

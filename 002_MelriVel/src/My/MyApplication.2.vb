@@ -14,7 +14,8 @@ Namespace My
         ''' a message loop, the splash screen's too):
         ''' - a dialog that ends itself with Dispose, as most of the program's dialogs do, leaves the
         '''   forms that ShowDialog disabled disabled (Mono enables them again only from FormClosed):
-        '''   they are enabled once no modal dialog is open;
+        '''   they are enabled once no modal dialog is open; while dialogs are open, the innermost one
+        '''   shown (last opened) is enabled, as a dialog that opened another dialog is left disabled;
         ''' - a shortcut key is registered only if its item already sits on a laid-out strip, which
         '''   the designer's suspended menuAracCubuklari is not: its items (F10–F12) are added to it
         '''   again once the main form is up.
@@ -31,7 +32,11 @@ Namespace My
             End If
 
             Dim Formlar As List(Of Form) = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
-            If Formlar.Any(Function(f) f.Modal) Then Exit Sub
+            If Formlar.Any(Function(f) f.Modal) Then
+                Dim İçteki As Form = Formlar.LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                If İçteki IsNot Nothing AndAlso Not İçteki.Enabled Then İçteki.Enabled = True
+                Exit Sub
+            End If
             For Each f As Form In Formlar
                 If Not f.Enabled Then f.Enabled = True
             Next
