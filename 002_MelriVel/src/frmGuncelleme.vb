@@ -36,8 +36,9 @@ Public Class frmGuncelleme
             ' The application closes only when UpdateFiles returns True; otherwise the form stays
             ' open.
             If UpdateFiles(RemotePath) Then
-                Dispose()
-                Application.Exit()
+                ' Exits once ShowDialog's loop runs (Application.Exit disposes this form too): Mono raises
+                ' Shown before that loop, which then fails on the disposed form.
+                BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
             End If
         End If
     End Sub

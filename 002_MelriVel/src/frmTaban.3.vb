@@ -240,6 +240,7 @@ Partial Public Class frmTaban
     Private Sub tmrilkSifre_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrilkSifre.Tick
         tmrilkSifre.Enabled = False
         If strGenelMesaj = "" Then frmilkSifreler.ShowDialog()
+        If GuncellemeVarMı() Then frmGuncelleme.ShowDialog(Me)
     End Sub
     Private Sub mKitapPaketEkle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mKitapPaketEkle.Click
         GenelGuncellemeDeğişkeni = "DışarıdanEkle"

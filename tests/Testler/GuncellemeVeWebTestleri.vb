@@ -14,6 +14,11 @@ Public Class GuncellemeVeWebTestleri
     End Sub
 
     <Fact>
+    Public Sub AçılıştaSüresiGelinceYeniSürümİndirilir()
+        ProgramOturumu.Çalıştır(GetType(GuncellemeVeWebTestleri), NameOf(AçılıştaYeniSürümüİndir), True)
+    End Sub
+
+    <Fact>
     Public Sub AynıSürümGüncelDenirİnmeyenDosyaHataVerir()
         ProgramOturumu.Çalıştır(GetType(GuncellemeVeWebTestleri), NameOf(GüncelVeİnmeyenDosya), True)
     End Sub
@@ -41,12 +46,21 @@ Public Class GuncellemeVeWebTestleri
     End Function
 
     Private Shared Sub YeniSürümüİndir()
+        YeniSürüm(False)
+    End Sub
+
+    ''' <summary>Açılışta (tmrilkSifre, Form1_Load'dan 3 s sonra) ayarın süresi geçmişse güncelleme kendiliğinden yapılır.</summary>
+    Private Shared Sub AçılıştaYeniSürümüİndir()
+        YeniSürüm(True)
+    End Sub
+
+    Private Shared Sub YeniSürüm(ByVal açılışta As Boolean)
         Dim yeniden As String = Environment.GetEnvironmentVariable("TESTLER_YENIDEN")
         If yeniden <> "" Then ' güncellemeden sonra yeniden başlatılan program
             File.WriteAllText(yeniden, Command())
             Return
         End If
-        AçılışıBekle()
+        If açılışta Then Bekle(Function() Ana().tmrilkSifre.Enabled, "Form1_Load biter") Else AçılışıBekle()
         Dim exe As String = Application.ExecutablePath
         Dim klasör As String = ListeYaz(Path.GetFileName(exe) & ";99.0.0.0", "guncel.txt")
         File.Copy(exe, Path.Combine(klasör, Path.GetFileName(exe)), True)
@@ -56,7 +70,12 @@ Public Class GuncellemeVeWebTestleri
         File.Delete(yeniden)
         Environment.SetEnvironmentVariable("TESTLER_YENIDEN", yeniden)
         Try
-            GüncellemePenceresi()
+            If açılışta Then
+                Arayüzde(Sub() Bebek.SonGüncellenmeTarihi = Date.Now.AddDays(-31)) ' ayar ayda bir: son denetim bir ay önce
+                AçılışıBekle()
+            Else
+                GüncellemePenceresi()
+            End If
             Dim son As Date = Date.Now.AddSeconds(60)
             Do Until File.Exists(yeniden) OrElse Date.Now > son
                 Threading.Thread.Sleep(100)
