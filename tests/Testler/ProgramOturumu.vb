@@ -108,6 +108,8 @@ Public Module ProgramTarafı
         If ilk Is Nothing Then Return False
         Arayüzde(Sub() ilk.btnTamam.PerformClick())
         Bekle(Function() AçıkForm("frmilkSifreler") Is Nothing, "ilk açılış penceresi kapanır")
+        ' Döngüsü bitene dek sonraki işler onun içinde çalışır, tmrilkSifre'nin kalanından (güncelleme denetimi) önce.
+        Bekle(Function() Not ilk.Modal, "ilk açılış penceresinin döngüsü biter")
         Return True
     End Function
 
