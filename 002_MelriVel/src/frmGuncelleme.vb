@@ -36,11 +36,26 @@ Public Class frmGuncelleme
             ' The application closes only when UpdateFiles returns True; otherwise the form stays
             ' open.
             If UpdateFiles(RemotePath) Then
-                ' Exits once ShowDialog's loop runs (Application.Exit disposes this form too): Mono raises
-                ' Shown before that loop, which then fails on the disposed form.
-                BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
+                ' Disposed once ShowDialog's loop runs (Mono raises Shown before that loop, which then fails on
+                ' the disposed form); the program is closed once no dialog is open (ProgramıKapat).
+                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                AddHandler Application.Idle, AddressOf ProgramıKapat
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Closes the main form (the program ends with it) once no dialog is open. Under Mono a closed form
+    ''' ends only the loop that runs at that moment (Application.Exit's own quit goes to a window already
+    ''' destroyed and is dropped): Application.Exit from inside the dialog left the loops around it
+    ''' (Ayarlar's, the program's) running with no window. Not Application.Exit from here either: under
+    ''' Mono it raises frmTaban's Disposed twice, and the second MysqlKapat stops the server that the
+    ''' restarted copy has just started.
+    ''' </summary>
+    Private Sub ProgramıKapat(ByVal sender As Object, ByVal e As EventArgs)
+        If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal) Then Exit Sub
+        RemoveHandler Application.Idle, AddressOf ProgramıKapat
+        frmTaban.Close()
     End Sub
 
     Private Sub frmGuncelleme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
