@@ -125,14 +125,15 @@ Module Module1
 #Region "Göndermeye Yarıyan Fonksiyoonlar"
     Public Function DosyayıDiziyeDoldur(ByVal DosyaAdresi As String) As Byte()
         Dim Dizi() As Byte
-        Dim MyFileStream As New FileStream(DosyaAdresi, FileMode.Open, FileAccess.Read)
-        ' Convert.ToInt32 throws OverflowException for files over Int32.MaxValue bytes (about 2
-        ' GB). There is no Try here, so errors reach the caller.
-        Dim DosyaUzunluğu As Integer = Convert.ToInt32(MyFileStream.Length)
-        ' A zero-length file gives Dizi(0 To -1), an empty array.
-        ReDim Dizi(0 To DosyaUzunluğu - 1)
-        MyFileStream.Read(Dizi, 0, DosyaUzunluğu)
-        MyFileStream.Close()
+        Using MyFileStream As New FileStream(DosyaAdresi, FileMode.Open, FileAccess.Read)
+            ' Convert.ToInt32 throws OverflowException for files over Int32.MaxValue bytes (about 2
+            ' GB). There is no Try here, so errors reach the caller.
+            Dim DosyaUzunluğu As Integer = Convert.ToInt32(MyFileStream.Length)
+            ' A zero-length file gives Dizi(0 To -1), an empty array.
+            ReDim Dizi(0 To DosyaUzunluğu - 1)
+            MyFileStream.Read(Dizi, 0, DosyaUzunluğu)
+            MyFileStream.Close()
+        End Using
         Return Dizi
     End Function
     Public Function DosyaAç(ByVal DosyaAdresi As String) As Boolean
