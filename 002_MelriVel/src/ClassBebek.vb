@@ -472,7 +472,7 @@ Public Class ClassBebek
 
     Public Property EpostaPortNo() As String
         Get
-            EpostaPortNo = BilgiGetirYoksaAlanOluştur("ayarlar", "Kimlik", "eposta_portno", "string", "21")
+            EpostaPortNo = BilgiGetirYoksaAlanOluştur("ayarlar", "Kimlik", "eposta_portno", "string", "25")
         End Get
         Set(ByVal value As String)
             BilgiSetleString("ayarlar", "Kimlik", "eposta_portno", value.ToString, "1")
