@@ -445,9 +445,9 @@ Public Class ClassEklenecekSoru
 
 #Region "Soru Bilgilerini Gösterme ve Tıklama Olayları"
     Public Sub DeğiştirilecekSoruyuDoldur()
-        İlkAçılışAyarlarıDeğiştirme()
         İşaretlemeleriYap()
         GörünümAyarla()
+        İlkAçılışAyarlarıDeğiştirme()
     End Sub
     Public Sub İşaretlemeleriYap()
         IsaretleEtiketTipi()
