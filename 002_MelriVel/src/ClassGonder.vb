@@ -29,6 +29,7 @@ Public Class ClassGonder
 
         Catch ex As Exception
             MsgBox(Err.Description)
+            Throw
         End Try
     End Sub
 
@@ -57,6 +58,7 @@ Public Class ClassGonder
         Else
             dbGonder.VeritabanınınAdresi = YolDosya.SoruSepeti
             If dbGonderVeritabanınıAç() Then
+                Try
                 db.Satır = db.ds.Tables("Sorular").Rows(SatırNo)
                 sSoru = "'" & Genel.CumleDuzelt(db.Satır("Soru").ToString) & "'"
                 sŞıkA = "'" & Genel.CumleDuzelt(db.Satır("A").ToString) & "'"
@@ -108,7 +110,9 @@ Public Class ClassGonder
                     iYer = SıradakiYeriGetir2()
                     EkleSon()
                 End If
-                dbGonderVeritabanınıKapat()
+                Finally
+                    dbGonderVeritabanınıKapat()
+                End Try
                 Sepete = True
                 If SesAçık Then
                     SesDinlet.Gonderme()
@@ -181,6 +185,7 @@ Public Class ClassGonder
                 End If
 
             Catch ex As Exception
+                dbGonderVeritabanınıKapat()
                 If Err.Number = 5 Then
                     MsgBox("Sürüklenecek Konu bulunamadı, konu silinmiş veya adı değişirilmiş olabilir." & vbNewLine & "Düzeltmek için Ayarlar -> Varsayılan sürükleme özellikleri menüsünden gerekli ayarları yapınız.")
                 Else
