@@ -655,9 +655,11 @@ Public Class ClassGorunum
     Public Sub AyarlaYaziTipi()
 
         ' Both question views receive the same Font instance as B.Font.
+        Dim EskiFont As Font = B.Font
         B.Font = GetirYazıTipi()
         Form1.SoruTaslak1.YaziTipi(B.Font)
         Form1.SoruTaslak4.YaziTipi(B.Font)
+        If EskiFont IsNot Nothing AndAlso EskiFont IsNot B.Font Then EskiFont.Dispose()
 
 
     End Sub
@@ -715,7 +717,7 @@ Public Class ClassGorunum
 
         ' Images are scaled to 40 by 50 pixels and the toolbar holder is fixed at 60 pixels high.
         frmTaban.AracCubugu.ImageScalingSize = Oran.ToSize
-        frmTaban.AracCubugu.Scale(Oran)
+        frmTaban.AracCubugu.PerformLayout()
         frmTaban.AltlikAracCubugu.Height = 60
 
         AyarlaCubukYazisi()
