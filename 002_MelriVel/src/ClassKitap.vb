@@ -886,6 +886,8 @@ Public Class ClassKitap
             Select Case UzantıMetin
                 Case ".hzg"
                     Kitap.GünceleştirmeAdresi = Trim(Adres)
+                Case Else
+                    Kitap.GünceleştirmeAdresi = ""
             End Select
             If Kitap.GünceleştirmeAdresi <> "" Then
                 KitapAdresi = DosyaYolunuAl(Kitap.GünceleştirmeAdresi)
@@ -1051,6 +1053,7 @@ Public Class ClassKitap
                 GeçiciMesaj.Göster(Dil.msjKitapKaydediliyor & vbNewLine & Dil.msjLütfenBekleyiniz, 200) : Threading.Thread.Sleep(0)
                 Dump("book_" & KitapAdı, KaydetmeAdresi, enmDosyaTipi.Kitap, True)
                 GeçiciMesaj.Göster(Dil.msjKitapKaydedildi, 2)
+                Geri = True
                 Threading.Thread.Sleep(0)
                 Kapat()
             Catch
@@ -1059,6 +1062,7 @@ Public Class ClassKitap
                 Kapat()
             End Try
         End If
+        Return Geri
     End Function
     Public Function Ekle() As Boolean
         Dim DosyaYolu As String
