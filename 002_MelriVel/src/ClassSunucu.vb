@@ -303,7 +303,7 @@ Public Class ClassSunucu
         If Indis >= 0 Then
             frmSunucu.listeOgrenci.Rows(Indis).Cells("Dosya").Value = "KAPAK AÇIK"
         Else
-            frmSunucu.listeOgrenci.Rows(Indis).Cells("Dosya").Value = "Hata-Test Kapağı Gösterilemedi"
+            frmSunucu.Text = "Hata-Test Kapağı Gösterilemedi"
         End If
     End Sub
 
