@@ -121,11 +121,12 @@ Public Class ClassSunucuClient
 
     Private Function WordeKaydet() As Boolean
         KaydedilenCevapDosyası = GetTempDirectory() & "\" & Test.ÖnEkOluştur() & ".doc"
+        If IO.File.Exists(KaydedilenCevapDosyası) Then IO.File.Delete(KaydedilenCevapDosyası)
         Yazdırılan = 4
         Yazdır.SorularYazdırılıyor = False
         frmYazdir.ShowDialog(frmIstatistikRapor)
 
-        Return True
+        Return IO.File.Exists(KaydedilenCevapDosyası)
     End Function
 
     Private Function CevapKaydet() As Boolean
