@@ -854,9 +854,9 @@ Module mdlPanelGörünüm
         frmTaban.inceleBayraksızları.Visible = Test.GosterBayrak <> 0
 
         ' The back button is forced hidden when a time limit applies (SureTipi > 0) and the limit
-        ' is reached. For example, a limit of 30 hides it once the minute part of the elapsed time
+        ' is reached. For example, a limit of 30 hides it once the elapsed time, in whole minutes,
         ' is 30 or more. This overrides the flag set at the top of this method.
-        If Test.SüreSınırıHesaplanan <= DateAndTime.Minute(Test.GeçenSüreDate) And Test.SureTipi > 0 Then
+        If Test.SüreSınırıHesaplanan <= DateAndTime.Hour(Test.GeçenSüreDate) * 60 + DateAndTime.Minute(Test.GeçenSüreDate) And Test.SureTipi > 0 Then
             frmIstatistikRapor.btnGeriDon.Visible = False
         End If
 
