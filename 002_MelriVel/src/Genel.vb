@@ -360,6 +360,8 @@ Module Genel
             ' The label is never shown; it only supplies a Graphics for measuring.
             grG = sütun.CreateGraphics
             YazıAlanı = grG.MeasureString(Yazı, Tip)
+            grG.Dispose()
+            sütun.Dispose()
             ' Padding of 20 by 10 is added to the measured text, and the text starts at half of it
             ' so it sits centred. Text measuring 80 by 15 gives a 100 by 25 bitmap with the text
             ' at (10, 5), which becomes 25 by 100 after rotation.
@@ -398,7 +400,14 @@ Module Genel
             buyuk.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         End If
         gr.Dispose()
-        Return buyuk.Image
+        Fırça.Dispose()
+        nakaraFırça.Dispose()
+        bmp2.Dispose()
+        nakaranPick.Image = Nothing
+        buyuk.Image = Nothing
+        nakaranPick.Dispose()
+        buyuk.Dispose()
+        Return bmp
     End Function
 
     Public Property AçılışŞifresi() As String
@@ -520,7 +529,7 @@ Module Genel
             GercekIpMi = False
         Else
             For ipAra2 = 0 To 3
-                If strSüzge(ipAra2) <= 0 Or strSüzge(ipAra2) >= 255 Then GercekIpMi = False
+                If (ipAra2 = 0 And strSüzge(ipAra2) <= 0) Or strSüzge(ipAra2) >= 255 Then GercekIpMi = False
             Next
         End If
     End Function
@@ -595,6 +604,9 @@ Module Genel
             EpostaGönder = True
         Catch ex As Exception
             EpostaGönder = False
+        Finally
+            If Posta IsNot Nothing Then Posta.Dispose()
+            If ePostaBağlantısı IsNot Nothing Then ePostaBağlantısı.Dispose()
         End Try
 
 
