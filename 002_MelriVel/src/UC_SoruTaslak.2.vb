@@ -97,13 +97,16 @@ Partial Public Class UC_SoruTaslak
 
     End Sub
 
+    Private Shared SurukleImleci As Cursor
+
     Private Sub PicTutacak_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles PicTutacak.GiveFeedback
         ' This must be False, or Windows Forms keeps its default drag cursor.
         e.UseDefaultCursors = False
 
         ' Effect is a set of flags, so the Copy bit is tested by masking.
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
-            Cursor.Current = New Cursor(My.Resources.Surukle3.GetHicon())
+            If SurukleImleci Is Nothing Then SurukleImleci = New Cursor(My.Resources.Surukle3.GetHicon())
+            Cursor.Current = SurukleImleci
         End If
 
     End Sub
@@ -275,7 +278,8 @@ Partial Public Class UC_SoruTaslak
     Private Sub PanelUst_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles PanelUst.GiveFeedback
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
-            Cursor.Current = New Cursor(My.Resources.Surukle3.GetHicon())
+            If SurukleImleci Is Nothing Then SurukleImleci = New Cursor(My.Resources.Surukle3.GetHicon())
+            Cursor.Current = SurukleImleci
         End If
     End Sub
 
