@@ -41,7 +41,7 @@ Public Class ClassYazdirmaÖZellikleriTestSoruları
     <CategoryAttribute("Yazdırma Özellikleri"), _
      Description("---"), _
      DisplayName("Soruları karıştır ve farklı guruplar oluştur"), _
-    System.ComponentModel.DefaultValueAttribute("1")> Public Property GrupSayısı() As Byte
+    System.ComponentModel.DefaultValueAttribute(CByte(1))> Public Property GrupSayısı() As Byte
         Get
             Return Yazdır.SorularGurupSayisi
         End Get
@@ -76,7 +76,7 @@ Public Class ClassYazdirmaÖZellikleriTestSoruları
     <CategoryAttribute("Yazdırma Özellikleri"), _
     Description("---"), _
      DisplayName("Sayfadaki Sütun Sayısı"), _
-    System.ComponentModel.DefaultValueAttribute(1)> Public Property SütunSayısı() As Byte
+    System.ComponentModel.DefaultValueAttribute(CByte(1))> Public Property SütunSayısı() As Byte
         Get
             Return Yazdır.SorularSütunSayısı
         End Get
