@@ -526,7 +526,7 @@ Public Class clsBiçimNumaraMetinKonumu
     ''' This object holds no state of its own. Both properties read and write the string fields of
     ''' Yazdır, so every instance shows and changes the same values.
     ''' </summary>
-    <DisplayName("Sekme Boşluğu Başlangıcı"), Description("Bir değer girin"), Category("Numara"), DefaultValue("0")>
+    <DisplayName("Sekme Boşluğu Başlangıcı"), Description("Bir değer girin"), Category("Numara"), DefaultValue(0.0)>
     Public Property SekmeBoşluğuBaşlangıcı() As Double
         Get
             ' CDbl and ToString both use the current culture, so the stored text reads back only
@@ -538,7 +538,7 @@ Public Class clsBiçimNumaraMetinKonumu
             Yazdır.NumaraSekmeBoşluğu = value.ToString
         End Set
     End Property
-    <DisplayName("Girinti Yeri"), Description("Bir değer girin"), Category("Numara"), DefaultValue(0)>
+    <DisplayName("Girinti Yeri"), Description("Bir değer girin"), Category("Numara"), DefaultValue(0.0)>
     Public Property GirintiYeri() As Double
         Get
             Return CDbl(Yazdır.NumaraGirintiYeri)
@@ -556,7 +556,7 @@ Friend Class clsBiçimNumaraMetinKonumuConverter
     End Function
     Public Overrides Function ConvertFrom(ByVal context As ITypeDescriptorContext, ByVal culture As System.Globalization.CultureInfo, ByVal value As Object) As Object
         If TypeOf value Is String Then
-            ' Parse errors are swallowed, and the call then ends in Nothing.
+            ' Parse errors are passed on to the caller.
             Try
                 ' Expects exactly two parts split by a semicolon. Under a comma-decimal culture,
                 ' "2;0,5" gives a tab start of 2 and an indent of 0.5. Any other part count
@@ -564,14 +564,16 @@ Friend Class clsBiçimNumaraMetinKonumuConverter
                 Dim s As String() = Split(CStr(value), ";")
                 If Not IsNothing(s) And s.Length = 2 Then
                     Dim res As New clsBiçimNumaraMetinKonumu
-                    ' Each assignment writes straight through to Yazdır, so if the second part
-                    ' fails to parse, the first value has already been stored.
+                    ' Each assignment writes straight through to Yazdır, so the second part
+                    ' is parsed before anything is stored.
+                    Dim Girinti As Double
+                    If Not IsNothing(s(1)) Then Girinti = CDbl(s(1))
                     If Not IsNothing(s(0)) Then res.SekmeBoşluğuBaşlangıcı = CDbl(s(0))
-                    If Not IsNothing(s(1)) Then res.GirintiYeri = CDbl(s(1))
+                    If Not IsNothing(s(1)) Then res.GirintiYeri = Girinti
                     Return res
                 End If
             Catch ex As Exception
-
+                Throw
             End Try
         End If
         Return Nothing
