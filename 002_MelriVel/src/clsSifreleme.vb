@@ -28,7 +28,7 @@ Public Class clsSifreleme
         oTrip.Key = oMD5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(sKey))
         oTrip.Mode = CipherMode.ECB
         oTrans = oTrip.CreateEncryptor
-        outBuff = ASCIIEncoding.ASCII.GetBytes(sIn)
+        outBuff = Encoding.UTF8.GetBytes(sIn)
         Return Convert.ToBase64String(oTrans.TransformFinalBlock(outBuff, 0, outBuff.Length))
     End Function
 
@@ -42,7 +42,7 @@ Public Class clsSifreleme
         oTrip.Mode = CipherMode.ECB
         oTrans = oTrip.CreateDecryptor
         inBuff = Convert.FromBase64String(sOut)
-        Return ASCIIEncoding.ASCII.GetString(oTrans.TransformFinalBlock(inBuff, 0, inBuff.Length))
+        Return Encoding.UTF8.GetString(oTrans.TransformFinalBlock(inBuff, 0, inBuff.Length))
     End Function
 
     Public Function ToMD5(ByVal ClearText As String) As String
