@@ -48,11 +48,15 @@ Public Class cls_ftpClass
     r.Method = Net.WebRequestMethods.Ftp.GetFileSize
     Try
       response = r.GetResponse()
+      response.Close()
     Catch ex As WebException
       response = ex.Response
 
-      ' Only a file-unavailable reply counts as absent. Any other WebException that carries a
-      ' response falls through to True.
+      ' Only a file-unavailable reply, or no reply at all, counts as absent. Any other
+      ' WebException that carries a response falls through to True.
+      If response Is Nothing Then
+        Return False
+      End If
       If Net.FtpStatusCode.ActionNotTakenFileUnavailable = _
         response.StatusCode Then
         Return False
@@ -99,7 +103,7 @@ Public Class cls_ftpClass
     r.Credentials = New Net.NetworkCredential(Kullanıcı, Şifre)
     r.Method = Net.WebRequestMethods.Ftp.GetFileSize
     Try
-      dosyaboyutu_ = r.GetResponse().ContentLength
+      dosyaboyutu_ = GetSize(r)
     Catch ex As WebException
       response = ex.Response
       ' Any WebException with a response yields 0 because dosyaboyutu_ starts at 0. So 0 means
@@ -122,7 +126,7 @@ Public Class cls_ftpClass
     Dim _istek As System.Net.FtpWebRequest
     Dim _yanıt As System.Net.FtpWebResponse
     If Not AnaKlasör = "" Then
-      _dizin = Host & "/" & AnaKlasör & "/" & KlasörAdı
+      _dizin = Host & "/" & AnaKlasör.TrimStart("/"c) & "/" & KlasörAdı
     Else
       _dizin = Host & "/" & KlasörAdı
     End If
@@ -230,6 +234,7 @@ Public Class cls_ftpClass
       _yanıt = CType(_istek.GetResponse, System.Net.FtpWebResponse)
       ' Success only when the server answers ClosingData after the data is sent.
       Upload = (_yanıt.StatusCode = System.Net.FtpStatusCode.ClosingData)
+      _yanıt.Close()
     Catch ex As Exception
       Upload = False
     End Try
@@ -280,6 +285,8 @@ Public Class cls_ftpClass
           bytesTransferred = readFromSourceStream.Read(buffer, 0, blockSize)
         Catch ex As Exception
           MsgBox(Err.Description)
+          readFromSourceStream.Close()
+          Return False
         End Try
       End While
       requestStream.Close()
@@ -378,6 +385,8 @@ Public Class cls_ftpClass
           bytesTransferred = readFromSourceStream.Read(buffer, 0, blockSize)
         Catch ex As Exception
           MsgBox(Err.Description)
+          readFromSourceStream.Close()
+          Return False
         End Try
       End While
 
@@ -423,8 +432,8 @@ Public Class cls_ftpClass
   End Function
 
   ''' <summary>
-  ''' Returns the local temp path, or "" on any failure. GuncellemeBilgisiGetir relies on "" to mean
-  ''' no index on the server.
+  ''' Returns the local temp path, or "" on any failure. GuncellemeBilgisiGetir then checks the
+  ''' server for an index before creating one.
   ''' </summary>
   Public Function Download(ByVal DosyaAdı As String) As String
     Dim geliciKlasör As String = ""
@@ -474,8 +483,8 @@ Public Class cls_ftpClass
     Dim FormatlıBoyut As String
     yeniPaketAdı = "Paket" & PaketNo & ".hzg"
     HedefDosya = UpdateKlasörüYoluFtp & "/" & yeniPaketAdı
-    ' The size is fetched first for the label and the progress range. It is also the loop's only
-    ' stop condition.
+    ' The size is fetched first for the label and the progress range. It is also the number of
+    ' bytes the loop expects.
     Boyut = DosyaBoyutu(HedefDosya)
 
     FormatlıBoyut = GetFileSize(Boyut)
@@ -514,7 +523,7 @@ Public Class cls_ftpClass
       bytesTransferred = ftpStrm.Read(buffer, 0, blockSize)
       Dim VeriAktarılan As Long = 0
 
-      ' The loop ends when Boyut bytes have been written, not when the stream reports its end.
+      ' The loop ends when Boyut bytes have been written, or earlier if the stream ends or a block fails.
       Do While Boyut > VeriAktarılan
         Try
           If bytesTransferred > 0 Then
@@ -529,12 +538,15 @@ Public Class cls_ftpClass
             ' Each 4096-byte block adds a 300 ms pause. A 1 MB file of 256 blocks spends about 77
             ' s sleeping.
             Threading.Thread.Sleep(300)
+          Else
+            Exit Do
           End If
           If progressBar1.Value = 40 Then
             progressBar1.Value = 40
           End If
         Catch ex As Exception
           MsgBox(Err.Description)
+          Exit Do
         End Try
 
       Loop
@@ -543,7 +555,7 @@ Public Class cls_ftpClass
       _yanıt.Close()
       geciciFileStream.Flush()
       geciciFileStream.Close()
-      geciciPaket = geciciDizin  'Geçici Klasör İsmini Geri Döndür
+      If VeriAktarılan >= Boyut Then geciciPaket = geciciDizin 'Geçici Klasör İsmini Geri Döndür
     Catch ex As Exception
       MsgBox(Err.Description)
     End Try
@@ -621,12 +633,15 @@ Public Class cls_ftpClass
             End If
             bytesTransferred = ftpStrm.Read(buffer, 0, blockSize)
             Threading.Thread.Sleep(300)
+          Else
+            Exit Do
           End If
           If progressBar1.Value = 40 Then
             progressBar1.Value = 40
           End If
         Catch ex As Exception
           MsgBox(Err.Description)
+          Exit Do
         End Try
 
       Loop
@@ -636,7 +651,7 @@ Public Class cls_ftpClass
       geciciFileStream.Flush()
       geciciFileStream.Close()
 
-      geciciPaket = geciciDizin  'Geçici Klasör İsmini Geri Döndür
+      If VeriAktarılan >= Boyut Then geciciPaket = geciciDizin 'Geçici Klasör İsmini Geri Döndür
     Catch ex As Exception
       MsgBox(Err.Description)
     End Try
@@ -693,8 +708,8 @@ Public Class cls_ftpClass
   End Function
 
   ''' <summary>
-  ''' Acts on z_mdlDegiskenler.FtpYukleme, not on Me. If no index downloads, one is created on the
-  ''' server, and indexYoluTemp stays "" on that path.
+  ''' Acts on z_mdlDegiskenler.FtpYukleme, not on Me. If no index downloads and none exists, one is
+  ''' created on the server, and indexYoluTemp stays "" on that path.
   ''' </summary>
   Public Function GuncellemeBilgisiGetir() As Boolean
     Dim Basarılı As Object = False
@@ -703,7 +718,7 @@ Public Class cls_ftpClass
     If z_mdlDegiskenler.FtpYukleme.indexYoluTemp <> "" Then
       Basarılı = True
     Else 'Güncelleme Indexi Bulunamadı. Sıfırdan Oluştur..
-      If z_mdlDegiskenler.FtpYukleme.indexOluştur Then  'İlk kez İndeks Dosyası Oluşturur..
+      If Not z_mdlDegiskenler.FtpYukleme.indexVarMı() AndAlso z_mdlDegiskenler.FtpYukleme.indexOluştur Then  'İlk kez İndeks Dosyası Oluşturur..
         Basarılı = True
       End If
     End If
@@ -842,12 +857,15 @@ Public Class cls_ftpClass
             End If
             bytesTransferred = ftpStrm.Read(buffer, 0, blockSize)
             Threading.Thread.Sleep(300)
+          Else
+            Exit Do
           End If
           If progressBar1.Value = 40 Then
             progressBar1.Value = 40
           End If
         Catch ex As Exception
           MsgBox(Err.Description)
+          Exit Do
         End Try
 
       Loop
@@ -857,7 +875,7 @@ Public Class cls_ftpClass
       geciciFileStream.Flush()
       geciciFileStream.Close()
 
-      geciciPaket = geciciDizin  'Geçici Klasör İsmini Geri Döndür
+      If VeriAktarılan >= Boyut Then geciciPaket = geciciDizin 'Geçici Klasör İsmini Geri Döndür
     Catch ex As Exception
       MsgBox(Err.Description)
     End Try
