@@ -319,7 +319,9 @@ Partial Public Class frmEkleSoru
         ' CInt rounds the text to a whole number and throws if it is not numeric. The Single
         ' therefore only ever holds integer sizes.
         MatBoyutu = CInt(cmbMatSoruBoyutu.Text)
+        Dim EskiMatResmi As Image = picMat.Image
         picMat.Image = MathMLControl1.MC_export2Image(MatBoyutu)
+        If EskiMatResmi IsNot Nothing Then EskiMatResmi.Dispose()
         ' The clipboard is replaced by the formula image, and ÇizilmişMatResminiEkle pastes it
         ' from there.
         Clipboard.Clear()
@@ -361,7 +363,7 @@ Partial Public Class frmEkleSoru
     ''' </summary>
     Private Sub MatKontrolOlustur()
         If MatKontrolOlusturuldu = False Then
-            lblYukleniyor.Left = (panMat.Width - lblYukleniyor.Left) / 2
+            lblYukleniyor.Left = (panMat.Width - lblYukleniyor.Width) / 2
             lblYukleniyor.Height = TableLayoutPanel1.Height / 2
             ' Lets the loading label paint before the control is constructed.
             Application.DoEvents()
@@ -521,12 +523,17 @@ Partial Public Class frmEkleSoru
         End If
     End Sub
 
+    Private SürüklemeİmleciÖnbellek As Cursor = Nothing
+
     Private Sub LabelUst_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles LabelUst.GiveFeedback
         ' The custom cursor is shown only when Copy is among the drag effects. For other effects
         ' the default cursors stay off.
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
-            Cursor.Current = New Cursor(My.Resources.Surukle3.GetHicon())
+            If SürüklemeİmleciÖnbellek Is Nothing Then
+                SürüklemeİmleciÖnbellek = New Cursor(My.Resources.Surukle3.GetHicon())
+            End If
+            Cursor.Current = SürüklemeİmleciÖnbellek
         End If
     End Sub
 
