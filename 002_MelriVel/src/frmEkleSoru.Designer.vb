@@ -182,5 +182,5 @@ Partial Class frmEkleSoru
     Public ResimÇekmeNeredenTıklandı As ResimÇekmeNereden
     Public SoruTipiDeğiştiriliyor As Boolean
 
-    Private Declare Ansi Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Declare Ansi Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 End Class

@@ -20,7 +20,7 @@ int GetWindowPlacement(void *pencere, void *yer) { (void)pencere; (void)yer; ret
 int SetWindowPlacement(void *pencere, const void *yer) { (void)pencere; (void)yer; return 0; }
 
 /* No key reaches any window. */
-void keybd_event(uint8_t tus, uint8_t tarama, int64_t bayrak, int64_t ek) { (void)tus; (void)tarama; (void)bayrak; (void)ek; }
+void keybd_event(uint8_t tus, uint8_t tarama, int32_t bayrak, int32_t ek) { (void)tus; (void)tarama; (void)bayrak; (void)ek; }
 
 /* Messages (the screen power command) go nowhere; the result is 0. */
 intptr_t SendMessageA(void *pencere, uint32_t ileti, int32_t w, int32_t l) { (void)pencere; (void)ileti; (void)w; (void)l; return 0; }
