@@ -23,14 +23,15 @@ Public Class frmGit
     Private Sub btnGit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGit.Click
         If Kitap.Açık Or Test.AçıkVeyaGözdenGeçiriliyor Then
             If IsNumeric(txtGit.Text) Then
+                Dim numara As Double = Math.Min(Math.Max(Val(txtGit.Text), Integer.MinValue), Integer.MaxValue)
                 If rbSayfa.Checked Then
                     ' Dispose runs only on success, so an out-of-range number leaves the dialog
                     ' open.
-                    If SayfayaGit(CInt(Val(txtGit.Text))) Then
+                    If SayfayaGit(CInt(numara)) Then
                         Dispose()
                     End If
                 Else
-                    If SoruyaGit(CInt(Val(txtGit.Text))) Then
+                    If SoruyaGit(CInt(numara)) Then
                         Dispose()
                     End If
                 End If
