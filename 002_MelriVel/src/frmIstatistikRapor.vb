@@ -54,7 +54,9 @@ Public Class frmIstatistikRapor
         ' The chart must be in the collection before GetBitmap, or nothing is drawn.
         chartlar.Add(Pasta)
         Pasta.Explosion = 10
+        Dim eskiResim As Image = PictureBox1.Image
         PictureBox1.Image = engine.GetBitmap
+        If eskiResim IsNot Nothing Then eskiResim.Dispose()
 
     End Sub
 
