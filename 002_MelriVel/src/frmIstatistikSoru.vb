@@ -3,8 +3,8 @@ Public Class frmIstatistikSoru
     Private Cumle() As String
     Private Deger As String
     ''' <summary>
-    ''' Holds indexes 0 to 100, so Boy must stay at or below 100; the subtopic case sets Boy from
-    ''' the subtopic count. Each case writes every index from 0 to Boy, so values left from an
+    ''' Holds at least indexes 0 to 100; the subtopic case sets Boy from the subtopic count and
+    ''' enlarges it when needed. Each case writes every index from 0 to Boy, so values left from an
     ''' earlier selection are never read.
     ''' </summary>
     Private Sonuclar(100) As Integer
@@ -247,6 +247,7 @@ Public Class frmIstatistikSoru
                 Boy = db.AltkonuSayısı - 1
 
                 ReDim Cumle(Boy)
+                ReDim Sonuclar(Math.Max(Boy, 100))
                 For Tur = 1 To db.AltkonuSayısı
                     Cumle(Tur - 1) = db.Altkonular(Tur)
                 Next
@@ -270,7 +271,9 @@ Public Class frmIstatistikSoru
             End If
         Next i
         Resim = engine.GetBitmap
+        Dim Eski As Image = PictureBox1.Image
         PictureBox1.Image = Resim
+        If Eski IsNot Nothing Then Eski.Dispose()
 
     End Sub
 
