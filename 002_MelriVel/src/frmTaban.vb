@@ -24,5 +24,5 @@ Partial Class frmTaban
     ''' effect here. winmm.dll is loaded on the first call rather than when the form loads, so a
     ''' missing library shows up as an exception at that call.
     ''' </summary>
-    Private Declare Ansi Function waveOutGetNumDevs Lib "winmm.dll" () As Long
+    Private Declare Ansi Function waveOutGetNumDevs Lib "winmm.dll" () As Integer
 End Class
