@@ -1038,6 +1038,7 @@ Public Class ClassYazdırma
                 With SunucuClient
                     Sayfa.SaveAs(.KaydedilenCevapDosyası, Word.WdSaveFormat.wdFormatDocument)
                 End With
+                KitapYazdir.Quit()
             Else
                 'Aç:
                 KitapYazdir.Visible = True
@@ -1062,8 +1063,8 @@ Public Class ClassYazdırma
         Sayfa.PageSetup.RightMargin = Sayfa.Application.CentimetersToPoints(Yazdır.KağıtKenarBoşluğuSağ)
         Sayfa.PageSetup.TopMargin = Sayfa.Application.CentimetersToPoints(Yazdır.KağıtKenarBoşluğuÜst)
         Sayfa.PageSetup.BottomMargin = Sayfa.Application.CentimetersToPoints(Yazdır.KağıtKenarBoşluğuAlt)
-        Sayfa.Paragraphs.SpaceAfter = Yazdır.KağıtParagrafAralığıÖnce
-        Sayfa.Paragraphs.SpaceBefore = Yazdır.KağıtParagrafAralığıSonra
+        Sayfa.Paragraphs.SpaceAfter = Yazdır.KağıtParagrafAralığıSonra
+        Sayfa.Paragraphs.SpaceBefore = Yazdır.KağıtParagrafAralığıÖnce
         ' KağıtDurumu goes straight to Word as an orientation value: 0 is portrait and 1 is
         ' landscape.
         Sayfa.PageSetup.Orientation = Yazdır.KağıtDurumu
@@ -1367,8 +1368,9 @@ Public Class ClassYazdırma
         frmYazdir.lblBilgi.Text = "Cevap Anahtarı yazdırılıyor."
 
         Yazdır.CevapAnahtarıSoruSayısı = db.SoruSayısı
-        ' A nonzero remainder adds one to the count before the row count is taken.
-        If Yazdır.CevapAnahtarıSoruSayısı Mod Yazdır.CevaplarAnahtarSütunSayısı Then Yazdır.CevapAnahtarıSoruSayısı += 1
+        ' A nonzero remainder raises the count to the next multiple of the key column count before
+        ' the row count is taken.
+        If Yazdır.CevapAnahtarıSoruSayısı Mod Yazdır.CevaplarAnahtarSütunSayısı Then Yazdır.CevapAnahtarıSoruSayısı += Yazdır.CevaplarAnahtarSütunSayısı - Yazdır.CevapAnahtarıSoruSayısı Mod Yazdır.CevaplarAnahtarSütunSayısı
 
         ' The row count is rounded down. With 9 questions in 2 key columns the count becomes 10,
         ' and 10 / 2 gives 5 rows. The tenth cell gets only a number because it is past
@@ -1439,7 +1441,7 @@ Public Class ClassYazdırma
                         If Not Yazdır.SorularYazdırılıyor Then
                             Select Case Yazdırılan
                             Case 1, 3
-                                Select Case Yazdır.Seçenekler(SoruNo, 1)
+                                Select Case Yazdır.Seçenekler(SoruNo, If(Yazdırılan = 1, 1, 3))
                                     Case 0
                                     Case 1
                                         CevapTablosu.Cell(SoruSatır, TablodakiSütunSayısı + 1).Range.Bold = True
@@ -1449,7 +1451,7 @@ Public Class ClassYazdırma
                                         CevapTablosu.Cell(SoruSatır, TablodakiSütunSayısı + 2).Shading.BackgroundPatternColor = Word.WdColor.wdColorBlue
                                 End Select
                             Case 4
-                                Select Case Yazdır.Seçenekler(SoruNo, 1)
+                                Select Case Yazdır.Seçenekler(SoruNo, 3)
                                     Case 0
                                     Case 1
                                         Caprazla(CevapTablosu, SoruSatır, TablodakiSütunSayısı + 1)

@@ -116,6 +116,13 @@ Namespace Microsoft.Office.Interop.Word
         Public Function CentimetersToPoints(ByVal Centimeters As Single) As Single
             Return Centimeters * 28.35F
         End Function
+
+        ''' <summary>Ends Word: every open document is closed unsaved.</summary>
+        Public Sub Quit()
+            For Each Belge As Document In Documents.Liste.ToArray
+                Belge.Close()
+            Next
+        End Sub
     End Class
 
     Public Class Documents

@@ -12,10 +12,10 @@ Public Class YazdirmaTestleri
 
     Private Shared Sub SorularıVeCevaplarıYazdır()
         AçılışıBekle()
-        KitapOluştur("yazdirma", 3)
+        KitapOluştur("yazdirma", 5)
         Dim metin As String = BelgeMetni(Yazdır(Arayüzden(Function() Ana().YazdırSoruları)))
         Dim konum As Integer = -1
-        For n As Integer = 1 To 3
+        For n As Integer = 1 To 5
             For Each parça As String In {n & "." & vbTab & "Soru metni " & n, "A)" & vbTab & "Seçenek " & n & "a",
                                          "B)" & vbTab & "Seçenek " & n & "b", "C)" & vbTab & "Seçenek " & n & "c"}
                 Dim yeni As Integer = metin.IndexOf(parça, konum + 1)
@@ -24,6 +24,11 @@ Public Class YazdirmaTestleri
             Next
         Next
         Assert.True(metin.IndexOf("CEVAP ANAHTARI", konum) > konum)
+        ' Dört sütunlu anahtarın satırları her soruyu tutar: beş soruda beşincisi de harfleriyle yazılır.
+        Dim anahtar As String = metin.Substring(metin.IndexOf("CEVAP ANAHTARI", konum))
+        For n As Integer = 1 To 5
+            Assert.Contains(n & "ABC", anahtar)
+        Next
 
         Dim cevaplar As String = Yazdır(Arayüzden(Function() Ana().YazdırCevapları))
         Arayüzde(Sub()
