@@ -10,7 +10,7 @@ Imports System.ComponentModel
 Public Class ClassYazdırmaAçılırListeleri
     <DisplayName("Başlangıç")> _
     <Description("Bir değer girin")> _
-    <DefaultValue("0")> _
+    <DefaultValue(0)> _
     Public Property Başlangıç() As Integer
         Get
             Return z_mdlDegiskenler.Yazdır.NumaraBaşlangıç
@@ -65,13 +65,14 @@ Friend Class clsBiçimNumaraConverter
                 If Not IsNothing(Parts) And Parts.Length = 3 Then
                     Dim Biçim As New ClassYazdırmaAçılırListeleri
                     ' Each setting changes as its part is parsed. If the start is not numeric, the
-                    ' conversion error is swallowed and the prefix and suffix keep their old
+                    ' conversion error is passed on and the prefix and suffix keep their old
                     ' values.
                     If Not IsNothing(Parts(0)) Then Biçim.Başlangıç = CType(Parts(0), Integer)
                     If Not IsNothing(Parts(1)) Then Biçim.ÖnEk = CStr(Parts(1))
                     If Not IsNothing(Parts(2)) Then Biçim.SonEk = CStr(Parts(2))
                 End If
             Catch ex As Exception
+                Throw
             End Try
         End If
         ' Callers get Nothing back. The parsed values reach the program only through the setters
@@ -94,7 +95,7 @@ Friend Class clsBiçimNumaraConverter
         If destinationType Is GetType(ClassYazdırmaAçılırListeleri) Then
             Return True
         Else
-            Return MyBase.CanConvertFrom(context, destinationType)
+            Return MyBase.CanConvertTo(context, destinationType)
         End If
     End Function
 End Class
