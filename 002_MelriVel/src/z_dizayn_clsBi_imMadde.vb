@@ -79,10 +79,10 @@ Friend Class clsBiçimMaddeConverter
 
     End Function
     Public Overrides Function CanConvertTo(ByVal context As ITypeDescriptorContext, ByVal destinationType As System.Type) As Boolean
-        If destinationType Is GetType(clsBiçimMadde) Then
+        If destinationType Is GetType(String) Then
             Return True
         Else
-            Return MyBase.CanConvertFrom(context, destinationType)
+            Return MyBase.CanConvertTo(context, destinationType)
         End If
     End Function
 
