@@ -71,17 +71,21 @@ Friend Class clsKağıtKenarBosluklariConverter
                 If Not IsNothing(Parts) And Parts.Length = 4 Then
 
                     Dim Boşluk As New clsKağıtKenarBosluklari
-                    ' Margins are written one at a time, in order. With "1;x;2;3" the top is set
-                    ' to 1, the failed bottom conversion is swallowed, and left and right stay
+                    ' All four parts are converted before any margin is written. With "1;x;2;3"
+                    ' the failed bottom conversion is reported and every margin stays
                     ' unchanged.
-                    If Not IsNothing(Parts(0)) Then Boşluk.Üst = CType(Parts(0), Double)
-                    If Not IsNothing(Parts(1)) Then Boşluk.Alt = CType(Parts(1), Double)
-                    If Not IsNothing(Parts(2)) Then Boşluk.Sol = CType(Parts(2), Double)
-                    If Not IsNothing(Parts(3)) Then Boşluk.Sağ = CType(Parts(3), Double)
+                    Dim dÜst As Double = CType(Parts(0), Double)
+                    Dim dAlt As Double = CType(Parts(1), Double)
+                    Dim dSol As Double = CType(Parts(2), Double)
+                    Dim dSağ As Double = CType(Parts(3), Double)
+                    If Not IsNothing(Parts(0)) Then Boşluk.Üst = dÜst
+                    If Not IsNothing(Parts(1)) Then Boşluk.Alt = dAlt
+                    If Not IsNothing(Parts(2)) Then Boşluk.Sol = dSol
+                    If Not IsNothing(Parts(3)) Then Boşluk.Sağ = dSağ
 
                 End If
             Catch ex As Exception
-
+                Throw
             End Try
 
         End If
@@ -103,10 +107,10 @@ Friend Class clsKağıtKenarBosluklariConverter
 
     End Function
     Public Overrides Function CanConvertTo(ByVal context As ITypeDescriptorContext, ByVal destinationType As System.Type) As Boolean
-        If destinationType Is GetType(clsKağıtKenarBosluklari) Then
+        If destinationType Is GetType(String) Then
             Return True
         Else
-            Return MyBase.CanConvertFrom(context, destinationType)
+            Return MyBase.CanConvertTo(context, destinationType)
         End If
     End Function
 
