@@ -50,14 +50,15 @@ Friend Class clsParagrafAralığıConverter
                 If Not IsNothing(Parts) And Parts.Length = 2 Then
 
                     Dim Aralığı As New clsParagrafAralığı
-                    ' A non-numeric before part stops the parse and leaves after untouched. A
-                    ' fractional one is rounded to an integer by the conversion.
+                    ' Both parts are converted before either is stored, so a non-numeric part
+                    ' changes nothing. A fractional before part is rounded to an integer.
+                    Dim Sonra As Double = CType(Parts(1), Double)
                     If Not IsNothing(Parts(0)) Then Aralığı.Önce = CType(Parts(0), Integer)
-                    If Not IsNothing(Parts(1)) Then Aralığı.Sonra = CType(Parts(1), Double)
+                    If Not IsNothing(Parts(1)) Then Aralığı.Sonra = Sonra
 
                 End If
             Catch ex As Exception
-
+                Throw New ArgumentException(ex.Message, ex)
             End Try
 
         End If
@@ -76,10 +77,10 @@ Friend Class clsParagrafAralığıConverter
 
     End Function
     Public Overrides Function CanConvertTo(ByVal context As ITypeDescriptorContext, ByVal destinationType As System.Type) As Boolean
-        If destinationType Is GetType(clsParagrafAralığı) Then
+        If destinationType Is GetType(String) Then
             Return True
         Else
-            Return MyBase.CanConvertFrom(context, destinationType)
+            Return MyBase.CanConvertTo(context, destinationType)
         End If
     End Function
 End Class
