@@ -58,14 +58,16 @@ Module z_mdlKitapEkle
                     System.Threading.Thread.Sleep(0)
                     frmTaban.Refresh()
                     KitabıKopyala()
-                    ' The library address is set to the source path passed in, not to the copy
-                    ' made in Kitaplar.
-                    db.VeritabanınınAdresi = DosyaAdresi
+                    ' The library address is set to the copy made in Kitaplar.
+                    db.VeritabanınınAdresi = YolKlasor.Kitaplar & dbGonder.Kimlik_Kitap & ".hzk"
                     Kitap.KapakGoster()
                     GeçiciMesaj.Göster(Dil.KitapBaşarıylaEklendi & vbCrLf & Dil.KaynağıSil, 2)
+                Else
+                    KitapEklemedeKullanlanVeritabanınıKapat()
                 End If
             End If
         Catch ex As Exception
+            If dbGonder.con.State = ConnectionState.Open Then KitapEklemedeKullanlanVeritabanınıKapat()
             GeçiciMesaj.Göster("Hata", 2)
             Threading.Thread.Sleep(0)
         End Try
@@ -116,7 +118,7 @@ Module z_mdlKitapEkle
 
                         KitabıKopyala()
 
-                        db.VeritabanınınAdresi = DosyaYolu
+                        db.VeritabanınınAdresi = YolKlasor.Kitaplar & dbGonder.Kimlik_Kitap & ".hzk"
                         Kitap.KapakGoster()
 
                         ' The hint to delete the source is left out only when the zip's path lies
@@ -212,9 +214,9 @@ Module z_mdlKitapEkle
 
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim DosyaYolu As String = .FileName
-                ' The comparison is case-sensitive. Only a lowercase ".hzt" file is copied
+                ' The comparison ignores case. Only a ".hzt" file is copied
                 ' directly, and every other extension goes through zip extraction.
-                If IO.Path.GetExtension(DosyaYolu) = ".hzt" Then
+                If IO.Path.GetExtension(DosyaYolu).ToLower = ".hzt" Then
                     Dim adres As String
                     ' The chosen file is used from a copy in the temp folder. CopyFile without
                     ' overwrite raises an error when a file of that name is already there, and
@@ -251,7 +253,7 @@ Module z_mdlKitapEkle
                 ' This is set before the copy or extraction, so it holds the chosen name even if
                 ' those fail.
                 Test.DosyaAdı = IO.Path.GetFileNameWithoutExtension(DosyaYolu)
-                If IO.Path.GetExtension(DosyaYolu) = ".hzt" Then
+                If IO.Path.GetExtension(DosyaYolu).ToLower = ".hzt" Then
                     Dim adres As String
                     adres = GetTempDirectory() & "\" & IO.Path.GetFileName(DosyaYolu)
                     My.Computer.FileSystem.CopyFile(DosyaYolu, adres)
