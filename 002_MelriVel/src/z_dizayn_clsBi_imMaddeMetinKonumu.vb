@@ -7,7 +7,7 @@ Imports System.ComponentModel
 Public Class clsBiçimMaddeMetinKonumu
     <DisplayName("Sekme Boşluğu Başlangıcı")> _
     <Description("Bir değer girin")> _
-    <DefaultValue("0")> _
+    <DefaultValue(0.0)> _
     <Category("Numara")> _
     Public Property SekmeBoşluğuBaşlangıcı() As Double
         Get
@@ -21,7 +21,7 @@ Public Class clsBiçimMaddeMetinKonumu
     End Property
     <DisplayName("Girinti Yeri")> _
     <Description("Bir değer girin")> _
-    <DefaultValue(0)> _
+    <DefaultValue(0.0)> _
     <Category("Numara")> _
     Public Property GirintiYeri() As Double
         Get
@@ -55,13 +55,14 @@ Friend Class clsBiçimMaddeMetinKonumuConverter
 
                 If Not IsNothing(Parts) And Parts.Length = 2 Then
                     Dim Biçim As New clsBiçimMaddeMetinKonumu
-                    ' If the indent part is not numeric, the tab value has already been written
-                    ' and stays changed.
+                    ' The indent part is converted before the tab value is written, so a
+                    ' non-numeric part changes nothing.
+                    Dim Girinti As Double = CType(Parts(1), Double)
                     If Not IsNothing(Parts(0)) Then Biçim.SekmeBoşluğuBaşlangıcı = CType(Parts(0), Double)
-                    If Not IsNothing(Parts(1)) Then Biçim.GirintiYeri = CType(Parts(1), Double)
+                    If Not IsNothing(Parts(1)) Then Biçim.GirintiYeri = Girinti
                 End If
             Catch ex As Exception
-
+                Throw
             End Try
 
         End If
@@ -81,10 +82,10 @@ Friend Class clsBiçimMaddeMetinKonumuConverter
 
     End Function
     Public Overrides Function CanConvertTo(ByVal context As ITypeDescriptorContext, ByVal destinationType As System.Type) As Boolean
-        If destinationType Is GetType(clsBiçimMaddeMetinKonumu) Then
+        If destinationType Is GetType(String) Then
             Return True
         Else
-            Return MyBase.CanConvertFrom(context, destinationType)
+            Return MyBase.CanConvertTo(context, destinationType)
         End If
     End Function
 End Class
