@@ -105,7 +105,7 @@ Public Class ClassYazdirmaPropertyGridSecenekleri
     ''' is out of range or not a number is refused before the setter runs. Zero is not refused here.
     ''' </summary>
     <System.ComponentModel.Category("Cevap Anahtarı"), _
-   System.ComponentModel.DefaultValue("1"), _
+   System.ComponentModel.DefaultValue(CByte(1)), _
    System.ComponentModel.DisplayName("Cevap Anahtarı Sütun Sayısı")> _
     <System.ComponentModel.Description("---")> _
     Public Property CevapAnahtarıSütunSayısı() As Byte
@@ -297,7 +297,7 @@ Public Class ClassYazdirmaPropertyGridSecenekleri
     ''' </summary>
     <System.ComponentModel.Category("Biçim - Soru Numaraları"), _
     System.ComponentModel.DisplayName("Numara Konumu"), _
-           System.ComponentModel.DefaultValue("0;0")> _
+           System.ComponentModel.DefaultValue(0.0)> _
     <System.ComponentModel.Description("Bir değer girin")> _
     Public Property NumaraKonumu() As Double
         Get
@@ -377,7 +377,7 @@ Public Class ClassYazdirmaPropertyGridSecenekleri
     Private _MaddeBiçimi As New clsBiçimMadde
     <System.ComponentModel.Category("Biçim - Cevap Numaraları"), _
   System.ComponentModel.DisplayName("Madde Konumu"), _
-      System.ComponentModel.DefaultValue("0")> _
+      System.ComponentModel.DefaultValue(0.0)> _
     <System.ComponentModel.Description("Bir değer girin")> _
     Public Property MaddeKonumu() As Double
         Get
@@ -539,12 +539,12 @@ Public Class ClassYazdirmaPropertyGridSecenekleri
     'Genel Sayfa Yapısı (Sütunlandırma Başlık ve Alt Bilgisi olmadan üretilecek yazdırmalar)----------------------
     <System.ComponentModel.Category("Sütunlar"), _
  System.ComponentModel.DisplayName("Sütun Sayısı"), _
- System.ComponentModel.DefaultValue(1)> _
+ System.ComponentModel.DefaultValue(CByte(1))> _
     <System.ComponentModel.Description("---")> _
     Public Property SütunSayısı() As Byte
         Get
             ' This writes Yazdır.SorularSütunSayısı, the same value the two book classes edit
-            ' through their own SütunSayısı. Their DefaultValue differs, "2" in one and 1 in the
+            ' through their own SütunSayısı. Their DefaultValue differs, 2 in one and 1 in the
             ' others, so the same stored number can show as default in one grid and as changed in
             ' another.
             SütunSayısı = Yazdır.SorularSütunSayısı
@@ -690,10 +690,10 @@ Public Class ClassYazdirmaÖZellikleriKitapSoruları
 
 
     ''' <summary>
-    ''' The default here is "2", while the other two classes use 1 for the same stored column count.
+    ''' The default here is 2, while the other two classes use 1 for the same stored column count.
     ''' </summary>
     <System.ComponentModel.Category("Yazdırma Özellikleri"), _
-    System.ComponentModel.DefaultValue("2"), _
+    System.ComponentModel.DefaultValue(CByte(2)), _
    System.ComponentModel.DisplayName("Sayfadaki Sütun Sayısı")> _
     Public Property SütunSayısı() As Byte
         Get
@@ -753,7 +753,7 @@ Public Class ClassYazdirmaÖZellikleriKitapCevapları
 
 
     <System.ComponentModel.Category("Yazdırma Özellikleri"), _
-   System.ComponentModel.DefaultValue(1), _
+   System.ComponentModel.DefaultValue(CByte(1)), _
  System.ComponentModel.DisplayName("Sayfadaki Sütun Sayısı"), _
     System.ComponentModel.Description("---")> _
     Public Property SütunSayısı() As Byte
