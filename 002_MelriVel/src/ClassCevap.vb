@@ -363,7 +363,7 @@ Public Class ClassCevap
         Dim Ad, AçılmışKlasör As String
         Çöz = False
 
-        If System.IO.Path.GetExtension(Adres) = ".hzt" Then
+        If System.IO.Path.GetExtension(Adres).ToLower = ".hzt" Then
             Dim NewAdres As String = GetTempDirectory() & "\" & System.IO.Path.GetFileName(Adres)
             My.Computer.FileSystem.CopyFile(Adres, NewAdres)
             AçılmışKlasör = NewAdres

@@ -1693,7 +1693,7 @@ Public Class ClassTest
                     Application.DoEvents()
                     frmTaban.Refresh()
 
-                    If System.IO.Path.GetExtension(YeniYol) = ".hzt" Then
+                    If System.IO.Path.GetExtension(YeniYol).ToLower = ".hzt" Then
                         Dump(AnaTestPath, YeniYol, enmDosyaTipi.TestAçık, True)
                     Else
                         Dump(AnaTestPath, YeniYol, enmDosyaTipi.Test, True)
@@ -1742,7 +1742,7 @@ Public Class ClassTest
 
                     GeçiciMesaj.Göster(Dil.msjTestSıkıştırılıyor & vbCrLf & Dil.msjLütfenBekleyiniz, 100)
                     Application.DoEvents()
-                    If System.IO.Path.GetExtension(NewFilePath) = ".hzt" Then
+                    If System.IO.Path.GetExtension(NewFilePath).ToLower = ".hzt" Then
                         Dump(AnaTestPath, NewFilePath, enmDosyaTipi.TestAçık, True)
                     Else
                         Dump(AnaTestPath, NewFilePath, enmDosyaTipi.Test, True)
@@ -2781,7 +2781,7 @@ Public Class ClassTest
         Dim Flag As Boolean = False
         Dim NewNameDb As String
         Dim KaynakDosyaPath As String = GelenDosyaYolu
-        If System.IO.Path.GetExtension(KaynakDosyaPath) = ".hzt" Then
+        If System.IO.Path.GetExtension(KaynakDosyaPath).ToLower = ".hzt" Then
             Dim DestPath As String = GetTempDirectory() & "\" & System.IO.Path.GetFileName(KaynakDosyaPath)
             My.Computer.FileSystem.CopyFile(KaynakDosyaPath, DestPath)
             KaynakDosyaPath = DestPath
