@@ -40,7 +40,7 @@ Partial Class Form1
         'panTaban
         '
         ' Columns: left margin, left page, spiral (40), right page, right margin. A test collapses
-        ' columns 2 and 3 (G_r_n__Men_Ayar.vb), so the left page takes the whole width.
+        ' columns 2 and 3 (mdlPanelGörünüm.vb), so the left page takes the whole width.
         Me.panTaban.ColumnCount = 5
         Me.panTaban.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 10.0!))
         Me.panTaban.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
