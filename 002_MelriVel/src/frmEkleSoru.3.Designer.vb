@@ -1,4 +1,0 @@
-Partial Class frmEkleSoru
-    Inherits System.Windows.Forms.Form
-
-End Class
