@@ -1,7 +1,7 @@
 Imports System.Threading
 Imports MelriVel
 
-''' <summary>Başlangıç (JOBS 1), çıkış (iş 10), açılış şifresi ve şifre pencereleri (işler 50, 61).</summary>
+''' <summary>Başlangıç, çıkış, açılış şifresi ve şifre pencereleri.</summary>
 Public Class BaslangicTestleri
 
     <Fact>

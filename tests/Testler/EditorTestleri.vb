@@ -6,8 +6,8 @@ Imports UglyToad.PdfPig.Core
 Imports UglyToad.PdfPig.Fonts.Standard14Fonts
 Imports UglyToad.PdfPig.Writer
 
-''' <summary>Soru düzenleyicinin araçları: belge tarama (iş 8), formüller ve dış matematik programları (iş 56),
-''' biçimlendirme ve resimler (iş 57).</summary>
+''' <summary>Soru düzenleyicinin araçları: belge tarama, formüller ve dış matematik programları,
+''' biçimlendirme ve resimler.</summary>
 Partial Public Class EditorTestleri
 
 #Region "Yardımcılar"

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports MelriVel
 
-''' <summary>Arama ve süzme (iş 54): Form1'in Filtre paneli (ctlFiltre).</summary>
+''' <summary>Arama ve süzme: Form1'in Filtre paneli (ctlFiltre).</summary>
 Public Class FiltreTestleri
 
     Private Shared Function Filtre() As ctlFiltre

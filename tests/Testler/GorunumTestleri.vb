@@ -1,6 +1,6 @@
 Imports MelriVel
 
-''' <summary>Görünüm ayarları (iş 49), dil (iş 51), çubuklar ve tam ekran (iş 52), tabla ve yarım pencere (iş 53).</summary>
+''' <summary>Görünüm ayarları, dil, çubuklar ve tam ekran, tabla ve yarım pencere.</summary>
 Public Class GorunumTestleri
 
     <Fact>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports MelriVel
 
 ''' <summary>
-''' Güncelleme paketleri (iş 43–47), .ci/testler'in başlattığı yerel FTP sunucusuna (stubs/yerel-ftp,
+''' Güncelleme paketleri, .ci/testler'in başlattığı yerel FTP sunucusuna (stubs/yerel-ftp,
 ''' 127.0.0.1:2121, klasörü MELRIVEL_FTP) karşı: yazar paket yayımlar, okur indirir, okur yazara soru
 ''' gönderir, yazar kullanıcı sorularını sepete alır; dosyayla paket oluşturma ve ekleme.
 ''' </summary>
@@ -23,7 +23,7 @@ Public Class GuncellemeTestleri
         SoruEkle("Birinci yeni soru")
         SoruEkle("İkinci yeni soru")
 
-        ' İş 46: yazar paketi yayımlar (Kitap▸Yazar▸Güncelleme paketi oluştur; şifre kaydedilmiş).
+        ' Yazar paketi yayımlar (Kitap▸Yazar▸Güncelleme paketi oluştur; şifre kaydedilmiş).
         Arayüzde(Sub() Kitap.GirilenSifreyiKaydet(KitapŞifresi))
         Kapak("book_deneme")
         ArayüzdeBaşlat(Sub() Ana().mYazarGuncellemePaketiOlustur.PerformClick())
@@ -57,7 +57,7 @@ Public Class GuncellemeTestleri
     End Sub
 
     Private Shared Sub OkurİndirirVeGüncelKalır()
-        ' İş 43: eski kopyayı tutan okur yazarın paketini indirir; iki yeni soru kitabına gelir.
+        ' Eski kopyayı tutan okur yazarın paketini indirir; iki yeni soru kitabına gelir.
         Kapak("book_okur")
         Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
         Dim ekle As frmGuncellemePaketiEkle = İndir()
@@ -71,7 +71,7 @@ Public Class GuncellemeTestleri
         Assert.Equal(3L, CLng(Sorgula("SELECT COUNT(*) FROM book_okur.sorular")))
     End Sub
 
-    ''' <summary>İş 44: okur kendi sorusunu yazara gönderir (user_files); iş 45: yazar onu soru sepetine alır.</summary>
+    ''' <summary>Okur kendi sorusunu yazara gönderir (user_files); yazar onu soru sepetine alır.</summary>
     Private Shared Sub OkurGönderirYazarSepeteAlır()
         Kapak("book_okur")
         ArayüzdeBaşlat(Sub() Ana().mGuncellemeYazaraSoruGonder.PerformClick())
@@ -95,7 +95,7 @@ Public Class GuncellemeTestleri
         Assert.Equal(1L, CLng(Sorgula("SELECT COUNT(*) FROM soru_sepeti.sorular WHERE Soru LIKE '%Okurun sorusu%'")))
     End Sub
 
-    ''' <summary>İş 47: yazar Kitap▸Paket▸Oluştur ile bir paketi .hzg dosyasına kaydeder, okur Kitap▸Paket▸Ekle ile ekler.</summary>
+    ''' <summary>Yazar Kitap▸Paket▸Oluştur ile bir paketi .hzg dosyasına kaydeder, okur Kitap▸Paket▸Ekle ile ekler.</summary>
     Private Shared Sub PaketDosyasıOluştur()
         Kapak("book_deneme")
         Dim dosya As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "Paket1.hzg")

@@ -2,8 +2,8 @@ Imports System.IO
 Imports MelriVel
 
 ''' <summary>
-''' Programın kendini güncellemesi (iş 48): güncelleme listesi ve dosyaları yerel web yedeğinde (stubs/yerel-web,
-''' MELRIVEL_WEB klasörü; updates.example 127.0.0.1'e yönlenir). Web sayfaları (iş 55): açıcı yedeği
+''' Programın kendini güncellemesi: güncelleme listesi ve dosyaları yerel web yedeğinde (stubs/yerel-web,
+''' MELRIVEL_WEB klasörü; updates.example 127.0.0.1'e yönlenir). Web sayfaları: açıcı yedeği
 ''' stubs/programlar/xdg-open adresleri acilan-adresler.txt'ye yazar.
 ''' </summary>
 Public Class GuncellemeVeWebTestleri

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports MelriVel
 
 ''' <summary>Soru kitapları: aç, gez, kapat, yeni, ekle, kaydet, etiketler, konular, sürükleme hedefi,
-''' özellikler, dosya argümanı (JOBS 1–7, 9, 11, 12, 35, 60).</summary>
+''' özellikler, dosya argümanı.</summary>
 Public Class KitapTestleri
 
 #Region "Yardımcılar"

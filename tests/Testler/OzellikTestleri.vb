@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports MelriVel
 
-''' <summary>Testin özellikleri (iş 35, test kısmı), soru istatistikleri (iş 36), test sonuçlarının incelenmesi (iş 37).</summary>
+''' <summary>Testin özellikleri, soru istatistikleri, test sonuçlarının incelenmesi.</summary>
 Public Class OzellikTestleri
 
     <Fact>
@@ -97,7 +97,7 @@ Public Class OzellikTestleri
 
     ''' <summary>
     ''' Ayarlar▸Şifreler▸Test ile testin düzenleme şifresi konur; üç öğrenci testi çözer (doğrular A, B, C), cevaplarını
-    ''' .hzc olarak kaydeder, ikincisi cevaplarını yazdırır (iş 30); Test Sonuçlarını İncele üç dosyayı şifreyle açar (iş 37),
+    ''' .hzc olarak kaydeder, ikincisi cevaplarını yazdırır; Test Sonuçlarını İncele üç dosyayı şifreyle açar,
     ''' tablolar yazdırılır.
     ''' </summary>
     Private Shared Sub Analiz()
@@ -145,7 +145,7 @@ Public Class OzellikTestleri
             DosyaSeç(Function() Ana().SaveDlg, dosya)
             Bekle(Function() File.Exists(dosya) AndAlso AçıkForm("frmGeciciMesaj") Is Nothing, "cevap dosyası")
             dosyalar.Add(dosya)
-            ' Bilinen hata (kayıt, iş 29): kaydın geçici veritabanı bazen silinmeden önce yok sayılır, "Silinecek veriabanı bulunamadı." çıkar; dosya yazılmıştır.
+            ' Bilinen hata: kaydın geçici veritabanı bazen silinmeden önce yok sayılır, "Silinecek veriabanı bulunamadı." çıkar; dosya yazılmıştır.
             Threading.Thread.Sleep(1000)
             If Arayüzden(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "MessageBoxForm" AndAlso f.Visible)) Then MesajıKapat()
             Arayüzde(Sub() rapor.btnKapat.PerformClick())

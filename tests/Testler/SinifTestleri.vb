@@ -3,7 +3,7 @@ Imports System.Threading
 Imports MelriVel
 
 ''' <summary>
-''' Sınıf (işler 39–42): öğretmen ve iki öğrenci, stubs/sinif'in ağ ad alanlarında, her biri kendi
+''' Sınıf: öğretmen ve iki öğrenci, stubs/sinif'in ağ ad alanlarında, her biri kendi
 ''' veritabanı ve veri klasörüyle. Bilgisayarlar SINIF_KOK altındaki işaret dosyalarıyla birbirini bekler.
 ''' </summary>
 Public Class SinifTestleri

@@ -1,7 +1,7 @@
 Imports MelriVel
 
-''' <summary>Sorular ve sepet: ekle (iş 13), düzenle (14), sil (15), çoğalt (16), kes/kopyala/yapıştır (17),
-''' gönder (18), sepet (25), yeni soru varsayılanları (35), editörün ekleri (58), soru taslağı UC_SoruTaslak (59).</summary>
+''' <summary>Sorular ve sepet: ekle, düzenle, sil, çoğalt, kes/kopyala/yapıştır,
+''' gönder, sepet, yeni soru varsayılanları, editörün ekleri, soru taslağı UC_SoruTaslak.</summary>
 Public Class SoruTestleri
 
     ''' <summary>Sayfa penceresi; varsayılan örnekler iş parçacığına bağlı olduğundan arayüzde alınır.</summary>
@@ -168,7 +168,7 @@ Public Class SoruTestleri
                      bildirim.btnTamam.PerformClick()
                  End Sub)
         Arayüzde(Sub()
-                     ' Editörün ekleri (iş 58): ayrıntılar ve belge bölmeleri açılıp kapanır.
+                     ' Editörün ekleri: ayrıntılar ve belge bölmeleri açılıp kapanır.
                      Tıkla(f.bAyrintilar)
                      Assert.Equal(150.0F, f.panTaban.ColumnStyles(1).Width)
                      Tıkla(f.bAyrintilar)
@@ -202,7 +202,7 @@ Public Class SoruTestleri
                      Tıkla(F1.SoruTaslak1.rtbTaban)
                  End Sub)
 
-        ' Düzenleme (iş 14): > ve >> ikinci soruya, < ve << birinciye geçer; ipucu değişir, Değiştir kaydeder.
+        ' Düzenleme: > ve >> ikinci soruya, < ve << birinciye geçer; ipucu değişir, Değiştir kaydeder.
         Dim d As frmEkleSoru = EkleFormu(Arayüzden(Function() Ana().mSeciliSoruDuzenle))
         Arayüzde(Sub()
                      Assert.Equal("Hangileri asal?", d.rtbTaban.Text)
@@ -295,7 +295,7 @@ Public Class SoruTestleri
 
     Private Shared Sub KitaplarArası()
         AçılışıBekle()
-        ' Hedef kitabın Genel konusu sürükleme hedefi olur (iş 12), kapakta.
+        ' Hedef kitabın Genel konusu sürükleme hedefi olur, kapakta.
         ArayüzdeBaşlat(Sub() Ana().mKitapYeni.PerformClick())
         Dim oluştur As frmKitapOlustur = CType(PencereBekle("frmKitapOlustur"), frmKitapOlustur)
         Arayüzde(Sub()

@@ -3,7 +3,7 @@ Imports System.Threading
 Imports MelriVel
 
 ''' <summary>
-''' Testler (işler 26–29, 31–34, 60): açık kitaptan test oluşturma, çözme, bitirme ve rapor, tekrar
+''' Testler: açık kitaptan test oluşturma, çözme, bitirme ve rapor, tekrar
 ''' çözme, inceleme, cevapları kaydetme, test dosyalarını açma, kaydetme, ekleme, e-postayla sonuç.
 ''' Kitap (dört çoktan seçmeli soru, doğrusu hep B) programın kendi formlarıyla yapılır.
 ''' </summary>
@@ -83,7 +83,7 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 28: raporda Tekrar Çöz cevapları siler ve testi yeniden açar; İncele▸Yanlışları testi gözden
+    ''' Raporda Tekrar Çöz cevapları siler ve testi yeniden açar; İncele▸Yanlışları testi gözden
     ''' geçirmek için açar: süzgeç yalnız yanlış cevaplı soruyu gösterir, cevaplar değiştirilemez ve
     ''' doğru seçenek renklenir.
     ''' </summary>
@@ -128,7 +128,7 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 29: raporda Cevap Kaydet, cevapları .hzc (7z) olarak kaydeder; iş 60: .hzc dosyası
+    ''' Raporda Cevap Kaydet, cevapları .hzc (7z) olarak kaydeder; .hzc dosyası
     ''' (UzantıyaGöreDosyaAç) test sonuçlarında çözenin satırıyla açılır.
     ''' </summary>
     Private Shared Sub CevaplarıKaydet()
@@ -164,7 +164,7 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 33 (dışarıya): test kapağından .hzt (düz döküm) ve .hst (7z) kaydedilir; iş 31: Gözat ile
+    ''' Dışarıya: test kapağından .hzt (düz döküm) ve .hst (7z) kaydedilir; Gözat ile
     ''' .hzt eklenmeden (geçici veritabanında) açılır; okuma şifresi yanlışsa test açılmaz.
     ''' </summary>
     Private Shared Sub DışarıyaKaydetEklemedenAç()
@@ -200,7 +200,7 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 27 (KapatTam): dışarıdan açılan test kapanınca sonuç ayarlar.TestSonucu'na yazılır, ağ
+    ''' KapatTam: dışarıdan açılan test kapanınca sonuç ayarlar.TestSonucu'na yazılır, ağ
     ''' varsa (Bebek.NetVarmi, yerel web) cevap dosyası ayarlardaki SMTP sunucusuna (127.0.0.1'de
     ''' aiosmtpd) postalanır; tek kullanımlık test bir daha açılmaz.
     ''' </summary>
@@ -257,8 +257,8 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 33 (içeriye): frmTestOlustur testi test_ veritabanı olarak kaydeder; iş 34: Test▸Ekle bir
-    ''' .hst dosyasını frmDosyaAdiGetir'de verilen adla ekler; iş 32: frmTestAc ikisini de listeler
+    ''' İçeriye: frmTestOlustur testi test_ veritabanı olarak kaydeder; Test▸Ekle bir
+    ''' .hst dosyasını frmDosyaAdiGetir'de verilen adla ekler; frmTestAc ikisini de listeler
     ''' ve seçileni kapağıyla açar.
     ''' </summary>
     Private Shared Sub İçeriyeKaydetEkleAç()
@@ -314,7 +314,7 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 60: programa ikinci kez verilen .hst (StartupNextInstance) açık kitabı kapatıp testi
+    ''' Programa ikinci kez verilen .hst (StartupNextInstance) açık kitabı kapatıp testi
     ''' eklemeden açar.
     ''' </summary>
     Private Shared Sub İkinciAçılış()
@@ -346,7 +346,7 @@ Public Class TestTestleri
     End Sub
 
     ''' <summary>
-    ''' İş 27, cevap türleri: çok doğrulu soruda seçenek kutuları, kısa cevapta kabul edilen cevap
+    ''' Cevap türleri: çok doğrulu soruda seçenek kutuları, kısa cevapta kabul edilen cevap
     ''' (büyük/küçük harf farkı gözetilmez), klasik soruda yazılan cevap; yazılan cevaplar sayfa
     ''' değişince kaydedilir (metni ve biçimli hali), klasik cevap raporda ayrı sayılır.
     ''' </summary>

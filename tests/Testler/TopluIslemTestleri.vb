@@ -1,6 +1,6 @@
 Imports MelriVel
 
-''' <summary>Tüm sorular üzerindeki işler (iş 19–24): yeni kitap, gönderme, etiket, işaret, özellik, silme.</summary>
+''' <summary>Tüm sorular üzerindeki işler: yeni kitap, gönderme, etiket, işaret, özellik, silme.</summary>
 Public Class TopluIslemTestleri
 
     <Fact>

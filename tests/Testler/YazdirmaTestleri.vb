@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.IO
 Imports MelriVel
 
-''' <summary>Word'e yazdırma: kitabın soruları ve cevapları (iş 38), yazdırma ayarları.</summary>
+''' <summary>Word'e yazdırma: kitabın soruları ve cevapları, yazdırma ayarları.</summary>
 Public Class YazdirmaTestleri
 
     <Fact>
