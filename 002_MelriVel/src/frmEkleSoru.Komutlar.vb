@@ -731,13 +731,13 @@ Partial Public Class frmEkleSoru
     End Sub
 
     Public Sub MasaÜstünüGöster()
-        ' Simulates Win+D. Win goes down before D and flag 2 (key up) releases both, so Win is
+        ' Simulates Win+D. Win goes down before D and KEYEVENTF_KEYUP releases both, so Win is
         ' held while D is pressed.
         keybd_event(VK_LWIN, 0, 0, 0)
         keybd_event(Keys.D, 0, 0, 0)
 
-        keybd_event(VK_LWIN, 0, 2, 0)
-        keybd_event(Keys.D, 0, 2, 0)
+        keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, 0)
+        keybd_event(Keys.D, 0, KEYEVENTF_KEYUP, 0)
 
     End Sub
 
