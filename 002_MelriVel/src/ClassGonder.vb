@@ -59,57 +59,57 @@ Public Class ClassGonder
             dbGonder.VeritabanınınAdresi = YolDosya.SoruSepeti
             If dbGonderVeritabanınıAç() Then
                 Try
-                db.Satır = db.ds.Tables("Sorular").Rows(SatırNo)
-                sSoru = "'" & Genel.CumleDuzelt(db.Satır("Soru").ToString) & "'"
-                sŞıkA = "'" & Genel.CumleDuzelt(db.Satır("A").ToString) & "'"
-                sŞıkB = "'" & Genel.CumleDuzelt(db.Satır("B").ToString) & "'"
-                sŞıkC = "'" & Genel.CumleDuzelt(db.Satır("C").ToString) & "'"
-                sŞıkD = "'" & Genel.CumleDuzelt(db.Satır("D").ToString) & "'"
-                sŞıkE = "'" & Genel.CumleDuzelt(db.Satır("E").ToString) & "'"
-                sŞıkF = "'" & Genel.CumleDuzelt(db.Satır("F").ToString) & "'"
-                sŞıkG = "'" & Genel.CumleDuzelt(db.Satır("G").ToString) & "'"
-                sŞıkH = "'" & Genel.CumleDuzelt(db.Satır("H").ToString) & "'"
-                sŞıkKlasik = "'" & Genel.CumleDuzelt(db.Satır("KlasikCevap").ToString) & "'"
-                sEtiket = "'" & Genel.CumleDuzelt(db.Satır("TipEtiket").ToString) & "'"
-                sİpucu = "'" & Genel.CumleDuzelt(db.Satır("TipNotEklenen").ToString) & "'"
-                sEkleyenAd = "'" & Genel.CumleDuzelt(db.Satır("Ekleyen").ToString) & "'"
-                sEkleyenLink = "'" & Genel.CumleDuzelt(db.Satır("EkleyenLink").ToString) & "'"
-                sGeriBildirimD = "'" & Genel.CumleDuzelt(db.Satır("TipGeriBildirimD").ToString) & "'"
-                sGeriBildirimY = "'" & Genel.CumleDuzelt(db.Satır("TipGeriBildirimY").ToString) & "'"
-                sAltkonu = "'" & "Genel" & "'"
-                iGeriBildirim = db.Satır("TipGeriBildirimOzel")
-                iDogruCevap = db.Satır("TipDogruCevap").ToString
-                iCevapTipi = db.Satır("TipCevap").ToString
-                iSinifTipi = db.Satır("TipSinif").ToString
-                iZorlukTipi = db.Satır("TipZorluk").ToString
-                iVarsayilanPuan = db.Satır("TipVarsayilanPuan").ToString
-                iGüncellemeNo = 0
-                iKullaniciDegistirdi = 1
-                iOnemli = db.Satır("TipOnemli")
-                iCozuldu = db.Satır("TipCozuldu")
-                iBenimKlasorum = db.Satır("TipBenimKlasorum")
-                iYazdir = db.Satır("TipYazdir")
-                sKimlikNo = "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(db.Satır("KimlikNo").ToString) & "'"
-                simg(0) = db.Satır("Soru2")
-                simg(1) = db.Satır("A2")
-                simg(2) = db.Satır("B2")
-                simg(3) = db.Satır("C2")
-                simg(4) = db.Satır("D2")
-                simg(5) = db.Satır("E2")
-                simg(6) = db.Satır("F2")
-                simg(7) = db.Satır("G2")
-                simg(8) = db.Satır("H2")
-                simg(9) = db.Satır("KlasikCevap2")
-                If SoruMevcutMu(sKimlikNo) Then
-                    If MsgBox("Bu soru sepette zaten var. Yine de eski sorunun üzerine yazılsın mı?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Soru Değişimini Onayla") = MsgBoxResult.Yes Then
-                        GüncelleSon()
+                    db.Satır = db.ds.Tables("Sorular").Rows(SatırNo)
+                    sSoru = "'" & Genel.CumleDuzelt(db.Satır("Soru").ToString) & "'"
+                    sŞıkA = "'" & Genel.CumleDuzelt(db.Satır("A").ToString) & "'"
+                    sŞıkB = "'" & Genel.CumleDuzelt(db.Satır("B").ToString) & "'"
+                    sŞıkC = "'" & Genel.CumleDuzelt(db.Satır("C").ToString) & "'"
+                    sŞıkD = "'" & Genel.CumleDuzelt(db.Satır("D").ToString) & "'"
+                    sŞıkE = "'" & Genel.CumleDuzelt(db.Satır("E").ToString) & "'"
+                    sŞıkF = "'" & Genel.CumleDuzelt(db.Satır("F").ToString) & "'"
+                    sŞıkG = "'" & Genel.CumleDuzelt(db.Satır("G").ToString) & "'"
+                    sŞıkH = "'" & Genel.CumleDuzelt(db.Satır("H").ToString) & "'"
+                    sŞıkKlasik = "'" & Genel.CumleDuzelt(db.Satır("KlasikCevap").ToString) & "'"
+                    sEtiket = "'" & Genel.CumleDuzelt(db.Satır("TipEtiket").ToString) & "'"
+                    sİpucu = "'" & Genel.CumleDuzelt(db.Satır("TipNotEklenen").ToString) & "'"
+                    sEkleyenAd = "'" & Genel.CumleDuzelt(db.Satır("Ekleyen").ToString) & "'"
+                    sEkleyenLink = "'" & Genel.CumleDuzelt(db.Satır("EkleyenLink").ToString) & "'"
+                    sGeriBildirimD = "'" & Genel.CumleDuzelt(db.Satır("TipGeriBildirimD").ToString) & "'"
+                    sGeriBildirimY = "'" & Genel.CumleDuzelt(db.Satır("TipGeriBildirimY").ToString) & "'"
+                    sAltkonu = "'" & "Genel" & "'"
+                    iGeriBildirim = db.Satır("TipGeriBildirimOzel")
+                    iDogruCevap = db.Satır("TipDogruCevap").ToString
+                    iCevapTipi = db.Satır("TipCevap").ToString
+                    iSinifTipi = db.Satır("TipSinif").ToString
+                    iZorlukTipi = db.Satır("TipZorluk").ToString
+                    iVarsayilanPuan = db.Satır("TipVarsayilanPuan").ToString
+                    iGüncellemeNo = 0
+                    iKullaniciDegistirdi = 1
+                    iOnemli = db.Satır("TipOnemli")
+                    iCozuldu = db.Satır("TipCozuldu")
+                    iBenimKlasorum = db.Satır("TipBenimKlasorum")
+                    iYazdir = db.Satır("TipYazdir")
+                    sKimlikNo = "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(db.Satır("KimlikNo").ToString) & "'"
+                    simg(0) = db.Satır("Soru2")
+                    simg(1) = db.Satır("A2")
+                    simg(2) = db.Satır("B2")
+                    simg(3) = db.Satır("C2")
+                    simg(4) = db.Satır("D2")
+                    simg(5) = db.Satır("E2")
+                    simg(6) = db.Satır("F2")
+                    simg(7) = db.Satır("G2")
+                    simg(8) = db.Satır("H2")
+                    simg(9) = db.Satır("KlasikCevap2")
+                    If SoruMevcutMu(sKimlikNo) Then
+                        If MsgBox("Bu soru sepette zaten var. Yine de eski sorunun üzerine yazılsın mı?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Soru Değişimini Onayla") = MsgBoxResult.Yes Then
+                            GüncelleSon()
+                        Else
+                            SesAçık = False
+                        End If
                     Else
-                        SesAçık = False
+                        iYer = SıradakiYeriGetir2()
+                        EkleSon()
                     End If
-                Else
-                    iYer = SıradakiYeriGetir2()
-                    EkleSon()
-                End If
                 Finally
                     dbGonderVeritabanınıKapat()
                 End Try
