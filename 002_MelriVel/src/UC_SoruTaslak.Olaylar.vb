@@ -97,7 +97,15 @@ Partial Public Class UC_SoruTaslak
 
     End Sub
 
-    Private Shared SurukleImleci As Cursor
+    Private Shared _SurukleImleci As Cursor
+
+    ''' <summary>The drag cursor, made from Surukle3 on first use and kept: every drag feedback shows the same one.</summary>
+    Friend Shared ReadOnly Property SurukleImleci As Cursor
+        Get
+            If _SurukleImleci Is Nothing Then _SurukleImleci = New Cursor(My.Resources.Surukle3.GetHicon())
+            Return _SurukleImleci
+        End Get
+    End Property
 
     Private Sub PicTutacak_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles PicTutacak.GiveFeedback
         ' This must be False, or Windows Forms keeps its default drag cursor.
@@ -105,7 +113,6 @@ Partial Public Class UC_SoruTaslak
 
         ' Effect is a set of flags, so the Copy bit is tested by masking.
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
-            If SurukleImleci Is Nothing Then SurukleImleci = New Cursor(My.Resources.Surukle3.GetHicon())
             Cursor.Current = SurukleImleci
         End If
 
@@ -278,7 +285,6 @@ Partial Public Class UC_SoruTaslak
     Private Sub PanelUst_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles PanelUst.GiveFeedback
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
-            If SurukleImleci Is Nothing Then SurukleImleci = New Cursor(My.Resources.Surukle3.GetHicon())
             Cursor.Current = SurukleImleci
         End If
     End Sub

@@ -523,17 +523,12 @@ Partial Public Class frmEkleSoru
         End If
     End Sub
 
-    Private SürüklemeİmleciÖnbellek As Cursor = Nothing
-
     Private Sub LabelUst_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles LabelUst.GiveFeedback
         ' The custom cursor is shown only when Copy is among the drag effects. For other effects
         ' the default cursors stay off.
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Copy) = DragDropEffects.Copy Then
-            If SürüklemeİmleciÖnbellek Is Nothing Then
-                SürüklemeİmleciÖnbellek = New Cursor(My.Resources.Surukle3.GetHicon())
-            End If
-            Cursor.Current = SürüklemeİmleciÖnbellek
+            Cursor.Current = UC_SoruTaslak.SurukleImleci
         End If
     End Sub
 
