@@ -557,24 +557,20 @@ Friend Class clsBiçimNumaraMetinKonumuConverter
     Public Overrides Function ConvertFrom(ByVal context As ITypeDescriptorContext, ByVal culture As System.Globalization.CultureInfo, ByVal value As Object) As Object
         If TypeOf value Is String Then
             ' Parse errors are passed on to the caller.
-            Try
-                ' Expects exactly two parts split by a semicolon. Under a comma-decimal culture,
-                ' "2;0,5" gives a tab start of 2 and an indent of 0.5. Any other part count
-                ' returns Nothing.
-                Dim s As String() = Split(CStr(value), ";")
-                If Not IsNothing(s) And s.Length = 2 Then
-                    Dim res As New clsBiçimNumaraMetinKonumu
-                    ' Each assignment writes straight through to Yazdır, so the second part
-                    ' is parsed before anything is stored.
-                    Dim Girinti As Double
-                    If Not IsNothing(s(1)) Then Girinti = CDbl(s(1))
-                    If Not IsNothing(s(0)) Then res.SekmeBoşluğuBaşlangıcı = CDbl(s(0))
-                    If Not IsNothing(s(1)) Then res.GirintiYeri = Girinti
-                    Return res
-                End If
-            Catch ex As Exception
-                Throw
-            End Try
+            ' Expects exactly two parts split by a semicolon. Under a comma-decimal culture,
+            ' "2;0,5" gives a tab start of 2 and an indent of 0.5. Any other part count
+            ' returns Nothing.
+            Dim s As String() = Split(CStr(value), ";")
+            If Not IsNothing(s) And s.Length = 2 Then
+                Dim res As New clsBiçimNumaraMetinKonumu
+                ' Each assignment writes straight through to Yazdır, so the second part
+                ' is parsed before anything is stored.
+                Dim Girinti As Double
+                If Not IsNothing(s(1)) Then Girinti = CDbl(s(1))
+                If Not IsNothing(s(0)) Then res.SekmeBoşluğuBaşlangıcı = CDbl(s(0))
+                If Not IsNothing(s(1)) Then res.GirintiYeri = Girinti
+                Return res
+            End If
         End If
         Return Nothing
     End Function

@@ -55,25 +55,21 @@ Friend Class clsBiçimNumaraConverter
 
     Public Overrides Function ConvertFrom(ByVal context As ITypeDescriptorContext, ByVal culture As System.Globalization.CultureInfo, ByVal value As Object) As Object
         If TypeOf value Is String Then
-            Try
-                Dim v As String = CType(value, String)
-                Dim Parts() As String
-                Dim x As String = ""
-                ' The text form is "start;prefix;suffix", e.g. "1;(;)". A prefix or suffix that
-                ' contains ";" produces more than three parts, and then the whole text is ignored.
-                Parts = Split(v, ";")
-                If Not IsNothing(Parts) And Parts.Length = 3 Then
-                    Dim Biçim As New ClassYazdırmaAçılırListeleri
-                    ' Each setting changes as its part is parsed. If the start is not numeric, the
-                    ' conversion error is passed on and the prefix and suffix keep their old
-                    ' values.
-                    If Not IsNothing(Parts(0)) Then Biçim.Başlangıç = CType(Parts(0), Integer)
-                    If Not IsNothing(Parts(1)) Then Biçim.ÖnEk = CStr(Parts(1))
-                    If Not IsNothing(Parts(2)) Then Biçim.SonEk = CStr(Parts(2))
-                End If
-            Catch ex As Exception
-                Throw
-            End Try
+            Dim v As String = CType(value, String)
+            Dim Parts() As String
+            Dim x As String = ""
+            ' The text form is "start;prefix;suffix", e.g. "1;(;)". A prefix or suffix that
+            ' contains ";" produces more than three parts, and then the whole text is ignored.
+            Parts = Split(v, ";")
+            If Not IsNothing(Parts) And Parts.Length = 3 Then
+                Dim Biçim As New ClassYazdırmaAçılırListeleri
+                ' Each setting changes as its part is parsed. If the start is not numeric, the
+                ' conversion error is passed on and the prefix and suffix keep their old
+                ' values.
+                If Not IsNothing(Parts(0)) Then Biçim.Başlangıç = CType(Parts(0), Integer)
+                If Not IsNothing(Parts(1)) Then Biçim.ÖnEk = CStr(Parts(1))
+                If Not IsNothing(Parts(2)) Then Biçim.SonEk = CStr(Parts(2))
+            End If
         End If
         ' Callers get Nothing back. The parsed values reach the program only through the setters
         ' above.

@@ -44,26 +44,22 @@ Friend Class clsBiçimMaddeMetinKonumuConverter
 
     Public Overrides Function ConvertFrom(ByVal context As ITypeDescriptorContext, ByVal culture As System.Globalization.CultureInfo, ByVal value As Object) As Object
         If TypeOf value Is String Then
-            Try
-                Dim v As String = CType(value, String)
-                Dim Parts() As String
-                Dim x As String = ""
-                ' The text form is "tab;indent", e.g. "1,25;2" under a culture that uses a comma
-                ' decimal mark. CType and CStr both follow the current culture, so the text only
-                ' round-trips while that culture stays the same.
-                Parts = Split(v, ";")
+            Dim v As String = CType(value, String)
+            Dim Parts() As String
+            Dim x As String = ""
+            ' The text form is "tab;indent", e.g. "1,25;2" under a culture that uses a comma
+            ' decimal mark. CType and CStr both follow the current culture, so the text only
+            ' round-trips while that culture stays the same.
+            Parts = Split(v, ";")
 
-                If Not IsNothing(Parts) And Parts.Length = 2 Then
-                    Dim Biçim As New clsBiçimMaddeMetinKonumu
-                    ' The indent part is converted before the tab value is written, so a
-                    ' non-numeric part changes nothing.
-                    Dim Girinti As Double = CType(Parts(1), Double)
-                    If Not IsNothing(Parts(0)) Then Biçim.SekmeBoşluğuBaşlangıcı = CType(Parts(0), Double)
-                    If Not IsNothing(Parts(1)) Then Biçim.GirintiYeri = Girinti
-                End If
-            Catch ex As Exception
-                Throw
-            End Try
+            If Not IsNothing(Parts) And Parts.Length = 2 Then
+                Dim Biçim As New clsBiçimMaddeMetinKonumu
+                ' The indent part is converted before the tab value is written, so a
+                ' non-numeric part changes nothing.
+                Dim Girinti As Double = CType(Parts(1), Double)
+                If Not IsNothing(Parts(0)) Then Biçim.SekmeBoşluğuBaşlangıcı = CType(Parts(0), Double)
+                If Not IsNothing(Parts(1)) Then Biçim.GirintiYeri = Girinti
+            End If
 
         End If
         ' The parsed values take effect only through the setters. The caller receives Nothing.

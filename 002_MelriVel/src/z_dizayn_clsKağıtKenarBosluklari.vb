@@ -60,33 +60,29 @@ Friend Class clsKağıtKenarBosluklariConverter
     Public Overrides Function ConvertFrom(ByVal context As ITypeDescriptorContext, ByVal culture As System.Globalization.CultureInfo, ByVal value As Object) As Object
         ' Empty text is skipped before splitting, which leaves the margins as they are.
         If TypeOf value Is String And value <> "" Then
-            Try
-                Dim v As String = CType(value, String)
-                Dim Parts() As String
-                Dim x As String = ""
-                ' The text form is "top;bottom;left;right", e.g. "2;2;1,5;1,5" with a comma
-                ' decimal mark. Any count other than four parts changes nothing.
-                Parts = Split(v, ";")
+            Dim v As String = CType(value, String)
+            Dim Parts() As String
+            Dim x As String = ""
+            ' The text form is "top;bottom;left;right", e.g. "2;2;1,5;1,5" with a comma
+            ' decimal mark. Any count other than four parts changes nothing.
+            Parts = Split(v, ";")
 
-                If Not IsNothing(Parts) And Parts.Length = 4 Then
+            If Not IsNothing(Parts) And Parts.Length = 4 Then
 
-                    Dim Boşluk As New clsKağıtKenarBosluklari
-                    ' All four parts are converted before any margin is written. With "1;x;2;3"
-                    ' the failed bottom conversion is reported and every margin stays
-                    ' unchanged.
-                    Dim dÜst As Double = CType(Parts(0), Double)
-                    Dim dAlt As Double = CType(Parts(1), Double)
-                    Dim dSol As Double = CType(Parts(2), Double)
-                    Dim dSağ As Double = CType(Parts(3), Double)
-                    If Not IsNothing(Parts(0)) Then Boşluk.Üst = dÜst
-                    If Not IsNothing(Parts(1)) Then Boşluk.Alt = dAlt
-                    If Not IsNothing(Parts(2)) Then Boşluk.Sol = dSol
-                    If Not IsNothing(Parts(3)) Then Boşluk.Sağ = dSağ
+                Dim Boşluk As New clsKağıtKenarBosluklari
+                ' All four parts are converted before any margin is written. With "1;x;2;3"
+                ' the failed bottom conversion is reported and every margin stays
+                ' unchanged.
+                Dim dÜst As Double = CType(Parts(0), Double)
+                Dim dAlt As Double = CType(Parts(1), Double)
+                Dim dSol As Double = CType(Parts(2), Double)
+                Dim dSağ As Double = CType(Parts(3), Double)
+                If Not IsNothing(Parts(0)) Then Boşluk.Üst = dÜst
+                If Not IsNothing(Parts(1)) Then Boşluk.Alt = dAlt
+                If Not IsNothing(Parts(2)) Then Boşluk.Sol = dSol
+                If Not IsNothing(Parts(3)) Then Boşluk.Sağ = dSağ
 
-                End If
-            Catch ex As Exception
-                Throw
-            End Try
+            End If
 
         End If
         ' The caller receives Nothing. Only the shared settings carry the parsed margins.
