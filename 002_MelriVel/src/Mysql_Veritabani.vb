@@ -231,7 +231,7 @@ Module Mysql_Veritabani
                         Komut.ExecuteNonQuery()
                     End If
 
-                    Islem = "UPDATE Kimlik SET SifreDegistirme = 'd41d8cd98f00b204e9800998ecf8427e' WHERE id= 1"
+                    Islem = "UPDATE Kimlik SET SifreDegistirme = 'd41d8cd98f00b204e9800998ecf8427e' WHERE id= 1 AND IFNULL(SifreDegistirme, '') = ''"
                     Komut = New MySql.Data.MySqlClient.MySqlCommand(Islem, Bağlantı)
                     Komut.ExecuteNonQuery()
 
@@ -290,7 +290,7 @@ Module Mysql_Veritabani
                     Komut.ExecuteNonQuery()
                 End If
 
-                Islem = "UPDATE Kimlik SET SifreOkuma = 'd41d8cd98f00b204e9800998ecf8427e' WHERE id= 1"
+                Islem = "UPDATE Kimlik SET SifreOkuma = 'd41d8cd98f00b204e9800998ecf8427e' WHERE id= 1 AND IFNULL(SifreOkuma, '') = ''"
                 Komut = New MySql.Data.MySqlClient.MySqlCommand(Islem, Bağlantı)
                 Komut.ExecuteNonQuery()
 
@@ -425,6 +425,7 @@ Module Mysql_Veritabani
             Cevap.Close()
 
         Catch ex As Exception
+            If Cevap IsNot Nothing Then Cevap.Close()
             MsgBox(Err.Description)
         End Try
         Return True

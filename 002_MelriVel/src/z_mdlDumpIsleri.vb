@@ -82,6 +82,12 @@ Module z_mdlDumpIsleri
         myProcess.Start()
 
         myProcess.WaitForExit()
+        If myProcess.ExitCode <> 0 Then
+            myProcess.Close()
+            GeçiciMesaj.Göster(Dil.BaşarıylaAktarılamadı, 2)
+            IO.Directory.Delete(GeçiciKlasör, True)
+            Return False
+        End If
         myProcess.Close()
 
         Select Case DosyaTipi
@@ -89,14 +95,12 @@ Module z_mdlDumpIsleri
                 GeçiciMesaj.Göster(Dil.msjKitapSıkıştırılıyor & vbCrLf & Dil.msjLütfenBekleyiniz, 200)
                 Application.DoEvents()
                 Threading.Thread.Sleep(0)
-                Ziple(KitapAdı, Hedef, enmDosyaTipi.Kitap)
-                GeçiciMesaj.Göster(Dil.msjKitapKaydedildi, 2)
+                If Ziple(KitapAdı, Hedef, enmDosyaTipi.Kitap) Then GeçiciMesaj.Göster(Dil.msjKitapKaydedildi, 2)
             Case enmDosyaTipi.Test
                 GeçiciMesaj.Göster(Dil.msjTestSıkıştırılıyor & vbCrLf & Dil.msjLütfenBekleyiniz, 200)
                 Application.DoEvents()
                 Threading.Thread.Sleep(0)
-                Ziple(KitapAdı, Hedef, enmDosyaTipi.Test)
-                GeçiciMesaj.Göster(Dil.msjTestKaydedildi, 2)
+                If Ziple(KitapAdı, Hedef, enmDosyaTipi.Test) Then GeçiciMesaj.Göster(Dil.msjTestKaydedildi, 2)
             Case enmDosyaTipi.TestAçık
                 My.Computer.FileSystem.MoveFile(KitapAdı, Hedef, True)
                 GeçiciMesaj.Göster(Dil.msjTestKaydedildi, 2)
@@ -160,6 +164,7 @@ Module z_mdlDumpIsleri
         Application.DoEvents()
 
         If DataBaseOluştumu = True Then
+            Err.Clear()
             Dim myProcess As New System.Diagnostics.Process
             myProcess.StartInfo.FileName = IO.Path.Combine(YolKlasor.MysqlBin, "mysql.exe")
             myProcess.StartInfo.Arguments = "-u root --pass=" & GenelSifre & " " & ArgümanTırnakla(YeniAd)
@@ -178,7 +183,13 @@ Module z_mdlDumpIsleri
             KaynakAkış.Close()
             myStreamWriter.Close()
             myProcess.WaitForExit()
+            DataBaseOluştumu = Err.Number = 0 AndAlso myProcess.ExitCode = 0
             myProcess.Close()
+            If Not DataBaseOluştumu Then
+                SilVeriTabanı(YeniAd)
+                GeçiciMesaj.Göster(Dil.BaşarıylaAktarılamadı, 2)
+                Return False
+            End If
 
             Select Case DosyaTipi
                 Case enmDosyaTipi.Kitap

@@ -14,7 +14,7 @@ Module z_mdlZip
             Application.DoEvents()
             x.WaitForExit()
 
-            Ziple = True
+            Ziple = (x.ExitCode = 0)
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -45,7 +45,7 @@ Module z_mdlZip
             x = Process.Start(p)
             Application.DoEvents()
             x.WaitForExit()
-            ZipleKasör = True
+            ZipleKasör = (x.ExitCode = 0)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

@@ -110,14 +110,17 @@ Public Class KitapTestleri
                      Kitap.Kimlik_SifreOkuma = kripto.ToMD5("gizli")
                      Ana().mKitapKapat.PerformClick()
                      Assert.False(Kitap.KapakAçık)
-                     Ana().btnCubukKitapGetir.PerformClick()
                  End Sub)
+        ' Eski sürüm (1) kitap açılırken yükseltilir; şifreleri kalır.
+        Sorgula("UPDATE book_acilan.kimlik SET Versiyon = 1, SifreDegistirme = '" & kripto.ToMD5("yazar") & "'")
+        ArayüzdeBaşlat(Sub() Ana().btnCubukKitapGetir.PerformClick())
         liste = CType(PencereBekle("frmKitapAc"), frmKitapAc)
         Arayüzde(Sub()
                      liste.listeKitaplar.SelectedItem = "acilan"
                      liste.btnAc.PerformClick()
                  End Sub)
         kapak = KapakBekle()
+        Assert.Equal({"5", kripto.ToMD5("yazar")}, {CStr(Sorgula("SELECT Versiyon FROM book_acilan.kimlik")), CStr(Sorgula("SELECT SifreDegistirme FROM book_acilan.kimlik"))})
         Arayüzde(Sub()
                      Assert.True(kapak.PanAnahtar.Visible, "okuma şifresi kilidi")
                      kapak.txtSifre.Text = "yanlış"
@@ -236,6 +239,17 @@ Public Class KitapTestleri
                      Sorgula("SELECT GROUP_CONCAT(AltKonu, Soru ORDER BY Yer) FROM book_deneme2.sorular"))
         Assert.Equal("Fizik,Genel", Sorgula("SELECT GROUP_CONCAT(AltKonu ORDER BY AltKonu) FROM book_deneme2.altkonular"))
         Assert.Equal("aktarilan", Sorgula("SELECT Kitap FROM book_deneme2.kimlik"))
+        ' Başarısız döküm, sıkıştırma ve geri yükleme başarı sayılmaz; bozuk döküm boş kitap bırakmaz.
+        Dim masaüstü As String = Path.GetDirectoryName(dosya)
+        Dim bozuk As String = Path.Combine(masaüstü, "bozuk.sql")
+        File.WriteAllText(bozuk, "bu bir kitap dökümü değil")
+        Arayüzde(Sub()
+                     Assert.False(Ziple(Path.Combine(masaüstü, "yok.sql"), Path.Combine(masaüstü, "yok1.hzk"), enmDosyaTipi.Kitap))
+                     Assert.False(Dump("book_yok", Path.Combine(masaüstü, "yok.hzk"), enmDosyaTipi.Kitap, False))
+                     Assert.False(Restore(bozuk, "book_bozuk", enmDosyaTipi.Kitap))
+                 End Sub)
+        Assert.False(File.Exists(Path.Combine(masaüstü, "yok.hzk")))
+        Assert.Equal(0, CInt(Sorgula("SELECT COUNT(*) FROM information_schema.schemata WHERE schema_name = 'book_bozuk'")))
     End Sub
     <Fact>
     Public Sub KonularEklenirAdıDeğişirSilinirVeKapakİzler()
