@@ -2446,8 +2446,7 @@ Public Class ClassTest
                 ParametreliÇalıştır(Ayar.Komut, "UPDATE TestSonucu SET GecmeNotu= @p0 WHERE TestId= @p1", Test.GeçmeNotuHesaplanan.ToString, Test.TestId)
                 ParametreliÇalıştır(Ayar.Komut, "UPDATE TestSonucu SET SureSiniri= @p0 WHERE TestId= @p1", Test.SüreSınırıHesaplanan.ToString, Test.TestId)
                 ParametreliÇalıştır(Ayar.Komut, "UPDATE TestSonucu SET Sifre= @p0 WHERE TestId= @p1", Test.SifreDegistirme.ToString, Test.TestId)
-                Ayar.Komut.CommandText = "UPDATE TestSonucu SET CevapId= '" & RandomId & "' WHERE id= 1"
-                Ayar.Komut.ExecuteNonQuery()
+                ParametreliÇalıştır(Ayar.Komut, "UPDATE TestSonucu SET CevapId= @p0 WHERE TestId= @p1", RandomId, Test.TestId)
             Else
                 ParametreliÇalıştır(Ayar.Komut, "INSERT INTO TestSonucu (TestId, TestAdi, Bilgisayar, IpNo, Tarih, ToplamSoru, Cozulen , Sure, Dogru , Yanlis , Bos , Net , Puan , Bilgi1 ,Bilgi2 ,Bilgi3 ,Bilgi4 , Veri1,   Veri2,  Veri3,  Veri4 ,Duzenleyen, GecmeNotu, SureSiniri, Sifre, CevapId ) VALUES (@p0 , @p1 , @p2 , @p3 , @p4 , @p5 , @p6 , @p7 , @p8 , @p9 , @p10 , @p11 , @p12 , @p13 , @p14 , @p15 , @p16 , @p17 , @p18 , @p19 , @p20 , @p21 , @p22 , @p23 , @p24 , @p25 )",
                     Test.TestId, Test.Adi, My.Computer.Name, ipNoGetir(), Now.ToString, db.SoruSayısı.ToString, db.CözülenSoruSayisi.ToString, CStr(Test.GeçenSüreDate),

@@ -17,7 +17,7 @@ Public Class TestTestleri
     ''' <summary>
     ''' İşler 26, 27: Test▸Oluştur → kapak (zorunlu alan boşsa açılmaz) → Form1'de test; 2 doğru,
     ''' 1 yanlış, 1 boş: net 2 - 1/4, puan net x 25, geçme puanı %50'den 50, başarısız. Geri Dön
-    ''' teste döner; boş soru doğru cevaplanır, süre dolunca (tmrSaat) test biter: 68,75, başarılı.
+    ''' teste döner; boş soru doğru cevaplanır, süre dolunca (tmrSaat; geçen süre saati aşsa da) test biter: 68,75, başarılı.
     ''' Kapat → KapatTam testi kapatır.
     ''' </summary>
     Private Shared Sub OluşturÇözRaporla()
@@ -58,7 +58,7 @@ Public Class TestTestleri
             Arayüzde(Sub()
                          f1().AltlikSol.btnSol.PerformClick()
                          f1().SoruTaslak1.rbB.PerformClick()
-                         Test.BaşlamaSaati = Now.AddMinutes(-2)
+                         Test.BaşlamaSaati = Now.AddMinutes(-61)
                      End Sub)
             Dim süreBitti As frmMesaj = CType(PencereBekle("frmMesaj", 5), frmMesaj)
             Arayüzde(Sub() süreBitti.btnTamam.PerformClick())
@@ -166,11 +166,13 @@ Public Class TestTestleri
     ''' <summary>
     ''' Dışarıya: test kapağından .hzt (düz döküm) ve .hst (7z) kaydedilir; Gözat ile
     ''' .hzt eklenmeden (geçici veritabanında) açılır; okuma şifresi yanlışsa test açılmaz.
+    ''' Tek kullanımlık olmayan test yeniden çözülür; sonucu yalnız kendi satırına yazılır.
     ''' </summary>
     Private Shared Sub DışarıyaKaydetEklemedenAç()
         AçılışıBekle()
         KitabıAç()
         Ayarla()
+        Arayüzde(Sub() Test.TekKullanimlik = 0)
         Try
             TestKapağı()
             Dim hzt As String = DışarıyaKaydet("disari.hzt")
@@ -189,6 +191,18 @@ Public Class TestTestleri
             Assert.False(Test.Açık, "yanlış şifreyle açılmaz")
             TestiAç(kapak, "Ayşe", "1234")
             Assert.Equal(4, db.SoruSayısı)
+
+            Dim kimlik As String = Test.TestId
+            Sorgula("INSERT INTO ayarlar.testsonucu (TestId, CevapId) VALUES ('baska', 'ilk')")
+            Dim rapor As frmIstatistikRapor = TestiBitir()
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+            Dim digerleri As String = "SELECT GROUP_CONCAT(CevapId ORDER BY id) FROM ayarlar.testsonucu WHERE TestId <> '" & kimlik & "'"
+            Dim önce As Object() = {Sorgula(digerleri), Sorgula("SELECT CevapId FROM ayarlar.testsonucu WHERE TestId = '" & kimlik & "'")}
+            TestiAç(DosyadanAç(hzt), "Ayşe", "1234")
+            rapor = TestiBitir()
+            Arayüzde(Sub() rapor.btnKapat.PerformClick())
+            Assert.Equal(önce(0), Sorgula(digerleri))
+            Assert.NotEqual(önce(1), Sorgula("SELECT CevapId FROM ayarlar.testsonucu WHERE TestId = '" & kimlik & "'"))
         Finally
             AyarlarıGeriAl()
         End Try
