@@ -270,7 +270,7 @@ Public Class MessageServer
                     ' in UTF-16, so a 14-byte read during a receive is first tried as a command.
                     ' Only if CevapVer rejects it is it written to the file as data.
                     If byteCount = 14 Then
-                        If Not CevapVer(clients(clienta), MesajıGetir(streama, clienta, buffera, byteCount)) Then DosyayaEkle(clients(clienta), buffera, byteCount)
+                        If Not CevapVer(clients(clienta), Encoding.GetString(buffera, 0, byteCount)) Then DosyayaEkle(clients(clienta), buffera, byteCount)
                     Else
                         DosyayaEkle(clients(clienta), buffera, byteCount)
                     End If

@@ -291,8 +291,6 @@ Partial Public Class frmTaban
     End Sub
     Private Sub btnCubukSunucuTestiDuraklat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCubukSunucuTestiDuraklat.Click, mSunucuTestDuraklat.Click
 
-        Dim strHostName = Sunucu.HostGetir
-
         If btnCubukSunucuTestiDuraklat.Text = "Duraklat" Then
             Sunucu.server.SendMesajAll("Testi Duraklat")
             btnCubukSunucuTestiDuraklat.Image = Me.imgList64.Images("play")
@@ -300,7 +298,7 @@ Partial Public Class frmTaban
             mSunucuTestDuraklat.Text = "Devam Et"
             Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestDuraklatıldı
         Else
-            Sunucu.server.SendMesaj(strHostName, "Teste Devam")
+            Sunucu.server.SendMesajAll("Teste Devam")
             btnCubukSunucuTestiDuraklat.Image = Me.imgList64.Images("pause")
             btnCubukSunucuTestiDuraklat.Text = "Duraklat"
             mSunucuTestDuraklat.Text = "Duraklat"

@@ -261,11 +261,11 @@ Public Class SinifTestleri
     End Sub
 
     ''' <summary>
-    ''' Test başladıktan sonra bağlanan öğrenciye (Öğrenci Ekle) geri sayım testi gönderir; Duraklat herkese,
-    ''' Devam Et yalnız seçili satıra gider; Sunucu▸Kapat sunucuyu kapatır, öğrencinin testi kapanır.
+    ''' Test başladıktan sonra bağlanan öğrenciye (Öğrenci Ekle) geri sayım testi gönderir; Duraklat da
+    ''' Devam Et de herkese gider; Sunucu▸Kapat sunucuyu kapatır, öğrencinin testi kapanır.
     ''' </summary>
     <Fact>
-    Public Sub GeçKatılanaTestGiderSeçiliSatırDevamEderSunucuKapanır()
+    Public Sub GeçKatılanaTestGiderHerkesDevamEderSunucuKapanır()
         SınıfıÇalıştır(NameOf(DuraklatanÖğretmen), {NameOf(DuraklatılanAyşe), NameOf(GeçKatılanMehmet)}, 2)
     End Sub
 
@@ -275,8 +275,8 @@ Public Class SinifTestleri
         İşaretKoy("acik1")
         Bekle(Function() Geldi("Testi Duraklat"), "Testi Duraklat", 120)
         İşaretKoy("duraklat1")
-        İşaretBekle("devam")
-        Assert.False(Geldi("Teste Devam"), "Devam Et yalnız seçili satıra")
+        Bekle(Function() Geldi("Teste Devam"), "Devam Et herkese", 60)
+        İşaretKoy("devam1")
         Bekle(Function() Geldi("Raporu Kapat") AndAlso Not Test.Açık, "sunucu kapanınca test kapanır", 60)
         İşaretKoy("kapandi1")
         İşaretBekle("bitti")
@@ -286,7 +286,7 @@ Public Class SinifTestleri
         ÖğrenciKapaktaAdınıYazar(2, "Mehmet")
         Bekle(Function() Geldi("Testi Duraklat"), "Testi Duraklat", 120)
         İşaretKoy("duraklat2")
-        Bekle(Function() Geldi("Teste Devam"), "Teste Devam (seçili satır)", 60)
+        Bekle(Function() Geldi("Teste Devam"), "Teste Devam", 60)
         İşaretKoy("devam2")
         İşaretBekle("bitti")
     End Sub
@@ -313,8 +313,7 @@ Public Class SinifTestleri
         DurumlaBekle(Function() Durumlar()(1) = "KAPAK AÇIK", "geri sayım geç gelene testi gönderir", 60, Function() String.Join(",", Durumlar()))
         İşaretKoy("kapak2")
         DurumlaBekle(Function() Durum("Mehmet", "Dosya") = "HAZIR", "geç gelen adını yazar", 60, Function() String.Join(",", Durumlar()))
-        ' Duraklat herkese gider; Devam Et seçili satıra (Mehmet).
-        Arayüzde(Sub() Pencere().listeOgrenci.CurrentCell = Satır("Mehmet").Cells("Bilgi1"))
+        ' Duraklat da Devam Et de herkese gider.
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiDuraklat.PerformClick())
         İşaretBekle("duraklat1", 60)
         İşaretBekle("duraklat2", 60)
@@ -322,7 +321,7 @@ Public Class SinifTestleri
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiDuraklat.PerformClick())
         İşaretBekle("devam2", 60)
         Bekle(Function() Sunucu.Durum = ClassSunucu.enmİşlemDurumu.TestBaşlatıldı AndAlso Ana().btnCubukSunucuTestiDuraklat.Text = "Duraklat", "düğme Duraklat olur")
-        İşaretKoy("devam")
+        İşaretBekle("devam1", 60)
         ' Sunucu ▸ Kapat, test sürerken kapalıdır (MenüGörünümleriniAyarlaSunucuTestBaşlatıldı): önce Testi Bitir.
         Assert.False(Arayüzden(Function() Ana().mSunucuKapat.Enabled))
         ArayüzdeBaşlat(Sub() Ana().btnCubukSunucuTestiBitir.PerformClick())
