@@ -60,7 +60,7 @@ Public Class frmPdfDocKitaptanSoruAl2
     ''' Reads the answer key text into TarananKitap.Cevaplar, where index 1 is the answer of the
     ''' first question scanned (frmEkleSoru.CevabıdaEkle reads it once the question number has moved on). Pairs like "12. C", "12-C" or "12)c" are used; a text with no
     ''' numbers is read as one letter per question in order. A question without an answer gets a
-    ''' blank, which marks no option.
+    ''' blank; in automatic adding its first option is marked and flagged for checking.
     ''' </summary>
     Private Sub CevaplarıAl()
         TarananKitap.CevapMevcut = False

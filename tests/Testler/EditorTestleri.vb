@@ -121,14 +121,20 @@ Partial Public Class EditorTestleri
                      ayar.nmSoruSon.Value = 2
                      ayar.nmSecenekSayisi.Value = 2
                      ayar.rbOtomatik.Checked = True
+                     ayar.chkCevap.Checked = True
+                     ayar.TempCevap.Text = "1. B"
                      ayar.btnTamam.PerformClick()
                  End Sub)
         PencereBekle("frmEkleSoru")
         Bekle(Function() db.SoruSayısı >= 2, "iki soru eklenir", 60)
-        Dim sorular As DataTable = Satırlar("SELECT Soru, A, B FROM sorular ORDER BY Yer")
-        Assert.Equal({"Baskent neresidir?", "Ankara", "Izmir", "Hangisi bir renktir?", "Masa", "Mavi"},
+        Dim sorular As DataTable = Satırlar("SELECT Soru, A, B, TipDogruCevap FROM sorular ORDER BY Yer")
+        Assert.Equal({"Baskent neresidir?", "Ankara", "Izmir", "Hangisi bir renktir?", "Mavi"},
                      {Düz(sorular.Rows(0)("Soru")), Düz(sorular.Rows(0)("A")), Düz(sorular.Rows(0)("B")),
-                      Düz(sorular.Rows(1)("Soru")), Düz(sorular.Rows(1)("A")), Düz(sorular.Rows(1)("B"))})
+                      Düz(sorular.Rows(1)("Soru")), Düz(sorular.Rows(1)("B"))})
+        ' Cevap anahtarında harfi olmayan soru kontrol edilsin diye işaretlenir.
+        Assert.Equal({2, 1}, {CInt(sorular.Rows(0)("TipDogruCevap")), CInt(sorular.Rows(1)("TipDogruCevap"))})
+        Assert.Contains("KONTROL", Düz(sorular.Rows(1)("A")))
+        Assert.EndsWith("Masa", Düz(sorular.Rows(1)("A")))
     End Sub
 
     ''' <summary>Boş bir kitapta soru ekleme penceresi, imleç soru kutusunda.</summary>
