@@ -13,7 +13,7 @@ Public Class ClassSoru
     Private geciciResim As Image
     Private Resim As Util.ImageNode
     Public GeçiciKullanılanDeger As Integer
-    Public Sub EkleSon() 'Kayıt sonuna yeni bir kayıt ekler.
+    Public Function EkleSon() As Boolean 'Kayıt sonuna yeni bir kayıt ekler.
         Dim sqlB(10) As MySqlParameter
         Err.Clear()
         Try
@@ -44,6 +44,7 @@ Public Class ClassSoru
                         "@pic0,@pic1,@pic2,@pic3,@pic4,@pic5,@pic6,@pic7,@pic8,@pic9 )"
             db.KomutX.ExecuteNonQuery()
             db.SoruSayısı += 1
+            EkleSon = True
             'Alına bir soruya bir soru daha eklendiği için altkonunun
             'soru sayısı ve eksiksinin soru sayısı bir artar.
             For i As Integer = 0 To 9
@@ -60,7 +61,7 @@ Public Class ClassSoru
             End If
 
         End Try
-    End Sub
+    End Function
     Public Function CogaltSimdi() As Boolean 'Seçilen soruyu bir kez çoğaltır ve veritabanına kaydeder.
         Dim Başarılı As Boolean = False
         Bebek.SayfaTazele()
@@ -110,15 +111,13 @@ Public Class ClassSoru
         simg(8) = db.Satır.Item("H2")
         simg(9) = db.Satır.Item("KlasikCevap2")
 
-        EkleSon()
+        Başarılı = EkleSon()
 
         db.KomutX.CommandText = db.StrKomutSoruSayısı
         db.SoruSayısı = db.KomutX.ExecuteScalar.ToString
         Altlik.Ayarla()
         Bebek.SayfaTazele()
         SesDinlet.Gonderme()
-
-        Başarılı = True
 
         Return Başarılı
     End Function
@@ -171,15 +170,13 @@ Public Class ClassSoru
         simg(8) = db.Satır.Item("H2")
         simg(9) = db.Satır.Item("KlasikCevap2")
 
-        EkleSon()
+        Başarılı = EkleSon()
 
         db.KomutX.CommandText = db.StrKomutSoruSayısı
         db.SoruSayısı = db.KomutX.ExecuteScalar.ToString
         Altlik.Ayarla()
         Bebek.SayfaTazele()
         SesDinlet.Gonderme()
-
-        Başarılı = True
 
         Return Başarılı
     End Function
@@ -235,10 +232,10 @@ Public Class ClassSoru
         simg(7) = SoruYedek.simg7
         simg(8) = SoruYedek.simg8
         simg(9) = SoruYedek.simg9
-        EkleSon()
+        Dim Eklendi As Boolean = EkleSon()
         db.KomutX.CommandText = db.StrKomutSoruSayısı
         db.SoruSayısı = db.KomutX.ExecuteScalar.ToString
-        If DegerKesildi = True Then
+        If DegerKesildi = True And Eklendi Then
             DegerKesildi = False
             HafizaDolu = False ''Sorunun kesilip yapıştırılması durumu
         End If
@@ -892,7 +889,7 @@ Public Class ClassSoru
     Public Sub HepsiniAyarla1()
         Dim GeçiciShape As Word.Shape
         For ResimNo As Integer = 1 To Sayfa.InlineShapes.Count - 1 '' 1. index değeri en son oluşturulan shape i değiştirmemesi için başla, biri de metin bekleyen shape olur
-            GeçiciShape = Secim.InlineShapes.Item(ResimNo).ConvertToShape()
+            GeçiciShape = Secim.InlineShapes.Item(1).ConvertToShape()
             With GeçiciShape.WrapFormat
                 .Type = Microsoft.Office.Interop.Word.WdWrapType.wdWrapTight
                 .Side = Microsoft.Office.Interop.Word.WdWrapSideType.wdWrapLeft
