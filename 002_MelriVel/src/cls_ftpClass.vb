@@ -778,8 +778,9 @@ Public Class cls_ftpClass
     End Select
     Kimlik = z_mdlDegiskenler.Kitap.KimlikNo
     ' Kimlik_Guncelleme is read as day.month.year. For example, "15.03.2021" gives Gün "15", Ay
-    ' "03", Yıl "2021". Fewer than three parts throws here.
+    ' "03", Yıl "2021". Missing parts are left empty.
     bp = z_mdlDegiskenler.Kitap.Kimlik_Guncelleme.Split(".")
+    ReDim Preserve bp(3)
     Yıl = bp(2)
     Ay = bp(1)
     Gün = bp(0)

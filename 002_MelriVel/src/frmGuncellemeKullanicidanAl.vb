@@ -231,9 +231,10 @@ Public Class frmGuncellemeKullanicidanAl
         End Select
         FtpYukleme.Kimlik = Kitap.KimlikNo
 
-        ' Kimlik_Guncelleme must hold at least three dot-separated parts, with day, month and year
-        ' at indexes 0, 1 and 2. Fewer parts throw when they are indexed below.
+        ' Kimlik_Guncelleme holds day, month and year at indexes 0, 1 and 2. Missing parts are
+        ' left empty.
         KimlikParps = Kitap.Kimlik_Guncelleme.Split(".")
+        ReDim Preserve KimlikParps(3)
 
         FtpYukleme.Yıl = KimlikParps(2)
         FtpYukleme.Ay = KimlikParps(1)

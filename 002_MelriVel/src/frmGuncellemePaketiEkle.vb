@@ -222,6 +222,7 @@ Public Class frmGuncellemePaketiEkle
 
         FtpYukleme.Kimlik = Kitap.KimlikNo
         TarihBilgisi = Kitap.Kimlik_Guncelleme.Split(".")
+        ReDim Preserve TarihBilgisi(3)
         FtpYukleme.Yıl = TarihBilgisi(2)
         FtpYukleme.Ay = TarihBilgisi(1)
         FtpYukleme.Gün = TarihBilgisi(0)

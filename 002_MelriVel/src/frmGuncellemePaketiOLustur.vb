@@ -258,6 +258,7 @@ Public Class frmGuncellemePaketiOLustur
         End Select
         FtpYukleme.Kimlik = Kitap.KimlikNo
         Yıl_Ay_Gün = Kitap.Kimlik_Guncelleme.Split(".")
+        ReDim Preserve Yıl_Ay_Gün(3)
         FtpYukleme.Yıl = Yıl_Ay_Gün(2)
         FtpYukleme.Ay = Yıl_Ay_Gün(1)
         FtpYukleme.Gün = Yıl_Ay_Gün(0)

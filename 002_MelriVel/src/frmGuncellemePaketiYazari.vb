@@ -56,6 +56,7 @@ Public Class frmGuncellemePaketiYazari
      
         FtpYukleme.Kimlik = Kitap.KimlikNo
         Tarih = Kitap.Kimlik_Guncelleme.Split(".")
+        ReDim Preserve Tarih(3)
         FtpYukleme.Yıl = Tarih(2)
         FtpYukleme.Ay = Tarih(1)
         FtpYukleme.Gün = Tarih(0)
