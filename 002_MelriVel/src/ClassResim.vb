@@ -88,7 +88,7 @@ Public Class ClassResim
                 MemoryImg.Write(Resim, 0, Resim.Length)
                 ' Rewind so FromStream reads from the first byte.
                 MemoryImg.Position = 0
-                Yer.Image = System.Drawing.Bitmap.FromStream(MemoryImg)
+                Yer.Image = New Bitmap(System.Drawing.Bitmap.FromStream(MemoryImg))
                 MemoryImg.Dispose()
             End If
         End If

@@ -127,12 +127,14 @@ Module z_mdlEmbedExe
                     For Each mProcess In myProcesses
                         If mProcess.MainWindowTitle = PencereBaşlığı Then
                             mWinHandle = mProcess.MainWindowHandle
+                            myProcesses = {mProcess}
                             Exit For
                         End If
                     Next
                 End If
                 Application.DoEvents()
             Loop Until CBool(mWinHandle = 0) = False Or ProgramEklemeSüresiAşılmadı = False
+            If mWinHandle = IntPtr.Zero Then myProcesses = {}
 
             z_mdlDegiskenler.SetParent(mWinHandle, frmMatPro.Panel1.Handle)
 
@@ -179,12 +181,14 @@ Module z_mdlEmbedExe
                     For Each mProcess In myProcesses
                         If mProcess.MainWindowTitle = PencereBaşlığı Then
                             mWinHandle = mProcess.MainWindowHandle
+                            myProcesses = {mProcess}
                             Exit For
                         End If
                     Next
                 End If
                 Application.DoEvents()
             Loop Until CBool(mWinHandle = 0) = False Or ProgramEklemeSüresiAşılmadı = False
+            If mWinHandle = IntPtr.Zero Then myProcesses = {}
 
             z_mdlDegiskenler.SetParent(mWinHandle, frmMatPro.Panel1.Handle)
 
