@@ -274,7 +274,7 @@ Partial Public Class frmEkleSoru
         OkunanCevapNumarasının_a_da_Karşılığı = TarananSoruNo - TarananKitap.SoruNoBaşlangıç
         If TarananKitap.CevapMevcut = True Then
             If OkunanCevapNumarasının_a_da_Karşılığı <= TarananKitap.CevapBoyu Then
-                If Convert.ToInt32(TarananKitap.Cevaplar(OkunanCevapNumarasının_a_da_Karşılığı)) >= 65 AndAlso Convert.ToInt32(TarananKitap.Cevaplar(OkunanCevapNumarasının_a_da_Karşılığı)) <= TarananKitap.SeçenekSayısı + 64 Then
+                If TarananKitap.Cevaplar(OkunanCevapNumarasının_a_da_Karşılığı) >= "A"c AndAlso Convert.ToInt32(TarananKitap.Cevaplar(OkunanCevapNumarasının_a_da_Karşılığı)) <= TarananKitap.SeçenekSayısı + 64 Then
                     Select Case TarananKitap.Cevaplar(OkunanCevapNumarasının_a_da_Karşılığı)
                         Case "A"c
                             rbA.PerformClick()

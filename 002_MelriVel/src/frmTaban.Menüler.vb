@@ -48,7 +48,7 @@ Partial Public Class frmTaban
             Test.GeçenSüreStr = DateTime.Now.Subtract(Test.BaşlamaSaati).ToString()
             If Test.SureTipi Then 'SureTipi=1 ise
                 If Test.SureSaymaTipi Then tsSure.Text = DateTime.Now.Subtract(Test.BitmeSaati).ToString() Else tsSure.Text = Test.GeçenSüreStr 'geçen süre hesaplaması burada yapılıyor true ise Kalan Süre
-                If Test.SüreSınırıHesaplanan <= Hour(CDate(Test.GeçenSüreStr)) * 60 + Minute(CDate(Test.GeçenSüreStr)) Then
+                If Test.SüreSınırıHesaplanan <= Int(TimeSpan.Parse(Test.GeçenSüreStr).TotalMinutes) Then
                     If WindowState = FormWindowState.Minimized Then Exit Sub
                     If Me.Visible = False Then Exit Sub
                     tmrSaat.Enabled = False
