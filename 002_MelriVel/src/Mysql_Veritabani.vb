@@ -721,6 +721,7 @@ Module Mysql_Veritabani
             Cevap.Close()
 
         Catch ex As Exception
+            If Cevap IsNot Nothing Then Cevap.Close()
             MsgBox(Err.Description)
         End Try
         Return True

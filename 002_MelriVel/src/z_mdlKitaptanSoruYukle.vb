@@ -72,6 +72,7 @@ Module z_mdlKitaptanSoruYukle
                 pdf.setEndPage(TarananKitap.SayfaNoBitiş)
                 pdf.setPageSeparator("########################################################################################################################################################################")
                 frmEkleSoru.TempRich.Text = pdf.getText(Kitap)
+                Kitap.close()
 
 
                 GeçiciMesaj.Göster("", 2)
@@ -101,6 +102,7 @@ Module z_mdlKitaptanSoruYukle
                 pdf.setStartPage(TarananKitap.CevapSayfaNoBaşlangıç)
                 pdf.setEndPage(TarananKitap.CevapSayfaNoBitiş)
                 frmPdfDocKitaptanSoruAl2.TempCevap.Text = pdf.getText(Kitap)
+                Kitap.close()
 
 
                 GeçiciMesaj.Göster("", 300)
@@ -134,6 +136,7 @@ Module z_mdlKitaptanSoruYukle
                         Dim PMON As pdmodel.PDDocument
                         PMON = pdmodel.PDDocument.load(Adres)
                         sonuc = PMON.getNumberOfPages
+                        PMON.close()
 
                 End Select
             End If

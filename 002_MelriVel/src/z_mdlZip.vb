@@ -109,7 +109,7 @@ Module z_mdlZip
             x = Process.Start(p)
             Threading.Thread.Sleep(0)
             x.WaitForExit()
-            ZipÇözKlasör = True
+            ZipÇözKlasör = (x.ExitCode = 0)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
