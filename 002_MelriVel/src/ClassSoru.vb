@@ -878,7 +878,7 @@ Public Class ClassSoru
         GeçiciRtfKontrol.Select(0, GeçiciRtfKontrol.TextLength)
         If DoğruCevabıKırmızıYaz Then
             GeçiciRtfKontrol.SelectionColor = Color.Red
-            GeçiciRtfKontrol.SelectionFont = New Font(GeçiciRtfKontrol.SelectionFont, GeçiciRtfKontrol.SelectionFont.Style Or FontStyle.Underline)
+            If GeçiciRtfKontrol.SelectionFont IsNot Nothing Then GeçiciRtfKontrol.SelectionFont = New Font(GeçiciRtfKontrol.SelectionFont, GeçiciRtfKontrol.SelectionFont.Style Or FontStyle.Underline)
         Else
             GeçiciRtfKontrol.SelectionColor = Color.Black
         End If

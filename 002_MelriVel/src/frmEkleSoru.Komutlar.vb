@@ -96,7 +96,7 @@ Partial Public Class frmEkleSoru
                     'Bulunan kelimenin alt kısmı çizilir
                     .Select(Bulundu + 1, AltiÇizilecekKelimeler(I).Length - 2)
                     ' Or keeps any bold or italic already on the selection.
-                    .SelectionFont = New Font(.SelectionFont, .SelectionFont.Style Or FontStyle.Underline)
+                    If .SelectionFont IsNot Nothing Then .SelectionFont = New Font(.SelectionFont, .SelectionFont.Style Or FontStyle.Underline)
                     'Seçim yok edilir.
                     .Select(0, 0)
                 End If
@@ -582,11 +582,13 @@ Partial Public Class frmEkleSoru
         With DirectCast(Me.ActiveControl, RichTextBox)
 
             ' The style flag is toggled: Bold+Italic with Bold gives Italic, and Italic with Bold
-            ' gives Bold+Italic. A nonzero flag is read as True.
-            If (.SelectionFont.Style And Özellik) Then
-                .SelectionFont = New Font(.SelectionFont, .SelectionFont.Style And Not Özellik)
+            ' gives Bold+Italic. A nonzero flag is read as True. A selection of mixed fonts has no
+            ' SelectionFont; the box's font is taken for it.
+            Dim Yazı As Font = If(.SelectionFont, .Font)
+            If (Yazı.Style And Özellik) Then
+                .SelectionFont = New Font(Yazı, Yazı.Style And Not Özellik)
             Else
-                .SelectionFont = New Font(.SelectionFont, .SelectionFont.Style Or Özellik)
+                .SelectionFont = New Font(Yazı, Yazı.Style Or Özellik)
             End If
 
             .Focus()
@@ -602,16 +604,16 @@ Partial Public Class frmEkleSoru
                 ' other switches directly. The size becomes the box's base size divided by 1.5,
                 ' e.g. 12 to 8, and removing it restores the base size, not any size the selection
                 ' had before. New Font(family, size) is regular style, so bold or italic on the
-                ' selection is dropped.
+                ' selection is dropped; a selection of mixed fonts takes the box's family.
                 If .SelectionCharOffset = 5 Then
                     'Üst Simgeyi Kaldır
                     .SelectionCharOffset = 0
-                    .SelectionFont = New Font(.SelectionFont.FontFamily, .Font.Size)
+                    .SelectionFont = New Font(If(.SelectionFont, .Font).FontFamily, .Font.Size)
                 Else
                     ' Üst Simge olsun
 
                     .SelectionCharOffset = 5
-                    .SelectionFont = New Font(.SelectionFont.FontFamily, .Font.Size / 1.5)
+                    .SelectionFont = New Font(If(.SelectionFont, .Font).FontFamily, .Font.Size / 1.5)
 
                 End If
 
@@ -619,13 +621,13 @@ Partial Public Class frmEkleSoru
 
                 If .SelectionCharOffset = -5 Then
                     .SelectionCharOffset = 0
-                    .SelectionFont = New Font(.SelectionFont.FontFamily, .Font.Size)
+                    .SelectionFont = New Font(If(.SelectionFont, .Font).FontFamily, .Font.Size)
                     'Altsimgeyi Kaldır
                 Else
                     ' Alt Simge olsun
 
                     .SelectionCharOffset = -5
-                    .SelectionFont = New Font(.SelectionFont.FontFamily, .Font.Size / 1.5)
+                    .SelectionFont = New Font(If(.SelectionFont, .Font).FontFamily, .Font.Size / 1.5)
                 End If
 
             End If

@@ -173,6 +173,10 @@ Partial Public Class EditorTestleri
                      Assert.Equal(Drawing.Color.Red.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
                      f.rtbTaban.Select(0, 5)
                      Assert.Equal(Drawing.Color.Black.ToArgb(), f.rtbTaban.SelectionColor.ToArgb())
+                     ' Kalın ile düz karışık seçim (SelectionFont yok) de kalın olur.
+                     f.rtbTaban.Select(0, 9)
+                     Ana().bKalın.PerformClick()
+                     Assert.True(f.rtbTaban.SelectionFont.Bold)
                  End Sub)
 
         ' Dosyadan resim: seçilen dosyanın resmi soru kutusuna girer.
