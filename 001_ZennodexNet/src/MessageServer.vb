@@ -238,12 +238,13 @@ Public Class MessageServer
                                  ByRef client As TcpClient, _
                                  ByRef Buffer() As Byte, _
                                  ByVal byteCount As Integer) As String
-        Dim sb As StringBuilder = New StringBuilder(Encoding.GetString(Buffer, 0, byteCount))
+        ' The client always sends UTF-16, whatever encoding this server was built with.
+        Dim sb As StringBuilder = New StringBuilder(Encoding.Unicode.GetString(Buffer, 0, byteCount))
         ' This joins bytes that have already arrived. Bytes that arrive later start a new Read
         ' callback.
         While (stream.DataAvailable)
             byteCount = stream.Read(Buffer, 0, Me.BufferSize)
-            sb.Append(Encoding.GetString(Buffer, 0, byteCount))
+            sb.Append(Encoding.Unicode.GetString(Buffer, 0, byteCount))
         End While 'tamaamen mesajı okudukdan sorna stream.dataavailable=falseolacak.
         Return sb.ToString
     End Function
@@ -270,7 +271,7 @@ Public Class MessageServer
                     ' in UTF-16, so a 14-byte read during a receive is first tried as a command.
                     ' Only if CevapVer rejects it is it written to the file as data.
                     If byteCount = 14 Then
-                        If Not CevapVer(clients(clienta), Encoding.GetString(buffera, 0, byteCount)) Then DosyayaEkle(clients(clienta), buffera, byteCount)
+                        If Not CevapVer(clients(clienta), Encoding.Unicode.GetString(buffera, 0, byteCount)) Then DosyayaEkle(clients(clienta), buffera, byteCount)
                     Else
                         DosyayaEkle(clients(clienta), buffera, byteCount)
                     End If
@@ -501,6 +502,8 @@ Public Class MessageServer
     End Sub
 
     Private Sub Write(ByVal ar As IAsyncResult)
+        ' A peer that has gone fails the write; its Read callback then removes it.
+        On Error Resume Next
         Dim stream As NetworkStream = DirectCast(ar.AsyncState, NetworkStream)
         stream.EndWrite(ar)
     End Sub

@@ -28,6 +28,7 @@ Module mdlOtoBaglanma
             ServerdanBağlanMesajıBekle()
         Catch ex As Exception
             MsgBox(ex.Message)
+            ServerdanBağlanMesajıBekle()
         End Try
     End Sub 'ReceiveCallback
 
@@ -85,6 +86,7 @@ Module mdlOtoBaglanma
 
     Public Sub ClientlerBaglansin777()
         Dim UdpSocket As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+        UdpSocket.EnableBroadcast = True
         Dim serverAddr As IPAddress
 
         serverAddr = IPAddress.Parse(BroadCastIpGetir)

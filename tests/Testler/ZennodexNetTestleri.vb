@@ -146,6 +146,15 @@ Public Class ZennodexNetTestleri
     End Sub
 
     <Fact>
+    Public Sub KodlamasıVerilenSunucuİstemcininMetniniOkur()
+        server.Dispose()
+        server = New MessageServer("127.0.0.1", 0, Encoding.UTF8)
+        Bağla()
+        istemci.SendMesaj("BilgisayarAdı|sınıf-2")
+        Bekle(Function() SunucuAldı("BilgisayarAdı|sınıf-2"), "istemciden metin")
+    End Sub
+
+    <Fact>
     Public Sub TestDosyasıİstemciyeBaytıBaytınaUlaşır()
         Bağla()
         Dim kaynak As String = ÖrnekDosya(3 * 2048 + 700)
